@@ -1,0 +1,56 @@
+Partial Class FrmCharts
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents PnlTopForm As System.Windows.Forms.Panel
+    Friend WithEvents UltraTabControl1 As Infragistics.Win.UltraWinTabControl.UltraTabControl
+    Friend WithEvents UltraTabSharedControlsPage1 As Infragistics.Win.UltraWinTabControl.UltraTabSharedControlsPage
+    Friend WithEvents UltraTabPageControl1 As Infragistics.Win.UltraWinTabControl.UltraTabPageControl
+    Friend WithEvents UltraTabPageControl2 As Infragistics.Win.UltraWinTabControl.UltraTabPageControl
+    Friend WithEvents UltraTabPageControl3 As Infragistics.Win.UltraWinTabControl.UltraTabPageControl
+    Friend WithEvents UltraTabPageControl4 As Infragistics.Win.UltraWinTabControl.UltraTabPageControl
+    Friend WithEvents btnClose As System.Windows.Forms.Button
+    Friend WithEvents UserControl11 As UserControl1
+    Friend WithEvents lblChartPageLabel As System.Windows.Forms.Label
+    Friend WithEvents PnlToolbar As System.Windows.Forms.Panel
+    Friend WithEvents ToolStripGraphControls As System.Windows.Forms.ToolStrip
+    Friend WithEvents ToolStripButtonResetGraph As System.Windows.Forms.ToolStripButton
+    Friend WithEvents PnlChartForm As System.Windows.Forms.Panel
+    Friend WithEvents ToolStripSeparator1 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents btnMultiCharts As System.Windows.Forms.ToolStripButton
+    Friend WithEvents btnPlotCharts As System.Windows.Forms.ToolStripDropDownButton
+    Friend WithEvents btnVelocityDistance As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents btnForceDistance As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents Chart1 As System.Windows.Forms.DataVisualization.Charting.Chart
+    Friend WithEvents Panel1 As System.Windows.Forms.Panel
+    Friend WithEvents btnAnalyseVelocityCurve As System.Windows.Forms.Button
+    Friend WithEvents Panel2 As System.Windows.Forms.Panel
+    Friend WithEvents Panel4 As System.Windows.Forms.Panel
+    Friend WithEvents lblVelVD As System.Windows.Forms.Label
+    Friend WithEvents btnAnalyzeDistanceCurve As System.Windows.Forms.Button
+    Friend WithEvents btnAnalyzeAccelerationCurve As System.Windows.Forms.Button
+    Friend WithEvents btnMasterFile2 As System.Windows.Forms.Button
+    Friend WithEvents btnInfo As System.Windows.Forms.Button
+    Friend WithEvents Chart2 As System.Windows.Forms.DataVisualization.Charting.Chart
+    Friend WithEvents Chart3 As System.Windows.Forms.DataVisualization.Charting.Chart
+    Friend WithEvents Chart4 As System.Windows.Forms.DataVisualization.Charting.Chart
+    Friend WithEvents lblDisRate As System.Windows.Forms.Label
+    Friend WithEvents lblDisVD As System.Windows.Forms.Label
+    Friend WithEvents UserControl14 As UserControl1
+    Friend WithEvents PictureBox3 As System.Windows.Forms.PictureBox
+    Friend WithEvents btnPrintScreen As System.Windows.Forms.ToolStripButton
+    Friend WithEvents PrintForm1 As Microsoft.VisualBasic.PowerPacks.Printing.PrintForm
+    Friend WithEvents Panel5 As System.Windows.Forms.Panel
+    Friend WithEvents UserControl12 As UserControl1
+    Friend WithEvents Panel6 As System.Windows.Forms.Panel
+    Friend WithEvents UserControl13 As UserControl1
+    Friend WithEvents Panel3 As System.Windows.Forms.Panel
+    Friend WithEvents lblForceRate As System.Windows.Forms.Label
+    Friend WithEvents lblForceVD As System.Windows.Forms.Label
+    Friend WithEvents btnAnalyseForceCurve As System.Windows.Forms.Button
+    Friend WithEvents lblVelRate As System.Windows.Forms.Label
+    Friend WithEvents btnVel_Dis As System.Windows.Forms.Button
+    Friend WithEvents btnDis_Vel As System.Windows.Forms.Button
+    Friend WithEvents btnForce_Dis As System.Windows.Forms.Button
+    Friend WithEvents TmrVel_Dis_Force_Charts As System.Windows.Forms.Timer
+    Friend WithEvents btnResetVelChart As Button
+End Class

@@ -1,0 +1,66 @@
+Partial Class FrmWGaugeEdit
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents Panel39 As System.Windows.Forms.Panel
+    Friend WithEvents PicSliderOff As System.Windows.Forms.PictureBox
+    Friend WithEvents lblAutoReadOnOff As System.Windows.Forms.Label
+    Friend WithEvents lblAutoRead As System.Windows.Forms.Label
+    Friend WithEvents PicSliderOff241W As System.Windows.Forms.PictureBox
+    Friend WithEvents lblAutoReadONOFF241W As System.Windows.Forms.Label
+    Friend WithEvents lblAutoRead241W As System.Windows.Forms.Label
+    Friend WithEvents lblBatteryLevel_200 As System.Windows.Forms.Label
+    Friend WithEvents PicSliderOffTPW As System.Windows.Forms.PictureBox
+    Friend WithEvents lblAutoReadOnOffTPW As System.Windows.Forms.Label
+    Friend WithEvents lblAutoReadTPW As System.Windows.Forms.Label
+    Friend WithEvents PicSliderOffSGW As System.Windows.Forms.PictureBox
+    Friend WithEvents lblAutoReadOnOffSGW As System.Windows.Forms.Label
+    Friend WithEvents lblAutoReadSGW As System.Windows.Forms.Label
+    Friend WithEvents lblBatterStatus241W As System.Windows.Forms.Label
+    Friend WithEvents lblBatterStatusTPW As System.Windows.Forms.Label
+    Friend WithEvents lblBatteryLevel_SealGap As System.Windows.Forms.Label
+    Friend WithEvents GrpSGCalibration As System.Windows.Forms.GroupBox
+    Friend WithEvents GrpSGBCalibration As System.Windows.Forms.GroupBox
+    Friend WithEvents GrpProbeCAL As System.Windows.Forms.GroupBox
+    Friend WithEvents GrpGapCAL As System.Windows.Forms.GroupBox
+    Friend WithEvents GrpFlushCAL As System.Windows.Forms.GroupBox
+    Friend WithEvents GrpTPBAxisCAL As System.Windows.Forms.GroupBox
+    Friend WithEvents GrpTPAAxisCAL As System.Windows.Forms.GroupBox
+    Friend WithEvents GprTP_A_B_Axis_CAL As System.Windows.Forms.GroupBox
+    Friend WithEvents GridColDateTime As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents ColGridReading1 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents tmrSingleReadingW As System.Windows.Forms.Timer
+    Friend WithEvents lblWGaugeInformation As System.Windows.Forms.Label
+    Friend WithEvents Label61 As System.Windows.Forms.Label
+    Friend WithEvents Label56 As System.Windows.Forms.Label
+    Friend WithEvents PictureBox5 As System.Windows.Forms.PictureBox
+    Friend WithEvents PictureBox4 As System.Windows.Forms.PictureBox
+    Friend WithEvents PictureBox1 As System.Windows.Forms.PictureBox
+    Friend WithEvents PictureBox3 As System.Windows.Forms.PictureBox
+    Friend WithEvents Label63 As System.Windows.Forms.Label
+    Friend WithEvents Label27 As System.Windows.Forms.Label
+    Friend WithEvents btnMinimize As System.Windows.Forms.Button
+    Friend WithEvents lblFormHeaderGauge As System.Windows.Forms.Label
+    Friend WithEvents btnInfo As System.Windows.Forms.Button
+    Friend WithEvents TmrProgressBar As System.Windows.Forms.Timer
+    Friend WithEvents PnlLiveReadingView As System.Windows.Forms.Panel
+    Friend WithEvents PnlLiveReadingArea As System.Windows.Forms.Panel
+    Friend WithEvents lblLiveReadings_200 As System.Windows.Forms.Label
+    Friend WithEvents lblLiveReadingsHeader As System.Windows.Forms.Panel
+    Friend WithEvents Label62 As System.Windows.Forms.Label
+    Friend WithEvents PnlLiveReadingView_241 As System.Windows.Forms.Panel
+    Friend WithEvents PnlLiveReadingArea_241 As System.Windows.Forms.Panel
+    Friend WithEvents lblLiveReadings_241_1 As System.Windows.Forms.Label
+    Friend WithEvents lblLiveReadingsHeader_241 As System.Windows.Forms.Panel
+    Friend WithEvents Label72 As System.Windows.Forms.Label
+    Friend WithEvents lblLiveReadings_241_2 As System.Windows.Forms.Label
+    Friend WithEvents PnlLiveReadingView_TP As System.Windows.Forms.Panel
+    Friend WithEvents PnlLiveReadingArea_TP As System.Windows.Forms.Panel
+    Friend WithEvents lblLiveReadings_TP_2 As System.Windows.Forms.Label
+    Friend WithEvents lblLiveReadings_TP_1 As System.Windows.Forms.Label
+    Friend WithEvents lblLiveReadingsHeader_TP As System.Windows.Forms.Panel
+    Friend WithEvents Label76 As System.Windows.Forms.Label
+    Friend WithEvents PnlLiveReadingView_SG As System.Windows.Forms.Panel
+    Friend WithEvents PnlLiveReadingArea_SG As System.Windows.Forms.Panel
+    Friend WithEvents lblLiveReadings_SG As System.Windows.Forms.Label
+
+End Class

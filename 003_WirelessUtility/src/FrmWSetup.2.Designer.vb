@@ -1,0 +1,70 @@
+Partial Class FrmWSetup
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents PnlMainForm As System.Windows.Forms.Panel
+    Friend WithEvents PnlFrmTop As System.Windows.Forms.Panel
+    Friend WithEvents PictureBox2 As System.Windows.Forms.PictureBox
+    Friend WithEvents btnClose As System.Windows.Forms.Button
+    Friend WithEvents lblXGaugeTitle As System.Windows.Forms.Label
+    Friend WithEvents Panel2 As System.Windows.Forms.Panel
+    Friend WithEvents Panel1 As System.Windows.Forms.Panel
+    Friend WithEvents Panel3 As System.Windows.Forms.Panel
+    Friend WithEvents DGWirelessInfo As System.Windows.Forms.DataGridView
+    Friend WithEvents lblbaseserial As System.Windows.Forms.Label
+    Friend WithEvents Label7 As System.Windows.Forms.Label
+    Friend WithEvents lblBaseFirmwareVersion As System.Windows.Forms.Label
+    Friend WithEvents Label5 As System.Windows.Forms.Label
+    Friend WithEvents Label4 As System.Windows.Forms.Label
+    Friend WithEvents lblOutputFormat As System.Windows.Forms.Label
+    Friend WithEvents rdoOption2_GlobalOutput As System.Windows.Forms.RadioButton
+    Friend WithEvents rdoOption1_GlobalOutput As System.Windows.Forms.RadioButton
+    Friend WithEvents rdoStandard_GlobalOutput As System.Windows.Forms.RadioButton
+    Friend WithEvents lblMobileModuleID As System.Windows.Forms.Label
+    Friend WithEvents lblMobileModelNumber As System.Windows.Forms.Label
+    Friend WithEvents lblMobileSerial As System.Windows.Forms.Label
+    Friend WithEvents Label9 As System.Windows.Forms.Label
+    Friend WithEvents Label3 As System.Windows.Forms.Label
+    Friend WithEvents Label2 As System.Windows.Forms.Label
+    Friend WithEvents lblBaseStationID As System.Windows.Forms.Label
+    Friend WithEvents Label13 As System.Windows.Forms.Label
+    Friend WithEvents lblBaseRFChannel As System.Windows.Forms.Label
+    Friend WithEvents Label20 As System.Windows.Forms.Label
+    Friend WithEvents lblMobileRFChannel As System.Windows.Forms.Label
+    Friend WithEvents Label18 As System.Windows.Forms.Label
+    Friend WithEvents lblPANID As System.Windows.Forms.Label
+    Friend WithEvents Label16 As System.Windows.Forms.Label
+    Friend WithEvents Label14 As System.Windows.Forms.Label
+    Friend WithEvents btnOutputFormat As System.Windows.Forms.Button
+    Friend WithEvents GaugeModel As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents GaugeLabel As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents GaugeID As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents Association As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents OffsetXY As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents SpanXY As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents CALLOWXY As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents CALLHIXY As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents CALMasterXY As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents MMInches As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents Invert As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents PnlWirelessGaugeIcons As System.Windows.Forms.Panel
+    Friend WithEvents Pic900Mzh As System.Windows.Forms.PictureBox
+    Friend WithEvents PicLock As System.Windows.Forms.PictureBox
+    Friend WithEvents ToolStrip1 As System.Windows.Forms.ToolStrip
+    Friend WithEvents btnReset As System.Windows.Forms.ToolStripButton
+    Friend WithEvents ToolStripSeparator1 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents btnAddWireless As System.Windows.Forms.ToolStripButton
+    Friend WithEvents PnlBottomForm As System.Windows.Forms.Panel
+    Friend WithEvents lblFormStatus As System.Windows.Forms.Label
+    Friend WithEvents PicOK As System.Windows.Forms.PictureBox
+    Friend WithEvents lblGRidNotification As System.Windows.Forms.Label
+    Friend WithEvents PnlOption2Wireless As System.Windows.Forms.Panel
+    Friend WithEvents PnlOption1Wireless As System.Windows.Forms.Panel
+    Friend WithEvents PnlStandardWireless As System.Windows.Forms.Panel
+    Friend WithEvents btnWirelessGaugeInfo As System.Windows.Forms.Button
+    Friend WithEvents UserControl11 As UserControl1
+    Friend WithEvents btnSwtichModes As System.Windows.Forms.Button
+    Friend WithEvents btnCOMWindow As System.Windows.Forms.Button
+    Friend WithEvents btnMasterFile2 As System.Windows.Forms.Button
+    Private value As Integer
+
+End Class
