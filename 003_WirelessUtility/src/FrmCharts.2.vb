@@ -20,10 +20,11 @@ Partial Public Class FrmCharts
     '---------------------- FORM LOADS ---------------------------'
 
 
-    Private Sub FrmCharts_Load(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub FrmCharts_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
         'Start timer for charts...
         TmrVel_Dis_Force_Charts.Enabled = True
+        TmrCheckRefereshForm.Enabled = True
 
         Try
 

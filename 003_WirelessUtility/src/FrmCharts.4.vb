@@ -47,7 +47,7 @@ Partial Public Class FrmCharts
                 strDataCOM1 = serialCOMDiscover.ReadExisting
                 ' Empty entries are dropped, so consecutive carriage returns do not change the
                 ' line count.
-                _BLEAppArrayMessageCHARTDataD = strDataCOM1.Split(vbCr, StringSplitOptions.RemoveEmptyEntries)
+                _BLEAppArrayMessageCHARTDataD = strDataCOM1.Split({vbCr}, StringSplitOptions.RemoveEmptyEntries)
 
                 UserControl12.Visible = False
                 Cursor = Cursors.Default
@@ -145,7 +145,7 @@ Partial Public Class FrmCharts
                 Loop While UPT < 90
 
                 strDataCOM1 = serialCOMDiscover.ReadExisting
-                _BLEAppArrayMessageCHARTDataD = strDataCOM1.Split(vbCr, StringSplitOptions.RemoveEmptyEntries)
+                _BLEAppArrayMessageCHARTDataD = strDataCOM1.Split({vbCr}, StringSplitOptions.RemoveEmptyEntries)
 
                 UserControl12.Visible = False
                 Cursor = Cursors.Default
@@ -245,7 +245,7 @@ Partial Public Class FrmCharts
                 Cursor = Cursors.Default
 
                 strDataCOM1 = serialCOMDiscover.ReadExisting
-                _BLEAppArrayMessageCHARTDataF = strDataCOM1.Split(vbCr, StringSplitOptions.RemoveEmptyEntries)
+                _BLEAppArrayMessageCHARTDataF = strDataCOM1.Split({vbCr}, StringSplitOptions.RemoveEmptyEntries)
 
                 ' Same layout as the distance reply: 350 readings followed by two summary values.
                 If _BLEAppArrayMessageCHARTDataF.Count = 352 Then
@@ -325,7 +325,7 @@ Partial Public Class FrmCharts
                 Cursor = Cursors.Default
 
                 strDataCOM1 = serialCOMDiscover.ReadExisting
-                _BLEAppArrayMessageCHARTDataF = strDataCOM1.Split(vbCr, StringSplitOptions.RemoveEmptyEntries)
+                _BLEAppArrayMessageCHARTDataF = strDataCOM1.Split({vbCr}, StringSplitOptions.RemoveEmptyEntries)
 
                 ' Any count other than 352 restores the download button so the request can be
                 ' retried.

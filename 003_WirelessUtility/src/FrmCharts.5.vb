@@ -282,7 +282,7 @@ Partial Public Class FrmCharts
         End Try
     End Sub
 
-    Private Sub btnDistanceReset_Click(sender As Object, e As EventArgs)
+    Private Sub btnDistanceReset_Click(sender As Object, e As EventArgs) Handles btnDistanceReset.Click
         Try
             Me.Cursor = Cursors.WaitCursor
             Chart2.Series(0).Points.Clear()
@@ -332,7 +332,7 @@ Partial Public Class FrmCharts
         End Try
     End Sub
 
-    Private Sub btnForceReset_Click(sender As Object, e As EventArgs)
+    Private Sub btnForceReset_Click(sender As Object, e As EventArgs) Handles btnForceReset.Click
         Try
             Me.Cursor = Cursors.WaitCursor
             Chart3.Series(0).Points.Clear()

@@ -6,7 +6,7 @@ Partial Public Class FrmCharts
     ''' series 0 and entries 703 to Length-5 become series 1. Both series start at x = 0, so they
     ''' overlay on the same time slots. Entry 702 and the last four entries are never plotted.
     ''' </summary>
-    Private Sub btnAccReset_Click(sender As Object, e As EventArgs)
+    Private Sub btnAccReset_Click(sender As Object, e As EventArgs) Handles btnAccReset.Click
         Try
             Me.Cursor = Cursors.WaitCursor
             Chart4.Series(0).Points.Clear()
@@ -72,7 +72,7 @@ Partial Public Class FrmCharts
     ''' two must stay in step. VelScaleNumber starts at 0, so the first press sets Interval to 5
     ''' whatever the chart showed before.
     ''' </summary>
-    Private Sub btnVelScalePlus_Click(sender As Object, e As EventArgs)
+    Private Sub btnVelScalePlus_Click(sender As Object, e As EventArgs) Handles btnVelScalePlus.Click
         Dim VelScaleNumberPlus As Integer = 5
         Try
             ' The check uses the current interval, so the highest reachable value is 55 (50 + 5).
@@ -90,7 +90,7 @@ Partial Public Class FrmCharts
         End Try
     End Sub
 
-    Private Sub btnVelScaleMinus_Click(sender As Object, e As EventArgs)
+    Private Sub btnVelScaleMinus_Click(sender As Object, e As EventArgs) Handles btnVelScaleMinus.Click
         Dim VelScaleNumberMinus As Integer = -5
         Try
             ' A step is allowed while the interval is at least 5. The result still comes from
@@ -113,7 +113,7 @@ Partial Public Class FrmCharts
 
     End Sub
 
-    Private Sub btnDisScalePlus_Click(sender As Object, e As EventArgs)
+    Private Sub btnDisScalePlus_Click(sender As Object, e As EventArgs) Handles btnDisScalePlus.Click
         Dim DistanceScaleNumberPlus As Integer = 5
         Try
             If Chart2.ChartAreas(0).AxisX.Interval <= 50 Then
@@ -128,7 +128,7 @@ Partial Public Class FrmCharts
         End Try
     End Sub
 
-    Private Sub btnDisScaleMinus_Click(sender As Object, e As EventArgs)
+    Private Sub btnDisScaleMinus_Click(sender As Object, e As EventArgs) Handles btnDisScaleMinus.Click
         Dim DistanceScaleNumberMinus As Integer = -5
         Try
             If Chart2.ChartAreas(0).AxisX.Interval >= 5 Then
@@ -143,7 +143,7 @@ Partial Public Class FrmCharts
         End Try
     End Sub
 
-    Private Sub btnForceScalePlus_Click(sender As Object, e As EventArgs)
+    Private Sub btnForceScalePlus_Click(sender As Object, e As EventArgs) Handles btnForceScalePlus.Click
         Dim ForceScaleNumberPlus As Integer = 5
         Try
             If Chart3.ChartAreas(0).AxisX.Interval <= 50 Then
@@ -158,7 +158,7 @@ Partial Public Class FrmCharts
         End Try
     End Sub
 
-    Private Sub btnForceScaleMinus_Click(sender As Object, e As EventArgs)
+    Private Sub btnForceScaleMinus_Click(sender As Object, e As EventArgs) Handles btnForceScaleMinus.Click
         Dim ForceScaleNumberMinus As Integer = -5
         Try
             If Chart3.ChartAreas(0).AxisX.Interval >= 5 Then
@@ -173,7 +173,7 @@ Partial Public Class FrmCharts
         End Try
     End Sub
 
-    Private Sub btnAccScalePlus_Click(sender As Object, e As EventArgs)
+    Private Sub btnAccScalePlus_Click(sender As Object, e As EventArgs) Handles btnAccScalePlus.Click
         Dim ForceScaleNumberPlus As Integer = 5
         Try
             If Chart4.ChartAreas(0).AxisX.Interval <= 50 Then
@@ -188,7 +188,7 @@ Partial Public Class FrmCharts
         End Try
     End Sub
 
-    Private Sub btnAccScaleMinus_Click(sender As Object, e As EventArgs)
+    Private Sub btnAccScaleMinus_Click(sender As Object, e As EventArgs) Handles btnAccScaleMinus.Click
         Dim ForceScaleNumberMinus As Integer = -5
         Try
             If Chart4.ChartAreas(0).AxisX.Interval >= 5 Then
@@ -203,20 +203,20 @@ Partial Public Class FrmCharts
         End Try
     End Sub
 
-    Private Sub btnPrint_Click(sender As Object, e As EventArgs)
+    Private Sub btnPrint_Click(sender As Object, e As EventArgs) Handles btnPrint.Click
         ' Prints in portrait without showing a print dialog, because Print is called with False.
         PrintDocument1.DefaultPageSettings.Landscape = False
         Chart1.Printing.PrintDocument = PrintDocument1
         Chart1.Printing.Print(False)
     End Sub
 
-    Private Sub PrintDocument1_PrintPage(sender As Object, e As Drawing.Printing.PrintPageEventArgs)
+    Private Sub PrintDocument1_PrintPage(sender As Object, e As Drawing.Printing.PrintPageEventArgs) Handles PrintDocument1.PrintPage
         'You can change the size and position of the area the chart will
         'occupy here.
         Chart1.Printing.PrintPaint(e.Graphics, New Rectangle(0, 0, 700, 300))
     End Sub
 
-    Private Sub btnDownloadVChart_Click(sender As Object, e As EventArgs)
+    Private Sub btnDownloadVChart_Click(sender As Object, e As EventArgs) Handles btnDownloadVChart.Click
         Try
             PopulateVelChart()
         Catch ex As Exception
@@ -225,51 +225,51 @@ Partial Public Class FrmCharts
 
     End Sub
 
-    Private Sub btnDownloadDChart_Click(sender As Object, e As EventArgs)
+    Private Sub btnDownloadDChart_Click(sender As Object, e As EventArgs) Handles btnDownloadDChart.Click
         PopulateDistanceChart()
     End Sub
 
-    Private Sub btnPrintDChart_Click(sender As Object, e As EventArgs)
+    Private Sub btnPrintDChart_Click(sender As Object, e As EventArgs) Handles btnPrintDChart.Click
         PrintDocument2.DefaultPageSettings.Landscape = False
         Chart2.Printing.PrintDocument = PrintDocument2
         Chart2.Printing.Print(False)
     End Sub
 
-    Private Sub PrintDocument2_PrintPage(sender As Object, e As Drawing.Printing.PrintPageEventArgs)
+    Private Sub PrintDocument2_PrintPage(sender As Object, e As Drawing.Printing.PrintPageEventArgs) Handles PrintDocument2.PrintPage
         'You can change the size and position of the area the chart will
         'occupy here.
         Chart2.Printing.PrintPaint(e.Graphics, New Rectangle(0, 0, 700, 300))
     End Sub
 
-    Private Sub btnPrintForce_Click(sender As Object, e As EventArgs)
+    Private Sub btnPrintForce_Click(sender As Object, e As EventArgs) Handles btnPrintForce.Click
         PrintDocument3.DefaultPageSettings.Landscape = False
         Chart3.Printing.PrintDocument = PrintDocument3
         Chart3.Printing.Print(False)
     End Sub
 
-    Private Sub PrintDocument3_PrintPage(sender As Object, e As Drawing.Printing.PrintPageEventArgs)
+    Private Sub PrintDocument3_PrintPage(sender As Object, e As Drawing.Printing.PrintPageEventArgs) Handles PrintDocument3.PrintPage
         'You can change the size and position of the area the chart will
         'occupy here.
         Chart3.Printing.PrintPaint(e.Graphics, New Rectangle(0, 0, 700, 300))
     End Sub
 
-    Private Sub btnPrintAcc_Click(sender As Object, e As EventArgs)
+    Private Sub btnPrintAcc_Click(sender As Object, e As EventArgs) Handles btnPrintAcc.Click
         PrintDocument4.DefaultPageSettings.Landscape = False
         Chart4.Printing.PrintDocument = PrintDocument4
         Chart4.Printing.Print(False)
     End Sub
 
-    Private Sub PrintDocument4_PrintPage(sender As Object, e As Drawing.Printing.PrintPageEventArgs)
+    Private Sub PrintDocument4_PrintPage(sender As Object, e As Drawing.Printing.PrintPageEventArgs) Handles PrintDocument4.PrintPage
         'You can change the size and position of the area the chart will
         'occupy here.
         Chart4.Printing.PrintPaint(e.Graphics, New Rectangle(0, 0, 700, 300))
     End Sub
 
-    Private Sub btnDownloadFChart_Click(sender As Object, e As EventArgs)
+    Private Sub btnDownloadFChart_Click(sender As Object, e As EventArgs) Handles btnDownloadFChart.Click
         PopulateForceChart()
     End Sub
 
-    Private Sub btnDownloadAccChart_Click(sender As Object, e As EventArgs)
+    Private Sub btnDownloadAccChart_Click(sender As Object, e As EventArgs) Handles btnDownloadAccChart.Click
         PopulateAccChart()
     End Sub
 
@@ -290,7 +290,7 @@ Partial Public Class FrmCharts
     ''' <summary>
     ''' Clears every series and hides the comparison panel and the dual chart.
     ''' </summary>
-    Private Sub btnResetChartForm_Click(sender As Object, e As EventArgs)
+    Private Sub btnResetChartForm_Click(sender As Object, e As EventArgs) Handles btnResetChartForm.Click
         Try
             Me.Cursor = Cursors.WaitCursor
             GUVelocityChart.Series(0).Points.Clear()
@@ -330,7 +330,7 @@ Partial Public Class FrmCharts
     ''' slot index and XAxisTime plots against seconds. If neither flag is set, the chart is only
     ''' cleared and the cursor stays as WaitCursor.
     ''' </summary>
-    Private Sub btnResetVel_Click(sender As Object, e As EventArgs)
+    Private Sub btnResetVel_Click(sender As Object, e As EventArgs) Handles btnResetVel.Click
         Me.Cursor = Cursors.WaitCursor
         GUVelocityChart.Series(0).Points.Clear()
         x = 0

@@ -7,7 +7,7 @@ Partial Public Class FrmCharts
     ''' <summary>
     ''' This redraws the stored force curve against slots or time. It makes no serial request.
     ''' </summary>
-    Private Sub btnResetForce_Click(sender As Object, e As EventArgs)
+    Private Sub btnResetForce_Click(sender As Object, e As EventArgs) Handles btnResetForce.Click
         Dim resetcounter As Integer
         resetcounter = 0
         UPT = 0
@@ -212,7 +212,7 @@ Partial Public Class FrmCharts
     ''' This asks the device for the velocity curve, waits about 1.8 s, then plots the reply if it
     ''' has exactly 352 entries.
     ''' </summary>
-    Private Sub btnDownloadVel_Click(sender As Object, e As EventArgs)
+    Private Sub btnDownloadVel_Click(sender As Object, e As EventArgs) Handles btnDownloadVel.Click
 
         UPT = 0
         Dim resetcounter As Integer

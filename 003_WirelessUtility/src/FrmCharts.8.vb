@@ -9,7 +9,7 @@ Partial Public Class FrmCharts
     Private Sub btnDownloadDistance_MouseHover(sender As Object, e As EventArgs) Handles btnDownloadDistance.MouseHover
         ToolTipChartForm.Show("Download a new instance of the Distance Chart", btnDownloadDistance)
     End Sub
-    Private Sub btnExpandScreenDistance_MouseHover(sender As Object, e As EventArgs)
+    Private Sub btnExpandScreenDistance_MouseHover(sender As Object, e As EventArgs) Handles btnExpandScreenDistance.MouseHover
         ToolTipChartForm.Show("Expand the Distance Chart to a bigger size.", btnExpandScreenDistance)
     End Sub
     Private Sub btnResetDistance_MouseHover(sender As Object, e As EventArgs) Handles btnResetDistance.MouseHover
@@ -64,7 +64,7 @@ Partial Public Class FrmCharts
                 ' ReadExisting returns only what has arrived by now, roughly 1.8 seconds after the
                 ' request. There is no check that the reply is complete.
                 strDataCOM1 = serialCOMDiscover.ReadExisting()
-                _BLEAppArrayMessageCHARTDataD = strDataCOM1.Split(vbCr, StringSplitOptions.RemoveEmptyEntries)
+                _BLEAppArrayMessageCHARTDataD = strDataCOM1.Split({vbCr}, StringSplitOptions.RemoveEmptyEntries)
                 ' The device reply must split into exactly 352 non-empty lines. Items 0 to 349 are
                 ' the 350 curve points, item 350 feeds lblDisVD and item 351 feeds lblDisRate. Any
                 ' other count, such as a reply cut short by the wait, leaves the chart cleared and
@@ -153,7 +153,7 @@ Partial Public Class FrmCharts
                 UserControl17.Visible = False
                 Me.Cursor = Cursors.Default
                 strDataCOM1 = serialCOMDiscover.ReadExisting()
-                _BLEAppArrayMessageCHARTDataD = strDataCOM1.Split(vbCr, StringSplitOptions.RemoveEmptyEntries)
+                _BLEAppArrayMessageCHARTDataD = strDataCOM1.Split({vbCr}, StringSplitOptions.RemoveEmptyEntries)
                 If _BLEAppArrayMessageCHARTDataD.Count = 352 Then
                     GUDistanceChart.Series(0).Points.Clear()
                     tempArray = _BLEAppArrayMessageCHARTDataD
@@ -208,7 +208,7 @@ Partial Public Class FrmCharts
 
     End Sub
 
-    Private Sub btnExpandScreenForce_Click(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub btnExpandScreenForce_Click(ByVal sender As Object, ByVal e As EventArgs) Handles btnExpandScreenForce.Click
         Dim pnlsizeform As New PnlToolbarForm
         Try
             ' The flag is set before the new form is shown.
@@ -216,26 +216,26 @@ Partial Public Class FrmCharts
             ' The form is hidden, not closed, so its charts and downloaded data stay in memory
             ' while the expanded view is open.
             Visible = False
-            pnlsizeform.Show()
+            pnlsizeform.Show(Me)
         Catch ex As Exception
         End Try
     End Sub
-    Private Sub btnExpandScreenVel_Click(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub btnExpandScreenVel_Click(ByVal sender As Object, ByVal e As EventArgs) Handles btnExpandScreenVel.Click
         Dim pnlsizeform As New PnlToolbarForm
         Try
             _VelocityChartExpandedView = True
             Visible = False
-            pnlsizeform.Show()
+            pnlsizeform.Show(Me)
         Catch ex As Exception
         End Try
     End Sub
 
-    Private Sub btnExpandScreenDistance_Click(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub btnExpandScreenDistance_Click(ByVal sender As Object, ByVal e As EventArgs) Handles btnExpandScreenDistance.Click
         Dim pnlsizeform As New PnlToolbarForm
         Try
             _DistanceChartExpandedView = True
             Visible = False
-            pnlsizeform.Show()
+            pnlsizeform.Show(Me)
         Catch ex As Exception
         End Try
     End Sub
@@ -295,5 +295,111 @@ Partial Public Class FrmCharts
 
     End Sub
 
+
+    ''' <summary>
+    ''' Plots the two ticked curves together in GUDualCharts (the first ticked on Series 0), on the
+    ''' form's X axis (slots or seconds).
+    ''' </summary>
+    Private Sub btnAddChart_Click(sender As Object, e As EventArgs) Handles btnAddChart.Click
+        Try
+            Dim Curves As New List(Of String())
+            Dim CurveNames As New List(Of String)
+            If chkCompare1.Checked = True Then Curves.Add(_BLEAppArrayMessageCHARTDataV) : CurveNames.Add("Velocity")
+            If chkCompare2.Checked = True Then Curves.Add(_BLEAppArrayMessageCHARTDataF) : CurveNames.Add("Force")
+            If chkCompare3.Checked = True Then Curves.Add(_BLEAppArrayMessageCHARTDataD) : CurveNames.Add("Distance")
+            Me.Cursor = Cursors.WaitCursor
+            For s As Integer = 0 To 1
+                GUDualCharts.Series(s).Points.Clear()
+                tempArray = Curves(s)
+                For i = 0 To tempArray.Length - 3
+                    If XAxisTime = True Then x = i * 0.005 Else x = i
+                    y = CDbl(tempArray(i))
+                    GUDualCharts.Series(s).Points.AddXY(x, y)
+                Next
+            Next
+            If XAxisTime = True Then GUDualCharts.ChartAreas(0).AxisX.Title = "Time (Sec)" Else GUDualCharts.ChartAreas(0).AxisX.Title = "Slots"
+            If GUDualCharts.Titles.Count > 0 Then GUDualCharts.Titles.RemoveAt(0)
+            GUDualCharts.Titles.Add(CurveNames(0) & " & " & CurveNames(1))
+            lblDualChart.Text = CurveNames(0) & " & " & CurveNames(1)
+            PnlSharedCharts.Visible = True
+            btnChartCombo.Visible = True
+            btnDualChartData.Visible = True
+            GUDualCharts.Visible = True
+            btnAddChart.Visible = False
+            Me.Cursor = Cursors.Default
+        Catch ex As Exception
+            Me.Cursor = Cursors.Default
+        End Try
+    End Sub
+
+    ''' <summary>
+    ''' The dual-chart half of btnResetChartForm_Click: unticks the charts and hides the dual chart.
+    ''' </summary>
+    Private Sub btnCloseDualCharts_Click(sender As Object, e As EventArgs) Handles btnCloseDualCharts.Click
+        Try
+            chkCompare1.Checked = False
+            chkCompare2.Checked = False
+            chkCompare3.Checked = False
+            btnAddChart.Visible = False
+            PnlComboDualAxis.Visible = False
+            PnlSharedCharts.Visible = False
+            GUDualCharts.Series(0).Points.Clear()
+            GUDualCharts.Series(1).Points.Clear()
+            GUDualCharts.Visible = False
+            GUDualCharts.Titles.RemoveAt(0)
+        Catch
+        End Try
+    End Sub
+
+    ''' <summary>
+    ''' Shows or hides the X/Y axis choice for the dual chart.
+    ''' </summary>
+    Private Sub btnChartCombo_Click(sender As Object, e As EventArgs) Handles btnChartCombo.Click
+        PnlComboDualAxis.Visible = Not PnlComboDualAxis.Visible
+    End Sub
+
+    ''' <summary>
+    ''' Plots the Y axis curve chosen in PnlComboDualAxis against the chosen X axis: slots,
+    ''' seconds (5 ms a slot) or the distance curve.
+    ''' </summary>
+    Private Sub btnDualChartData_Click(sender As Object, e As EventArgs) Handles btnDualChartData.Click
+        Try
+            Dim YArray() As String = _BLEAppArrayMessageCHARTDataV
+            If CocmbYAxis.Text = "Force" Then YArray = _BLEAppArrayMessageCHARTDataF
+            If CocmbYAxis.Text = "Distance" Then YArray = _BLEAppArrayMessageCHARTDataD
+            Me.Cursor = Cursors.WaitCursor
+            GUDualCharts.Series(0).Points.Clear()
+            GUDualCharts.Series(1).Points.Clear()
+            For i = 0 To YArray.Length - 3
+                If cmbXAxis.Text = "Time" Then
+                    x = i * 0.005
+                ElseIf cmbXAxis.Text = "Distance" Then
+                    x = CDbl(_BLEAppArrayMessageCHARTDataD(i))
+                Else
+                    x = i
+                End If
+                y = CDbl(YArray(i))
+                GUDualCharts.Series(0).Points.AddXY(x, y)
+            Next
+            GUDualCharts.ChartAreas(0).AxisX.Title = cmbXAxis.Text
+            GUDualCharts.ChartAreas(0).AxisY.Title = CocmbYAxis.Text
+            If GUDualCharts.Titles.Count > 0 Then GUDualCharts.Titles.RemoveAt(0)
+            GUDualCharts.Titles.Add(CocmbYAxis.Text & " / " & cmbXAxis.Text)
+            lblDualChart.Text = CocmbYAxis.Text & " / " & cmbXAxis.Text
+            GUDualCharts.Visible = True
+            Me.Cursor = Cursors.Default
+        Catch ex As Exception
+            Me.Cursor = Cursors.Default
+        End Try
+    End Sub
+
+    ''' <summary>
+    ''' Once a second: while any chart holds a curve the form can be reset, so the reset button
+    ''' shows; after a reset it stays hidden.
+    ''' </summary>
+    Private Sub TmrCheckRefereshForm_Tick(sender As Object, e As EventArgs) Handles TmrCheckRefereshForm.Tick
+        ResetForm = GUVelocityChart.Series(0).Points.Count > 0 Or GUForceChart.Series(0).Points.Count > 0 Or GUDistanceChart.Series(0).Points.Count > 0
+        btnResetChartForm.Visible = ResetForm
+    End Sub
 
 End Class

@@ -12,7 +12,7 @@ Partial Public Class FrmCharts
     ''' XAxisTime. Slots wins if both are set, and nothing is requested if neither is. UPT and X are
     ''' reset first because the wait loop below counts UPT up from zero.
     ''' </summary>
-    Private Sub btnDownloadForce_Click(sender As Object, e As EventArgs)
+    Private Sub btnDownloadForce_Click(sender As Object, e As EventArgs) Handles btnDownloadForce.Click
 
         UPT = 0
         X = 0
@@ -557,7 +557,7 @@ Partial Public Class FrmCharts
         ToolTipChartForm.Show("This will show the program configuration file.", btnMasterFile2)
     End Sub
 
-    Private Sub btnResetChartForm_MouseHover(sender As Object, e As EventArgs)
+    Private Sub btnResetChartForm_MouseHover(sender As Object, e As EventArgs) Handles btnResetChartForm.MouseHover
         ToolTipChartForm.Show("This will reset all the active charts.", btnResetChartForm)
     End Sub
     Private Sub CboFormChoiceSetup_MouseHover(sender As Object, e As EventArgs) Handles CboFormChoiceSetup.MouseHover
@@ -566,34 +566,34 @@ Partial Public Class FrmCharts
     Private Sub cckCompare1_MouseHover(sender As Object, e As EventArgs) Handles chkCompare1.MouseHover
         ToolTipChartForm.Show("Comparing two charts.", chkCompare1)
     End Sub
-    Private Sub btnDownloadVel_MouseHover(sender As Object, e As EventArgs)
+    Private Sub btnDownloadVel_MouseHover(sender As Object, e As EventArgs) Handles btnDownloadVel.MouseHover
         ToolTipChartForm.Show("Download a new instance of the Velocity Chart", btnDownloadVel)
     End Sub
 
-    Private Sub btnExpandScreenVel_MouseHover(sender As Object, e As EventArgs)
+    Private Sub btnExpandScreenVel_MouseHover(sender As Object, e As EventArgs) Handles btnExpandScreenVel.MouseHover
         ToolTipChartForm.Show("Expand the Velocity Chart to a bigger size.", btnExpandScreenVel)
     End Sub
-    Private Sub btnResetVel_MouseHover(sender As Object, e As EventArgs)
+    Private Sub btnResetVel_MouseHover(sender As Object, e As EventArgs) Handles btnResetVel.MouseHover
         ToolTipChartForm.Show("Reload the Velocity Chart.", btnResetVel)
     End Sub
 
-    Private Sub chkCompare2_MouseHover(sender As Object, e As EventArgs)
+    Private Sub chkCompare2_MouseHover(sender As Object, e As EventArgs) Handles chkCompare2.MouseHover
         ToolTipChartForm.Show("Comparing two charts.", chkCompare2)
     End Sub
-    Private Sub btnDownloadForce_MouseHover(sender As Object, e As EventArgs)
+    Private Sub btnDownloadForce_MouseHover(sender As Object, e As EventArgs) Handles btnDownloadForce.MouseHover
         ToolTipChartForm.Show("Download a new instance of the Force Chart", btnDownloadForce)
     End Sub
 
-    Private Sub btnExpandScreenForce_MouseHover(sender As Object, e As EventArgs)
+    Private Sub btnExpandScreenForce_MouseHover(sender As Object, e As EventArgs) Handles btnExpandScreenForce.MouseHover
         ToolTipChartForm.Show("Expand the Force Chart to a bigger size.", btnExpandScreenForce)
     End Sub
 
-    Private Sub btnResetForce_MouseHover(sender As Object, e As EventArgs)
+    Private Sub btnResetForce_MouseHover(sender As Object, e As EventArgs) Handles btnResetForce.MouseHover
         ToolTipChartForm.Show("Reload the Force Chart.", btnResetForce)
     End Sub
 
 
-    Private Sub chkCompare3_MouseHover(sender As Object, e As EventArgs)
+    Private Sub chkCompare3_MouseHover(sender As Object, e As EventArgs) Handles chkCompare3.MouseHover
         ToolTipChartForm.Show("Comparing two charts.", chkCompare3)
     End Sub
 

@@ -77,7 +77,7 @@ Partial Public Class FrmCharts
     ''' Public, so code outside this form can replace or change it. The list is Nothing until
     ''' assigned, so a check is needed before Count or For Each.
     ''' </summary>
-    Public Veldata As ArrayList
+    Public Veldata As New ArrayList
     Dim VelTime As ArrayList
     ''' <summary>
     ''' The peak values are Doubles that start at 0 until a value is assigned. A reading of 0 cannot

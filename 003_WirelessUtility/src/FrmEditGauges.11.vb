@@ -300,7 +300,7 @@ Partial Public Class FrmEditGauges
     ''' decides the enabled states. Example: code "a" with text "INLINE" ends with the range locked
     ''' and parameters enabled, though the parameter text stays "Velocity".
     ''' </summary>
-    Private Sub cboMode_SelectedIndexChanged(sender As Object, e As EventArgs)
+    Private Sub cboMode_SelectedIndexChanged(sender As Object, e As EventArgs) Handles cboMode.SelectedIndexChanged
         If _BLEAppArrayMessageINFO(25) = "a" Or cboMode.Text = "AUDIT" Then 'enable for Audit 
             cboGaugeRange.Enabled = True
             cboParameters.Text = "Velocity"
@@ -357,7 +357,7 @@ Partial Public Class FrmEditGauges
     End Sub
 
 
-    Private Sub pnlTopPage_MouseMove(sender As Object, e As MouseEventArgs)
+    Private Sub pnlTopPage_MouseMove(sender As Object, e As MouseEventArgs) Handles pnlTopPage.MouseMove
         If Drag = True Then
             ' Places the form so the cursor sits 200 px from its left edge and 40 px below its
             ' top, keeping that point under the pointer while dragging.
@@ -366,10 +366,10 @@ Partial Public Class FrmEditGauges
             Me.SetDesktopLocation(MouseX, MouseY)
         End If
     End Sub
-    Private Sub pnlTopPage_MouseUp(sender As Object, e As MouseEventArgs)
+    Private Sub pnlTopPage_MouseUp(sender As Object, e As MouseEventArgs) Handles pnlTopPage.MouseUp
         Drag = False
     End Sub
-    Private Sub pnlTopPage_MouseDown(sender As Object, e As MouseEventArgs)
+    Private Sub pnlTopPage_MouseDown(sender As Object, e As MouseEventArgs) Handles pnlTopPage.MouseDown
         Drag = True
     End Sub
 
@@ -439,7 +439,7 @@ Partial Public Class FrmEditGauges
     Private Sub ToolstripbtnGaugeCharts_Click(sender As Object, e As EventArgs)
         Try
             If USBConnectionActive = True Then
-                Dim FrmNewCharts As New FrmNewCharts2
+                Dim FrmNewCharts As New FrmCharts
                 ' Cleared first, so a failure partway leaves Nothing here rather than curves from
                 ' an earlier download.
                 _BLEAppArrayMessageCHARTDataV = Nothing
@@ -544,7 +544,7 @@ Partial Public Class FrmEditGauges
     Private Sub ToolstripbtnGaugeCharts2_Click(sender As Object, e As EventArgs) Handles ToolstripbtnGaugeCharts2.Click
         Try
             If USBConnectionActive = True Then
-                Dim FrmNewCharts As New FrmNewCharts2
+                Dim FrmNewCharts As New FrmCharts
                 _BLEAppArrayMessageCHARTDataV = Nothing
                 _BLEAppArrayMessageCHARTDataD = Nothing
                 _BLEAppArrayMessageCHARTDataF = Nothing
@@ -635,7 +635,7 @@ Partial Public Class FrmEditGauges
     ''' plus a carriage return, then waits 4 s for the reply. Any other combo text leaves strSendEOL
     ''' as Nothing, which concatenates as empty, so "&lt;eol,&gt;" is sent.
     ''' </summary>
-    Private Sub ToolStripButton4_Click(sender As Object, e As EventArgs)
+    Private Sub ToolStripButton4_Click(sender As Object, e As EventArgs) Handles ToolStripButton4.Click
         Try
             Dim strSendEOL As String = Nothing
 

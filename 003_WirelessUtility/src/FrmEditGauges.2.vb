@@ -10,7 +10,7 @@ Partial Public Class FrmEditGauges
     ''' fills the edit screen from the reply split on carriage returns. The screen shows green
     ''' on success and red on a short reply or any exception.
     ''' </summary>
-    Private Sub ToolstripbtnGaugeReset_Click(sender As Object, e As EventArgs)
+    Private Sub ToolstripbtnGaugeReset_Click(sender As Object, e As EventArgs) Handles ToolstripbtnGaugeReset.Click
         ' Always True, so each test in the For Each loop reduces to whether that line contains
         ' "G-FORCE".
         Dim DataFound As Boolean = True
@@ -49,14 +49,14 @@ Partial Public Class FrmEditGauges
                 ' 6 label, 8 force units, 9 velocity units, 10 parameter, 11 description, 12
                 ' send/display flags, 17 timeout, 25 mode, 26 work label, 27 ACK/NAK, 29 gauge
                 ' ID, 30 data mode, 31 velocity only.
-                _BLEAppArrayMessageINFO = strDataCOM1.Split(CChar(vbCr), StringSplitOptions.RemoveEmptyEntries)
+                _BLEAppArrayMessageINFO = strDataCOM1.Split({CChar(vbCr)}, StringSplitOptions.RemoveEmptyEntries)
 
                 ' This check covers indexes up to 20 only. A reply with 21 to 31 fields passes
                 ' it, but reading index 25 and up then throws, and the Catch reports the
                 ' failure.
                 If _BLEAppArrayMessageINFO.Length > 20 Then
 
-                    For Each val In _BLEAppArrayMessageINFO
+                    For Each val As String In _BLEAppArrayMessageINFO
                         ' Labels are filled from the fixed indexes, not from the matching
                         ' line. The match only decides whether the assignment runs, and it
                         ' runs again for every matching line.
@@ -282,13 +282,13 @@ Partial Public Class FrmEditGauges
                     Thread.Sleep(1000)
                 Loop Until UPT >= 90
                 strDataCOM1 = serialCOMDiscover.ReadExisting 'Get response string
-                _BLEAppArrayMessageINFO = strDataCOM1.Split(CChar(vbCr), StringSplitOptions.RemoveEmptyEntries)
+                _BLEAppArrayMessageINFO = strDataCOM1.Split({CChar(vbCr)}, StringSplitOptions.RemoveEmptyEntries)
 
                 ' Same length rule as the other path. Indexes 25 to 31 can still throw into
                 ' the Catch.
                 If _BLEAppArrayMessageINFO.Length > 20 Then
 
-                    For Each val In _BLEAppArrayMessageINFO
+                    For Each val As String In _BLEAppArrayMessageINFO
                         If DataFound = val.Contains("G-FORCE") Then
                             lblGaugeID.Text = _BLEAppArrayMessageINFO(5)
                             lblGaugeType.Text = _BLEAppArrayMessageINFO(4)

@@ -13,7 +13,7 @@ Partial Public Class FrmEditGauges
     ''' that is not acknowledged stops the upload and shows an error. Frames already accepted are
     ''' not undone here.
     ''' </summary>
-    Private Sub btnUploadSettings_Click(sender As Object, e As EventArgs)
+    Private Sub btnUploadSettings_Click(sender As Object, e As EventArgs) Handles btnUploadSettings.Click
         Dim WorkFlag As String = "0"
         Dim ForceFlag As String = "0"
         Dim VelocityFlag As String = "0"

@@ -14,7 +14,7 @@ Partial Public Class FrmEditGauges
     ''' stays light green on both, so a red error state is replaced by green as soon as the pointer
     ''' crosses one of these controls.
     ''' </summary>
-    Private Sub ToolstripbtnGaugeInfo_MouseHover(sender As Object, e As EventArgs)
+    Private Sub ToolstripbtnGaugeInfo_MouseHover(sender As Object, e As EventArgs) Handles ToolstripbtnGaugeInfo.MouseHover
 
         lblGaugeEditScreenPageStatusText.Text = "Click to check additonal G-Force Gauge Information."
         pnlEditBottom.BackColor = Color.LightGreen
@@ -23,7 +23,7 @@ Partial Public Class FrmEditGauges
 
     End Sub
 
-    Private Sub ToolstripbtnGaugeInfo_MouseLeave(sender As Object, e As EventArgs)
+    Private Sub ToolstripbtnGaugeInfo_MouseLeave(sender As Object, e As EventArgs) Handles ToolstripbtnGaugeInfo.MouseLeave
 
         lblGaugeEditScreenPageStatusText.Text = ""
         pnlEditBottom.BackColor = Color.LightGreen
@@ -31,7 +31,7 @@ Partial Public Class FrmEditGauges
 
     End Sub
 
-    Private Sub ToolstripbtnGaugeReset_MouseHover(sender As Object, e As EventArgs)
+    Private Sub ToolstripbtnGaugeReset_MouseHover(sender As Object, e As EventArgs) Handles ToolstripbtnGaugeReset.MouseHover
 
         lblGaugeEditScreenPageStatusText.Text = "Click to re-load the Gauge INFO command."
 
@@ -41,7 +41,7 @@ Partial Public Class FrmEditGauges
 
     End Sub
 
-    Private Sub ToolstripbtnGaugeReset_MouseLeave(sender As Object, e As EventArgs)
+    Private Sub ToolstripbtnGaugeReset_MouseLeave(sender As Object, e As EventArgs) Handles ToolstripbtnGaugeReset.MouseLeave
 
         lblGaugeEditScreenPageStatusText.Text = ""
         pnlEditBottom.BackColor = Color.LightGreen
@@ -53,7 +53,7 @@ Partial Public Class FrmEditGauges
     ''' This button and the ones below use MouseEnter rather than MouseHover, so their hint appears
     ''' at once instead of after the hover delay.
     ''' </summary>
-    Private Sub ToolstripbtnGaugeTimeSync_MouseEnter(sender As Object, e As EventArgs)
+    Private Sub ToolstripbtnGaugeTimeSync_MouseEnter(sender As Object, e As EventArgs) Handles ToolstripbtnGaugeTimeSync.MouseEnter
 
         lblGaugeEditScreenPageStatusText.Text = "Sync PC time to G-Force Time."
         pnlEditBottom.BackColor = Color.LightGreen
@@ -62,7 +62,7 @@ Partial Public Class FrmEditGauges
 
     End Sub
 
-    Private Sub ToolstripbtnGaugeTimeSync_MouseLeave(sender As Object, e As EventArgs)
+    Private Sub ToolstripbtnGaugeTimeSync_MouseLeave(sender As Object, e As EventArgs) Handles ToolstripbtnGaugeTimeSync.MouseLeave
 
         lblGaugeEditScreenPageStatusText.Text = ""
         pnlEditBottom.BackColor = Color.LightGreen
@@ -70,7 +70,7 @@ Partial Public Class FrmEditGauges
 
     End Sub
 
-    Private Sub ToolstripbtnGaugeCharts_MouseEnter(sender As Object, e As EventArgs)
+    Private Sub ToolstripbtnGaugeCharts_MouseEnter(sender As Object, e As EventArgs) Handles ToolstripbtnGaugeCharts.MouseEnter
 
         lblGaugeEditScreenPageStatusText.Text = "Select the G-Force Charts."
         pnlEditBottom.BackColor = Color.LightGreen
@@ -79,7 +79,7 @@ Partial Public Class FrmEditGauges
 
     End Sub
 
-    Private Sub ToolstripbtnGaugeCharts_MouseLeave(sender As Object, e As EventArgs)
+    Private Sub ToolstripbtnGaugeCharts_MouseLeave(sender As Object, e As EventArgs) Handles ToolstripbtnGaugeCharts.MouseLeave
 
         lblGaugeEditScreenPageStatusText.Text = ""
         pnlEditBottom.BackColor = Color.LightGreen
@@ -87,7 +87,7 @@ Partial Public Class FrmEditGauges
 
     End Sub
 
-    Private Sub btnRefresh_MouseEnter(sender As Object, e As EventArgs)
+    Private Sub btnRefresh_MouseEnter(sender As Object, e As EventArgs) Handles btnRefresh.MouseEnter
 
         lblGaugeEditScreenPageStatusText.Text = "This can refresh the Grid."
         pnlEditBottom.BackColor = Color.LightGreen
@@ -96,7 +96,7 @@ Partial Public Class FrmEditGauges
 
     End Sub
 
-    Private Sub btnRefresh_MouseLeave(sender As Object, e As EventArgs)
+    Private Sub btnRefresh_MouseLeave(sender As Object, e As EventArgs) Handles btnRefresh.MouseLeave
 
         lblGaugeEditScreenPageStatusText.Text = ""
         pnlEditBottom.BackColor = Color.LightGreen
@@ -104,7 +104,7 @@ Partial Public Class FrmEditGauges
 
     End Sub
 
-    Private Sub btnDownload_MouseEnter(sender As Object, e As EventArgs)
+    Private Sub btnDownload_MouseEnter(sender As Object, e As EventArgs) Handles btnDownload.MouseEnter
 
         lblGaugeEditScreenPageStatusText.Text = "Select to download all model information."
         pnlEditBottom.BackColor = Color.LightGreen
@@ -113,7 +113,7 @@ Partial Public Class FrmEditGauges
 
     End Sub
 
-    Private Sub btnDownload_MouseLeave(sender As Object, e As EventArgs)
+    Private Sub btnDownload_MouseLeave(sender As Object, e As EventArgs) Handles btnDownload.MouseLeave
 
         lblGaugeEditScreenPageStatusText.Text = ""
         pnlEditBottom.BackColor = Color.LightGreen
@@ -121,7 +121,7 @@ Partial Public Class FrmEditGauges
 
     End Sub
 
-    Private Sub btnUpload_MouseEnter(sender As Object, e As EventArgs)
+    Private Sub btnUpload_MouseEnter(sender As Object, e As EventArgs) Handles btnUpload.MouseEnter
 
         lblGaugeEditScreenPageStatusText.Text = "Select to upload all model information to G-Force."
         pnlEditBottom.BackColor = Color.LightGreen
@@ -130,7 +130,7 @@ Partial Public Class FrmEditGauges
 
     End Sub
 
-    Private Sub btnUpload_MouseLeave(sender As Object, e As EventArgs)
+    Private Sub btnUpload_MouseLeave(sender As Object, e As EventArgs) Handles btnUpload.MouseLeave
 
         ' This handler leaves "." in the status line instead of an empty string.
         lblGaugeEditScreenPageStatusText.Text = "."
@@ -139,7 +139,7 @@ Partial Public Class FrmEditGauges
 
     End Sub
 
-    Private Sub btnDefaults_MouseEnter(sender As Object, e As EventArgs)
+    Private Sub btnDefaults_MouseEnter(sender As Object, e As EventArgs) Handles btnDefaults.MouseEnter
 
         lblGaugeEditScreenPageStatusText.Text = "Load back all defaults to G-Force."
         pnlEditBottom.BackColor = Color.LightGreen
@@ -151,7 +151,7 @@ Partial Public Class FrmEditGauges
     ''' Writes the model settings held in _GForceArrayList to a text file. Nothing happens unless
     ''' USBConnectionActive is True.
     ''' </summary>
-    Private Sub ToolStripButtonExportNotepad_Click(sender As Object, e As EventArgs)
+    Private Sub ToolStripButtonExportNotepad_Click(sender As Object, e As EventArgs) Handles btnExportNotepad.Click
 
         ' CreateDirectory also builds any missing parent folders, so the later StreamWriter calls
         ' can assume the folder exists.
@@ -218,7 +218,7 @@ Partial Public Class FrmEditGauges
     ''' reply into the edit screen. Bluetooth waits 4000 ms per command and USB waits 1000 ms. The
     ''' UI thread is blocked during each wait.
     ''' </summary>
-    Private Sub BtnParameterDefaults_Click(sender As Object, e As EventArgs)
+    Private Sub BtnParameterDefaults_Click(sender As Object, e As EventArgs) Handles BtnParameterDefaults.Click
 
         ' This value is only compared with s.Contains("G-FORCE") below. The test is therefore true
         ' only for lines that contain that text.

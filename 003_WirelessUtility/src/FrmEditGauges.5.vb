@@ -8,7 +8,7 @@ Partial Public Class FrmEditGauges
     ''' Resets the bottom status area to its loaded state when the pointer leaves the defaults
     ''' button: message, green panel, OK icon.
     ''' </summary>
-    Private Sub btnDefaults_MouseLeave(sender As Object, e As EventArgs)
+    Private Sub btnDefaults_MouseLeave(sender As Object, e As EventArgs) Handles btnDefaults.MouseLeave
 
         lblGaugeEditScreenPageStatusText.Text = "All Gauge Information Loaded."
 

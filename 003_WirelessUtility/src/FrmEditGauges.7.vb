@@ -9,7 +9,7 @@ Partial Public Class FrmEditGauges
     ''' grid rows for each accepted reply. It runs on the UI thread and blocks it through every
     ''' wait.
     ''' </summary>
-    Private Sub UpdateGaugeEditGrid()
+    Private Sub UpdateGaugeEditGrid() Handles btnDownload.Click
         '  populate table and validate records
         Dim LoopCounter As Integer
         Dim LoopCounter2 As Integer
@@ -28,6 +28,7 @@ Partial Public Class FrmEditGauges
         lblGridDownloadNotice.Visible = False
         '  Clear Grid Prior to Run
         DataGridView1.Rows.Clear()
+        _GForceArrayList.Clear()
         ' DownloadAtt counts loads for the life of the form and is never reset here. RecordsRec
         ' counts accepted replies in this load only.
         DownloadAtt = DownloadAtt + 1
@@ -92,6 +93,7 @@ Partial Public Class FrmEditGauges
                         ' 9). Only a reply of exactly this length adds rows or counts toward
                         ' RecordsRec.
                         If ArrayGWHIZModel.Length = 46 Then
+                            _GForceArrayList.Add(ArrayGWHIZModel.Clone)
                             RecordsRec = RecordsRec + 1
                             lblRecordsRec.Text = CStr(RecordsRec)
                             For LoopCounter2 = 0 To ForceColumnCount - 1
@@ -164,6 +166,7 @@ Partial Public Class FrmEditGauges
                     Else
                         ArrayGWHIZModel = (strDataCOM1.Split(New [Char]() {Chr(13)}, StringSplitOptions.RemoveEmptyEntries))
                         If ArrayGWHIZModel.Length = 46 Then
+                            _GForceArrayList.Add(ArrayGWHIZModel.Clone)
                             RecordsRec = RecordsRec + 1
                             lblRecordsRec.Text = CStr(RecordsRec)
                             For LoopCounter2 = 0 To ForceColumnCount - 1
@@ -227,6 +230,7 @@ Partial Public Class FrmEditGauges
                             strDataCOM1 = serialCOMDiscover.ReadExisting
                             ArrayGWHIZModel = (strDataCOM1.Split(New [Char]() {Chr(13)}, StringSplitOptions.RemoveEmptyEntries))
                             If ArrayGWHIZModel.Length = 46 Then
+                                _GForceArrayList.Add(ArrayGWHIZModel.Clone)
                                 RecordsRec = RecordsRec + 1
                                 lblRecordsRec.Text = CStr(RecordsRec)
                                 For LoopCounter2 = 0 To ForceColumnCount - 1
@@ -276,6 +280,9 @@ Partial Public Class FrmEditGauges
                         End If
                     End If
                 Next
+                UserControl12.Visible = False
+                ToolStripGaugeOptions.Enabled = True
+                Cursor = Cursors.Default
                 ' 50 rows is 10 models × 5 rows, so upload is enabled only when every model's
                 ' reply was accepted.
                 If DataGridView1.Rows.Count >= 50 Then
@@ -318,6 +325,7 @@ Partial Public Class FrmEditGauges
                         strDataCOM1 = serialCOMDiscover.ReadExisting
                         ArrayGWHIZModel = (strDataCOM1.Split(New [Char]() {Chr(13)}, StringSplitOptions.RemoveEmptyEntries))
                         If ArrayGWHIZModel.Length = 46 Then
+                            _GForceArrayList.Add(ArrayGWHIZModel.Clone)
                             RecordsRec = RecordsRec + 1
                             lblRecordsRec.Text = CStr(RecordsRec)
                             For LoopCounter2 = 0 To ForceColumnCount - 1
@@ -367,6 +375,7 @@ Partial Public Class FrmEditGauges
                     Else
                         ArrayGWHIZModel = (strDataCOM1.Split(New [Char]() {Chr(13)}, StringSplitOptions.RemoveEmptyEntries))
                         If ArrayGWHIZModel.Length = 46 Then
+                            _GForceArrayList.Add(ArrayGWHIZModel.Clone)
                             RecordsRec = RecordsRec + 1
                             lblRecordsRec.Text = CStr(RecordsRec)
                             For LoopCounter2 = 0 To ForceColumnCount - 1
@@ -428,6 +437,7 @@ Partial Public Class FrmEditGauges
                             strDataCOM1 = serialCOMDiscover.ReadExisting
                             ArrayGWHIZModel = (strDataCOM1.Split(New [Char]() {Chr(13)}, StringSplitOptions.RemoveEmptyEntries))
                             If ArrayGWHIZModel.Length = 46 Then
+                                _GForceArrayList.Add(ArrayGWHIZModel.Clone)
                                 RecordsRec = RecordsRec + 1
                                 lblRecordsRec.Text = CStr(RecordsRec)
                                 For LoopCounter2 = 0 To ForceColumnCount - 1
@@ -503,6 +513,9 @@ Partial Public Class FrmEditGauges
                 btnExportNotepad.Enabled = True
                 Application.DoEvents()
             End If
+            DataGridView1.Dock = DockStyle.Fill
+            DataGridView1.Visible = True
+            btnExportNotepad.Visible = True
 
         Catch ex As Exception
             Cursor = Cursors.Default

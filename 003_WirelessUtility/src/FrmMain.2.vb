@@ -10,7 +10,7 @@ Partial Public Class FrmMain
     ''' connected gauge. Its position in BLEAppAssociatedGaugeList picks which of the eight rows
     ''' shows it as connected.
     ''' </summary>
-    Private Sub UpdateGridButtons()
+    Friend Sub UpdateGridButtons()
 
         Dim BLEGaugeNumber As Integer '------------------------- Create a variable to store the Gauge Number.
 
@@ -430,7 +430,7 @@ Partial Public Class FrmMain
     ''' <summary>
     ''' Any error while creating the folder or opening the form is ignored with no message.
     ''' </summary>
-    Private Sub ToolStripButton1_Click(sender As Object, e As EventArgs)
+    Private Sub ToolStripButton1_Click(sender As Object, e As EventArgs) Handles btnMasterFile2.Click
         Try
 
             ' The folder is created before the form opens.
@@ -469,6 +469,108 @@ Partial Public Class FrmMain
             BtnCOMPort.Enabled = False
             Exit Sub
         End Try
+    End Sub
+
+    ''' <summary>
+    ''' The start: finds the COM port where the BLE dongle (or else the wireless base) answers,
+    ''' opens serialCOMDiscover on it, and shows the dongle's details and its gauge list.
+    ''' </summary>
+    Private Sub FrmMain_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+        DiscoverCOMPort()
+        For Each Port As String In ActiveCOMPorts
+            Try
+                serialCOMDiscover.PortName = Port
+                serialCOMDiscover.BaudRate = 9600
+                serialCOMDiscover.DataBits = 8
+                serialCOMDiscover.Parity = Parity.None
+                serialCOMDiscover.RtsEnable = True
+                serialCOMDiscover.Open()
+                serialCOMDiscover.DiscardInBuffer()
+                serialCOMDiscover.Write("ver" & vbCr)
+                Thread.Sleep(500)
+                strDataCOM1 = serialCOMDiscover.ReadExisting
+                Selected_COM_Port = Port
+                USBConnections.COMPort = Port
+                If strDataCOM1.Contains("bdaddr") Then
+                    ' Each line after "whitelist gauge number = N" is a whitelist entry.
+                    Dim Lines() As String = strDataCOM1.Split(New Char() {ControlChars.Cr, ControlChars.Lf}, StringSplitOptions.RemoveEmptyEntries)
+                    Dim First As Integer = Array.FindIndex(Lines, Function(l) l.StartsWith("whitelist gauge number"))
+                    BLEAppAssociatedGaugeList.Clear()
+                    For i As Integer = First + 1 To If(First < 0, -1, Lines.Length - 1)
+                        BLEAppAssociatedGaugeList.Add(Lines(i).Trim())
+                    Next
+                    AddHandler serialCOMDiscover.DataReceived, AddressOf DataReceivedHandler
+                    If My.Settings.Status = "Started" Then BLEDongleRunning() Else BLEDongleDetected()
+                    TmrConnectedGauges.Enabled = True
+                    Exit Sub
+                End If
+                serialCOMDiscover.Write("<RS<*")
+                Thread.Sleep(1000)
+                If serialCOMDiscover.ReadExisting.Contains("MobileCollect USB Base") Then
+                    lblCOMPort.Text = Port
+                    lblStatus.Text = "Connected"
+                    PnlMainStatus.BackColor = Color.LightGreen
+                    PictureBox2.Visible = True
+                    PictureBox2.Image = My.Resources.icons8_ok_40
+                    lblMainStatusText.Text = "A Wireless Base was found on " & Port & ". Use Wireless to set it up."
+                    Exit Sub
+                End If
+                serialCOMDiscover.Close()
+            Catch ex As Exception
+                If serialCOMDiscover.IsOpen Then serialCOMDiscover.Close()
+            End Try
+        Next
+        PnlMainStatus.BackColor = Color.Tomato
+        PictureBox2.Visible = True
+        PictureBox2.Image = My.Resources.icons8_cancel_40
+        lblMainStatusText.Text = "No BLE Dongle or Wireless Base answered on any COM port."
+        lblStatus.Text = "Not Connected"
+        UC_DeviceConnected1.Visible = False
+        UC_Wireless_StartUp1.Visible = True
+        BtnCOMPort.Enabled = False
+    End Sub
+
+    ''' <summary>
+    ''' Keeps the gauge rows current: when the whitelist grows or shrinks, the rows are laid out again.
+    ''' </summary>
+    Private Sub TmrConnectedGauges_Tick(sender As Object, e As EventArgs) Handles TmrConnectedGauges.Tick
+        Static ShownCount As Integer = -1
+        If BLEAppAssociatedGaugeList.Count <> ShownCount Then
+            ShownCount = BLEAppAssociatedGaugeList.Count
+            PopulateBLEGridList()
+        End If
+    End Sub
+
+    Private Sub BtnWireless_Click(sender As Object, e As EventArgs) Handles BtnWireless.Click
+        FrmWSetup.Show()
+    End Sub
+
+    Private Sub btnSettings_Click(sender As Object, e As EventArgs) Handles btnSettings1.Click, btnSettings2.Click, btnSettings3.Click, btnSettings4.Click, btnSettings5.Click, btnSettings6.Click, btnSettings7.Click, btnSettings8.Click, btnGaugeSettings.Click
+        FrmEditGauges.Show()
+    End Sub
+
+    Private Sub btnChart_Click(sender As Object, e As EventArgs) Handles btnVelocityChart.Click, btnDitanceChart.Click, btnForceChart.Click
+        FrmCharts.Show()
+    End Sub
+
+    Private Sub btnUSBConnection_Click(sender As Object, e As EventArgs) Handles btnUSBConnection.Click
+        FrmXGaugeEdit.Show()
+    End Sub
+
+    Private Sub btnInfo_Click(sender As Object, e As EventArgs) Handles btnInfo.Click
+        About.Show()
+    End Sub
+
+    Private Sub btnClose_Click(sender As Object, e As EventArgs) Handles btnClose.Click
+        Me.Close()
+    End Sub
+
+    Private Sub btnMinimize_Click(sender As Object, e As EventArgs) Handles btnMinimize.Click
+        Me.WindowState = FormWindowState.Minimized
+    End Sub
+
+    Private Sub BtnRestart_Click(sender As Object, e As EventArgs) Handles BtnRestart.Click
+        Application.Restart()
     End Sub
 
 End Class

@@ -255,7 +255,7 @@ Partial Public Class FrmMain
             'Move of delete this gauge
             serialCOMDiscover.Write("eraseg," & (lblGauge6.Text) & vbCr)
             lblMainStatusText.Text = "The Gauge is now removed from the Gaugelist."
-            lblGaugeConnection3.Visible = False
+            lblGaugeConnection6.Visible = False
             lblGauge6.Visible = False
             btnConnDis6.Visible = False
             btnSettings6.Visible = False

@@ -1,5 +1,45 @@
+<Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
 Partial Public Class FrmMasterFile
     Inherits System.Windows.Forms.Form
+
+    Public Sub New()
+        'This call is required by the Windows Form Designer.
+        InitializeComponent()
+    End Sub
+
+    'Required by the Windows Form Designer
+    Private components As System.ComponentModel.IContainer
+
+    Friend WithEvents lblShowTopPanel As System.Windows.Forms.Label
+    Friend WithEvents Panel1 As System.Windows.Forms.Panel
+    Friend WithEvents lblShowWhitelist As System.Windows.Forms.Label
+    Friend WithEvents lblShowCOMWindow As System.Windows.Forms.Label
+    Friend WithEvents Label2 As System.Windows.Forms.Label
+    Friend WithEvents ShapeContainer1 As Microsoft.VisualBasic.PowerPacks.ShapeContainer
+    Friend WithEvents RSTopPanel As Microsoft.VisualBasic.PowerPacks.RectangleShape
+    Friend WithEvents RSWhiteList As Microsoft.VisualBasic.PowerPacks.RectangleShape
+    Friend WithEvents RSCOMWindow As Microsoft.VisualBasic.PowerPacks.RectangleShape
+    Friend WithEvents Panel7 As System.Windows.Forms.Panel
+    Friend WithEvents Label1 As System.Windows.Forms.Label
+    Friend WithEvents Label14 As System.Windows.Forms.Label
+    Friend WithEvents Label13 As System.Windows.Forms.Label
+    Friend WithEvents lblExcelOption As System.Windows.Forms.Label
+    Friend WithEvents lblExcelDump As System.Windows.Forms.Label
+    Friend WithEvents lblExcelDataCollection As System.Windows.Forms.Label
+    Friend WithEvents Panel3 As System.Windows.Forms.Panel
+    Friend WithEvents Label6 As System.Windows.Forms.Label
+    Friend WithEvents ShapeContainer2 As Microsoft.VisualBasic.PowerPacks.ShapeContainer
+    Friend WithEvents RSExcelDataDump As Microsoft.VisualBasic.PowerPacks.RectangleShape
+    Friend WithEvents RSExcelDataCollection As Microsoft.VisualBasic.PowerPacks.RectangleShape
+    Friend WithEvents Label8 As System.Windows.Forms.Label
+    Friend WithEvents PnlTopForm As System.Windows.Forms.Panel
+    Friend WithEvents Panel5 As System.Windows.Forms.Panel
+    Friend WithEvents Label3 As System.Windows.Forms.Label
+    Friend WithEvents Panel2 As System.Windows.Forms.Panel
+    Friend WithEvents PnlToolbar As System.Windows.Forms.Panel
+    Friend WithEvents btnInfo As System.Windows.Forms.Button
+    Friend WithEvents btnClose As System.Windows.Forms.Button
+    Friend WithEvents PictureBox3 As System.Windows.Forms.PictureBox
 
     'NOTE: The following procedure is required by the Windows Form Designer
     'It can be modified using the Windows Form Designer.  

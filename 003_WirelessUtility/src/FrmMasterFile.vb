@@ -93,7 +93,7 @@ Partial Public Class FrmMasterFile
 
             ' With USB active, the wireless message toggle is disabled and shown as off. Closing
             ' then saves ShowWirelessMes as False, whatever it was before.
-            If _USBConnectionActive = True Then
+            If USBConnectionActive = True Then
                 RSMessage.Enabled = False
                 OSShowMessage.Enabled = False
                 OSShowMessage.Left = 201

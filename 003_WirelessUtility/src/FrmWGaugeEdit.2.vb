@@ -43,7 +43,7 @@ Partial Public Class FrmWGaugeEdit
         Catch ex As Exception : End Try
     End Sub
 
-    Private Sub EditGages_FormClosed(sender As Object, e As System.Windows.Forms.FormClosedEventArgs)
+    Private Sub EditGages_FormClosed(sender As Object, e As System.Windows.Forms.FormClosedEventArgs) Handles MyBase.FormClosed
 
         If Standard_Wireless_Gages = True Then
             trmReadingW.Enabled = False
@@ -62,7 +62,7 @@ Partial Public Class FrmWGaugeEdit
 
     End Sub
 
-    Private Sub Form1_Load(sender As Object, e As System.EventArgs)
+    Private Sub Form1_Load(sender As Object, e As System.EventArgs) Handles MyBase.Load
 
         ' This blocks the UI thread for 2 seconds before anything on the form is set up.
         System.Threading.Thread.Sleep(2000)
@@ -223,7 +223,7 @@ Partial Public Class FrmWGaugeEdit
         End Try
     End Sub
 
-    Private Sub FrmWGaugeEdit_Closed(sender As Object, e As EventArgs)
+    Private Sub FrmWGaugeEdit_Closed(sender As Object, e As EventArgs) Handles MyBase.Closed
         Try
 
             ' This is set before the type checks, so it applies to every gauge type.

@@ -71,7 +71,7 @@ Partial Public Class FrmWGaugeEdit
                             intValue = CInt(intboolean)
                             ConfigurationByteArray(loopcount) = intValue
                         End If
-                        interim = CByte(interim + interim)
+                        If interim = 128 Then Exit While Else interim = CByte(interim + interim)
                         loopcount = CInt(loopcount + 1)
                     End While
                     If (value And &H8000&) Then
@@ -253,7 +253,7 @@ Partial Public Class FrmWGaugeEdit
                             intValue = CInt(intboolean)
                             ConfigurationByteArray(loopcount) = intValue
                         End If
-                        interim = CByte(interim + interim)
+                        If interim = 128 Then Exit While Else interim = CByte(interim + interim)
                         loopcount = CInt(loopcount + 1)
                     End While
 
@@ -341,7 +341,7 @@ Partial Public Class FrmWGaugeEdit
                             intValue = CInt(intboolean)
                             ConfigurationByteArray(loopcount) = intValue
                         End If
-                        interim = CByte(interim + interim)
+                        If interim = 128 Then Exit While Else interim = CByte(interim + interim)
                         loopcount = CInt(loopcount + 1)
                     End While
 
@@ -431,7 +431,7 @@ Partial Public Class FrmWGaugeEdit
                             intValue = CInt(intboolean)
                             ConfigurationByteArray(loopcount) = intValue
                         End If
-                        interim = CByte(interim + interim)
+                        If interim = 128 Then Exit While Else interim = CByte(interim + interim)
                         loopcount = CInt(loopcount + 1)
                     End While
 
@@ -558,7 +558,7 @@ Partial Public Class FrmWGaugeEdit
                             intValue = CInt(intboolean)
                             ConfigurationByteArray(loopcount) = intValue
                         End If
-                        interim = CByte(interim + interim)
+                        If interim = 128 Then Exit While Else interim = CByte(interim + interim)
                         loopcount = CInt(loopcount + 1)
                     End While
 

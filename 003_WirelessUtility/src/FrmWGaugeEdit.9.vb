@@ -188,7 +188,7 @@ Partial Public Class FrmWGaugeEdit
     ''' <summary>
     ''' The flag follows the checkbox both ways and is not guarded by _WGaugeEditLoad.
     ''' </summary>
-    Private Sub chkPushReverse_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub chkPushReverse_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles chkPushReverse.CheckedChanged
 
 
         If chkPushReverse.Checked = True Then

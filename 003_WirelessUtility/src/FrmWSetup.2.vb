@@ -363,8 +363,8 @@ Partial Public Class FrmWSetup
                                                 EVDARIA_Wireless_Label = foo
                                                 colnmbr = 1
                                                 EVDARIA_Wireless_Label = EVDARIA_Wireless_Label.Substring(EVDARIA_Wireless_Label.LastIndexOf("..") + 2).Trim
-                                                DGWirelessInfo.Item(intcurrentrow, colnmbr).Value = EVDARIA_Wireless_Label
-                                                If DGWirelessInfo.Item(rowcnt, 0).Value = EVDARIA_Wireless_Label Then
+                                                DGWirelessInfo.Item(colnmbr, intcurrentrow).Value = EVDARIA_Wireless_Label
+                                                If DGWirelessInfo.Item(0, rowcnt).Value = EVDARIA_Wireless_Label Then
                                                     Array.Clear(tempArray, 0, tempArray.Length)
                                                     Exit Sub
                                                 End If
@@ -384,8 +384,8 @@ Partial Public Class FrmWSetup
                                     ' The cell Value is an Object compared late-bound with a
                                     ' String, so a cell holding Nothing compares equal to "" and
                                     ' counts as empty. A DBNull value would not.
-                                    If DGWirelessInfo.Item(rowcnt, 2).Value = "" Then
-                                    ElseIf DGWirelessInfo.Item(rowcnt, 0).Value <> EVDARIA_Wireless_Label Then
+                                    If DGWirelessInfo.Item(2, rowcnt).Value = "" Then
+                                    ElseIf DGWirelessInfo.Item(0, rowcnt).Value <> EVDARIA_Wireless_Label Then
                                         intcurrentrow = rowcnt + 1
                                         _GaugeUpdated = False
                                     Else
@@ -408,7 +408,7 @@ Partial Public Class FrmWSetup
                                             EVDARIA_Wireless_Label = foo
                                             colnmbr = 1
                                             EVDARIA_Wireless_Label = EVDARIA_Wireless_Label.Substring(EVDARIA_Wireless_Label.LastIndexOf("..") + 2).Trim
-                                            DGWirelessInfo.Item(intcurrentrow, colnmbr).Value = EVDARIA_Wireless_Label
+                                            DGWirelessInfo.Item(colnmbr, intcurrentrow).Value = EVDARIA_Wireless_Label
                                         Case foo.Contains("Module label")
                                             EVDARIA_Wireless_Indicator_Model = foo
                                             EVDARIA_Wireless_Indicator_Model = EVDARIA_Wireless_Indicator_Model.Substring(EVDARIA_Wireless_Indicator_Model.LastIndexOf("..") + 2).Trim
@@ -419,53 +419,53 @@ Partial Public Class FrmWSetup
                                                 GWHIZDevice = foo
                                                 GWHIZDevice = GWHIZDevice.Substring(GWHIZDevice.LastIndexOf("..") + 2).Trim
                                                 colnmbr = 0
-                                                DGWirelessInfo.Item(intcurrentrow, colnmbr).Value = EVDARIA_Wireless_Indicator_Model
+                                                DGWirelessInfo.Item(colnmbr, intcurrentrow).Value = EVDARIA_Wireless_Indicator_Model
                                             ElseIf foo.Contains("DIGITAL INDICATOR") Then
                                                 EVDARIA_Wireless_Indicator_Model = "Digital Indicator"
                                                 GWHIZDevice = foo
                                                 GWHIZDevice = GWHIZDevice.Substring(GWHIZDevice.LastIndexOf("..") + 2).Trim
                                                 colnmbr = 0
-                                                DGWirelessInfo.Item(intcurrentrow, colnmbr).Value = EVDARIA_Wireless_Indicator_Model
+                                                DGWirelessInfo.Item(colnmbr, intcurrentrow).Value = EVDARIA_Wireless_Indicator_Model
                                             ElseIf foo.Contains("G-200") Then
                                                 EVDARIA_Wireless_Indicator_Model = "G-200"
                                                 GWHIZDevice = foo
                                                 GWHIZDevice = GWHIZDevice.Substring(GWHIZDevice.LastIndexOf("..") + 2).Trim
                                                 colnmbr = 0
-                                                DGWirelessInfo.Item(intcurrentrow, colnmbr).Value = EVDARIA_Wireless_Indicator_Model
+                                                DGWirelessInfo.Item(colnmbr, intcurrentrow).Value = EVDARIA_Wireless_Indicator_Model
 
                                             Else
                                                 colnmbr = 0
-                                                DGWirelessInfo.Item(intcurrentrow, colnmbr).Value = EVDARIA_Wireless_Indicator_Model
+                                                DGWirelessInfo.Item(colnmbr, intcurrentrow).Value = EVDARIA_Wireless_Indicator_Model
 
                                             End If
                                         Case foo.Contains("Serial number")
                                             EVDARIA_Wireless_Indicator_Serial_Number = foo
                                             EVDARIA_Wireless_Indicator_Serial_Number = EVDARIA_Wireless_Indicator_Serial_Number.Substring(EVDARIA_Wireless_Indicator_Serial_Number.LastIndexOf("..") + 2).Trim
                                             colnmbr = 2
-                                            DGWirelessInfo.Item(intcurrentrow, colnmbr).Value = EVDARIA_Wireless_Indicator_Serial_Number
+                                            DGWirelessInfo.Item(colnmbr, intcurrentrow).Value = EVDARIA_Wireless_Indicator_Serial_Number
 
                                     End Select
                                 Next foo
                                 ' Columns 3 to 10 get fixed values for gauges built from labelled
                                 ' lines, because this path reads no settings.
                                 colnmbr = 3
-                                DGWirelessInfo.Item(intcurrentrow, colnmbr).Value = "Yes"         'Trigger
+                                DGWirelessInfo.Item(colnmbr, intcurrentrow).Value = "Yes"         'Trigger
                                 colnmbr = 4
-                                DGWirelessInfo.Item(intcurrentrow, colnmbr).Value = "N/A"         'Peak
+                                DGWirelessInfo.Item(colnmbr, intcurrentrow).Value = "N/A"         'Peak
                                 colnmbr = 5
-                                DGWirelessInfo.Item(intcurrentrow, colnmbr).Value = "N/A"         'HOLD
+                                DGWirelessInfo.Item(colnmbr, intcurrentrow).Value = "N/A"         'HOLD
 
                                 colnmbr = 6
-                                DGWirelessInfo.Item(intcurrentrow, colnmbr).Value = "N/A"         'Upper Limit
+                                DGWirelessInfo.Item(colnmbr, intcurrentrow).Value = "N/A"         'Upper Limit
                                 colnmbr = 7
-                                DGWirelessInfo.Item(intcurrentrow, colnmbr).Value = "N/A"         'LOWER Limit
+                                DGWirelessInfo.Item(colnmbr, intcurrentrow).Value = "N/A"         'LOWER Limit
 
                                 colnmbr = 8
-                                DGWirelessInfo.Item(intcurrentrow, colnmbr).Value = "N/A"         'TARE
+                                DGWirelessInfo.Item(colnmbr, intcurrentrow).Value = "N/A"         'TARE
                                 colnmbr = 9
-                                DGWirelessInfo.Item(intcurrentrow, colnmbr).Value = "N/A"         'TARE P/F
+                                DGWirelessInfo.Item(colnmbr, intcurrentrow).Value = "N/A"         'TARE P/F
                                 colnmbr = 10
-                                DGWirelessInfo.Item(intcurrentrow, colnmbr).Value = "N/A"         'UNITS               **FOR TP only**
+                                DGWirelessInfo.Item(colnmbr, intcurrentrow).Value = "N/A"         'UNITS               **FOR TP only**
                                 _GWHIZMessageSent = False
                                 lblFormStatus.Text = " The Current Wireless Gauge is Associated with the Selected Base Unit."
                                 lblFormStatus.Text = "The Wireless Gage is Currently Connected."
@@ -614,21 +614,21 @@ Partial Public Class FrmWSetup
                                             ' declaration. The writes therefore land in columns 0
                                             ' to 10 in turn: model, serial, rev, association,
                                             ' tare, tare P/F, 10, 11, 12, units and sign.
-                                            DGWirelessInfo.Item(intcurrentrow, colnmbr).Value = tempArray(3)      'Model Description
+                                            DGWirelessInfo.Item(colnmbr, intcurrentrow).Value = tempArray(3)      'Model Description
                                             colnmbr = colnmbr + 1
-                                            DGWirelessInfo.Item(intcurrentrow, colnmbr).Value = tempArray(5)                   'Serial number. 
+                                            DGWirelessInfo.Item(colnmbr, intcurrentrow).Value = tempArray(5)                   'Serial number. 
 
                                             colnmbr = colnmbr + 1
                                             If tempArray(4).Contains("L") = False Then
-                                                DGWirelessInfo.Item(intcurrentrow, colnmbr).Value = tempArray(4)      'EVDARIA Rev
+                                                DGWirelessInfo.Item(colnmbr, intcurrentrow).Value = tempArray(4)      'EVDARIA Rev
                                                 colnmbr = colnmbr + 1
                                             Else
-                                                DGWirelessInfo.Item(intcurrentrow, colnmbr).Value = tempArray(4)      'EVDARIA Rev
+                                                DGWirelessInfo.Item(colnmbr, intcurrentrow).Value = tempArray(4)      'EVDARIA Rev
 
                                                 colnmbr = colnmbr + 1
                                             End If
 
-                                            DGWirelessInfo.Item(intcurrentrow, colnmbr).Value = GridGageAssociation       'Wireless Gauge Association
+                                            DGWirelessInfo.Item(colnmbr, intcurrentrow).Value = GridGageAssociation       'Wireless Gauge Association
                                             colnmbr = colnmbr + 1
 
                                             ' "TP" and "241" replies carry a second set of values
@@ -646,13 +646,13 @@ Partial Public Class FrmWSetup
                                                 tempArray(9) = (Convert.ToDouble((tempArray(9))) / 100).ToString      'Tare value 1
                                                 tempArray(14) = (Convert.ToDouble((tempArray(14))) / 100).ToString    'Tare value 2
 
-                                                DGWirelessInfo.Item(intcurrentrow, colnmbr).Value = GridGageAssociation       'Wireless Gauge Association 1
-                                                DGWirelessInfo.Item(intcurrentrow, colnmbr).Value = tempArray(9) & " / " & tempArray(14)      ' Tare Value 1 & 2
+                                                DGWirelessInfo.Item(colnmbr, intcurrentrow).Value = GridGageAssociation       'Wireless Gauge Association 1
+                                                DGWirelessInfo.Item(colnmbr, intcurrentrow).Value = tempArray(9) & " / " & tempArray(14)      ' Tare Value 1 & 2
                                                 colnmbr = colnmbr + 1
                                             Else
                                                 tempArray(9) = (Convert.ToDouble((tempArray(9))) / 100).ToString
 
-                                                DGWirelessInfo.Item(intcurrentrow, colnmbr).Value = tempArray(9)               'Tare value 1
+                                                DGWirelessInfo.Item(colnmbr, intcurrentrow).Value = tempArray(9)               'Tare value 1
 
                                                 colnmbr = colnmbr + 1
                                             End If
@@ -663,38 +663,38 @@ Partial Public Class FrmWSetup
                                                 tempArray(8) = (Convert.ToDouble((tempArray(8))) / 100).ToString      'Tare value P/F 
 
                                                 tempArray(13) = (Convert.ToDouble((tempArray(13))) / 100).ToString 'Tare value P/F 2
-                                                DGWirelessInfo.Item(intcurrentrow, colnmbr).Value = tempArray(8) & " / " & tempArray(13)              'Tare value P/F 1 & 2.
+                                                DGWirelessInfo.Item(colnmbr, intcurrentrow).Value = tempArray(8) & " / " & tempArray(13)              'Tare value P/F 1 & 2.
 
                                                 colnmbr = colnmbr + 1
                                             Else
                                                 tempArray(8) = (Convert.ToDouble((tempArray(8))) / 100).ToString
 
-                                                DGWirelessInfo.Item(intcurrentrow, colnmbr).Value = tempArray(8)                  'Tare value P/F 1.
+                                                DGWirelessInfo.Item(colnmbr, intcurrentrow).Value = tempArray(8)                  'Tare value P/F 1.
 
                                                 colnmbr = colnmbr + 1
                                             End If
 
                                             If tempArray(3).Contains("TP") Or tempArray(3).Contains("241") Then 'THIS SEGMENT IS ONLY FOR THE TPS 300 MODEL unit = MM, settings are enabled 
-                                                DGWirelessInfo.Item(intcurrentrow, colnmbr).Value = tempArray(10) & " / " & tempArray(15)          'RPH Values
+                                                DGWirelessInfo.Item(colnmbr, intcurrentrow).Value = tempArray(10) & " / " & tempArray(15)          'RPH Values
                                                 colnmbr = colnmbr + 1
                                             Else
-                                                DGWirelessInfo.Item(intcurrentrow, colnmbr).Value = tempArray(10)
+                                                DGWirelessInfo.Item(colnmbr, intcurrentrow).Value = tempArray(10)
                                                 colnmbr = colnmbr + 1
                                             End If
 
                                             If tempArray(3).Contains("TP") Or tempArray(3).Contains("241") Then 'THIS SEGMENT IS ONLY FOR THE TPS 300 MODEL unit = MM, settings are enabled 
-                                                DGWirelessInfo.Item(intcurrentrow, colnmbr).Value = tempArray(11) & " / " & tempArray(16)              'Hold values if applicable 
+                                                DGWirelessInfo.Item(colnmbr, intcurrentrow).Value = tempArray(11) & " / " & tempArray(16)              'Hold values if applicable 
                                                 colnmbr = colnmbr + 1
                                             Else
-                                                DGWirelessInfo.Item(intcurrentrow, colnmbr).Value = tempArray(11)
+                                                DGWirelessInfo.Item(colnmbr, intcurrentrow).Value = tempArray(11)
                                                 colnmbr = colnmbr + 1
                                             End If
 
                                             If tempArray(3).Contains("TP") Or tempArray(3).Contains("241") Then 'THIS SEGMENT IS ONLY FOR THE TPS 300 MODEL unit = MM, settings are enabled 
-                                                DGWirelessInfo.Item(intcurrentrow, colnmbr).Value = tempArray(12) & " / " & tempArray(17)      'Unit value
+                                                DGWirelessInfo.Item(colnmbr, intcurrentrow).Value = tempArray(12) & " / " & tempArray(17)      'Unit value
                                                 colnmbr = colnmbr + 1
                                             Else
-                                                DGWirelessInfo.Item(intcurrentrow, colnmbr).Value = tempArray(12)
+                                                DGWirelessInfo.Item(colnmbr, intcurrentrow).Value = tempArray(12)
                                                 colnmbr = colnmbr + 1
                                             End If
 
@@ -703,16 +703,16 @@ Partial Public Class FrmWSetup
                                             ' sign. Example: &H41 has bit 0 set and bit 2 clear,
                                             ' giving "MM" and "(-) Sign".
                                             If ConfigurationByteArray(0) = 1 Then
-                                                DGWirelessInfo.Item(intcurrentrow, colnmbr).Value = "MM"
+                                                DGWirelessInfo.Item(colnmbr, intcurrentrow).Value = "MM"
                                             Else
-                                                DGWirelessInfo.Item(intcurrentrow, colnmbr).Value = "Inches"
+                                                DGWirelessInfo.Item(colnmbr, intcurrentrow).Value = "Inches"
                                             End If
                                             colnmbr = colnmbr + 1
 
                                             If ConfigurationByteArray(2) = 1 Then
-                                                DGWirelessInfo.Item(intcurrentrow, colnmbr).Value = "(+) Sign"
+                                                DGWirelessInfo.Item(colnmbr, intcurrentrow).Value = "(+) Sign"
                                             Else
-                                                DGWirelessInfo.Item(intcurrentrow, colnmbr).Value = "(-) Sign"
+                                                DGWirelessInfo.Item(colnmbr, intcurrentrow).Value = "(-) Sign"
                                             End If
 
                                             Dim wrhtvalue As Integer
@@ -1033,8 +1033,8 @@ SkipallFine:
                                             EVDARIA_Wireless_Label = foo
                                             colnmbr = 1
                                             EVDARIA_Wireless_Label = EVDARIA_Wireless_Label.Substring(EVDARIA_Wireless_Label.LastIndexOf("..") + 2).Trim
-                                            DGWirelessInfo.Item(intcurrentrow, colnmbr).Value = EVDARIA_Wireless_Label
-                                            If DGWirelessInfo.Item(intcurrentrow, colnmbr).Value = DGWirelessInfo.Item(rowcnt, colnmbr).Value Then
+                                            DGWirelessInfo.Item(colnmbr, intcurrentrow).Value = EVDARIA_Wireless_Label
+                                            If DGWirelessInfo.Item(colnmbr, intcurrentrow).Value = DGWirelessInfo.Item(colnmbr, rowcnt).Value Then
                                                 Array.Clear(tempArray, 0, tempArray.Length)
                                                 Exit Sub
                                             End If
@@ -1049,8 +1049,8 @@ SkipallFine:
                             ' Row choice as in the "3249" branch: each filled row with a different
                             ' column 0 moves intcurrentrow to the row after it.
                             Do Until rowcnt > intRowCount
-                                If DGWirelessInfo.Item(rowcnt, 2).Value = "" Then
-                                ElseIf DGWirelessInfo.Item(rowcnt, 0).Value <> EVDARIA_Wireless_Label Then
+                                If DGWirelessInfo.Item(2, rowcnt).Value = "" Then
+                                ElseIf DGWirelessInfo.Item(0, rowcnt).Value <> EVDARIA_Wireless_Label Then
                                     intcurrentrow = rowcnt + 1
                                     _GaugeUpdated = False
                                 Else
@@ -1070,7 +1070,7 @@ SkipallFine:
                                         EVDARIA_Wireless_Label = foo
                                         colnmbr = 1
                                         EVDARIA_Wireless_Label = EVDARIA_Wireless_Label.Substring(EVDARIA_Wireless_Label.LastIndexOf("..") + 2).Trim
-                                        DGWirelessInfo.Item(intcurrentrow, colnmbr).Value = EVDARIA_Wireless_Label
+                                        DGWirelessInfo.Item(colnmbr, intcurrentrow).Value = EVDARIA_Wireless_Label
                                     Case foo.Contains("Module label")
                                         EVDARIA_Wireless_Indicator_Model = foo
                                         EVDARIA_Wireless_Indicator_Model = EVDARIA_Wireless_Indicator_Model.Substring(EVDARIA_Wireless_Indicator_Model.LastIndexOf("..") + 2).Trim
@@ -1081,50 +1081,50 @@ SkipallFine:
                                             GWHIZDevice = foo
                                             GWHIZDevice = GWHIZDevice.Substring(GWHIZDevice.LastIndexOf("..") + 2).Trim
                                             colnmbr = 0
-                                            DGWirelessInfo.Item(intcurrentrow, colnmbr).Value = EVDARIA_Wireless_Indicator_Model
+                                            DGWirelessInfo.Item(colnmbr, intcurrentrow).Value = EVDARIA_Wireless_Indicator_Model
                                         ElseIf foo.Contains("DIGITAL INDICATOR") Then
                                             EVDARIA_Wireless_Indicator_Model = "Digital Indicator"
                                             GWHIZDevice = foo
                                             GWHIZDevice = GWHIZDevice.Substring(GWHIZDevice.LastIndexOf("..") + 2).Trim
                                             colnmbr = 0
-                                            DGWirelessInfo.Item(intcurrentrow, colnmbr).Value = EVDARIA_Wireless_Indicator_Model
+                                            DGWirelessInfo.Item(colnmbr, intcurrentrow).Value = EVDARIA_Wireless_Indicator_Model
                                         ElseIf foo.Contains("G-200") Then
                                             EVDARIA_Wireless_Indicator_Model = "G-200"
                                             GWHIZDevice = foo
                                             GWHIZDevice = GWHIZDevice.Substring(GWHIZDevice.LastIndexOf("..") + 2).Trim
                                             colnmbr = 0
-                                            DGWirelessInfo.Item(intcurrentrow, colnmbr).Value = EVDARIA_Wireless_Indicator_Model
+                                            DGWirelessInfo.Item(colnmbr, intcurrentrow).Value = EVDARIA_Wireless_Indicator_Model
 
                                         Else
                                             colnmbr = 0
-                                            DGWirelessInfo.Item(intcurrentrow, colnmbr).Value = EVDARIA_Wireless_Indicator_Model
+                                            DGWirelessInfo.Item(colnmbr, intcurrentrow).Value = EVDARIA_Wireless_Indicator_Model
 
                                         End If
                                     Case foo.Contains("Serial number")
                                         EVDARIA_Wireless_Indicator_Serial_Number = foo
                                         EVDARIA_Wireless_Indicator_Serial_Number = EVDARIA_Wireless_Indicator_Serial_Number.Substring(EVDARIA_Wireless_Indicator_Serial_Number.LastIndexOf("..") + 2).Trim
                                         colnmbr = 2
-                                        DGWirelessInfo.Item(intcurrentrow, colnmbr).Value = EVDARIA_Wireless_Indicator_Serial_Number
+                                        DGWirelessInfo.Item(colnmbr, intcurrentrow).Value = EVDARIA_Wireless_Indicator_Serial_Number
 
                                 End Select
                             Next foo
                             colnmbr = 3
-                            DGWirelessInfo.Item(intcurrentrow, colnmbr).Value = "Yes"         'Trigger
+                            DGWirelessInfo.Item(colnmbr, intcurrentrow).Value = "Yes"         'Trigger
                             colnmbr = 4
-                            DGWirelessInfo.Item(intcurrentrow, colnmbr).Value = "N/A"         'Peak
+                            DGWirelessInfo.Item(colnmbr, intcurrentrow).Value = "N/A"         'Peak
                             colnmbr = 5
-                            DGWirelessInfo.Item(intcurrentrow, colnmbr).Value = "N/A"         'HOLD
+                            DGWirelessInfo.Item(colnmbr, intcurrentrow).Value = "N/A"         'HOLD
                             colnmbr = 6
-                            DGWirelessInfo.Item(intcurrentrow, colnmbr).Value = "N/A"         'Upper Limit
+                            DGWirelessInfo.Item(colnmbr, intcurrentrow).Value = "N/A"         'Upper Limit
                             colnmbr = 7
-                            DGWirelessInfo.Item(intcurrentrow, colnmbr).Value = "N/A"         'LOWER Limit
+                            DGWirelessInfo.Item(colnmbr, intcurrentrow).Value = "N/A"         'LOWER Limit
 
                             colnmbr = 8
-                            DGWirelessInfo.Item(intcurrentrow, colnmbr).Value = "N/A"         'TARE
+                            DGWirelessInfo.Item(colnmbr, intcurrentrow).Value = "N/A"         'TARE
                             colnmbr = 9
-                            DGWirelessInfo.Item(intcurrentrow, colnmbr).Value = "N/A"         'TARE P/F
+                            DGWirelessInfo.Item(colnmbr, intcurrentrow).Value = "N/A"         'TARE P/F
                             colnmbr = 10
-                            DGWirelessInfo.Item(intcurrentrow, colnmbr).Value = "N/A"         'UNITS               **FOR TP only**
+                            DGWirelessInfo.Item(colnmbr, intcurrentrow).Value = "N/A"         'UNITS               **FOR TP only**
                             _GWHIZMessageSent = False
                             lblFormStatus.Text = " The Current Wireless Gauge is Associated with the Selected Base Unit."
                             lblFormStatus.Text = "The Wireless Gage is Currently Connected."
@@ -1271,33 +1271,33 @@ SkipallFine:
                                         GridGageAssociation = "YES"
                                         colnmbr = colnmbr + 1
                                         colnmbr += 10
-                                        DGWirelessInfo.Item(intcurrentrow, colnmbr).Value = tempArray(5)                 'Serial number. 
+                                        DGWirelessInfo.Item(colnmbr, intcurrentrow).Value = tempArray(5)                 'Serial number. 
 
                                         colnmbr = colnmbr + 1
                                         If tempArray(4).Contains("L") = False Then
-                                            DGWirelessInfo.Item(intcurrentrow, colnmbr).Value = tempArray(4)      'EVDARIA Rev
+                                            DGWirelessInfo.Item(colnmbr, intcurrentrow).Value = tempArray(4)      'EVDARIA Rev
 
                                             colnmbr = colnmbr + 1
                                         Else
-                                            DGWirelessInfo.Item(intcurrentrow, colnmbr).Value = tempArray(4)      'EVDARIA Rev
+                                            DGWirelessInfo.Item(colnmbr, intcurrentrow).Value = tempArray(4)      'EVDARIA Rev
 
                                             colnmbr = colnmbr + 1
                                         End If
 
-                                        DGWirelessInfo.Item(intcurrentrow, colnmbr).Value = GridGageAssociation       'Wireless Gauge Association
+                                        DGWirelessInfo.Item(colnmbr, intcurrentrow).Value = GridGageAssociation       'Wireless Gauge Association
                                         colnmbr = colnmbr + 1
 
                                         If tempArray(3).Contains("TP") Or tempArray(3).Contains("241") Then 'THIS SEGMENT IS ONLY FOR THE TPS 300 MODEL unit = MM, settings are enabled
                                             tempArray(9) = (Convert.ToDouble((tempArray(9))) / 100).ToString      'Tare value 1
                                             tempArray(14) = (Convert.ToDouble((tempArray(14))) / 100).ToString    'Tare value 2
 
-                                            DGWirelessInfo.Item(intcurrentrow, colnmbr).Value = GridGageAssociation       'Wireless Gauge Association 1
-                                            DGWirelessInfo.Item(intcurrentrow, colnmbr).Value = tempArray(9) & " / " & tempArray(14)      ' Tare Value 1 & 2
+                                            DGWirelessInfo.Item(colnmbr, intcurrentrow).Value = GridGageAssociation       'Wireless Gauge Association 1
+                                            DGWirelessInfo.Item(colnmbr, intcurrentrow).Value = tempArray(9) & " / " & tempArray(14)      ' Tare Value 1 & 2
                                             colnmbr = colnmbr + 1
                                         Else
                                             tempArray(9) = (Convert.ToDouble((tempArray(9))) / 100).ToString
 
-                                            DGWirelessInfo.Item(intcurrentrow, colnmbr).Value = tempArray(9)               'Tare value 1
+                                            DGWirelessInfo.Item(colnmbr, intcurrentrow).Value = tempArray(9)               'Tare value 1
 
                                             colnmbr = colnmbr + 1
                                         End If
@@ -1305,13 +1305,13 @@ SkipallFine:
                                             tempArray(8) = (Convert.ToDouble((tempArray(8))) / 100).ToString      'Tare value P/F 
 
                                             tempArray(13) = (Convert.ToDouble((tempArray(13))) / 100).ToString 'Tare value P/F 2
-                                            DGWirelessInfo.Item(intcurrentrow, colnmbr).Value = tempArray(8) & " / " & tempArray(13)              'Tare value P/F 1 & 2.
+                                            DGWirelessInfo.Item(colnmbr, intcurrentrow).Value = tempArray(8) & " / " & tempArray(13)              'Tare value P/F 1 & 2.
 
                                             colnmbr = colnmbr + 1
                                         Else
                                             tempArray(8) = (Convert.ToDouble((tempArray(8))) / 100).ToString
 
-                                            DGWirelessInfo.Item(intcurrentrow, colnmbr).Value = tempArray(8)                  'Tare value P/F 1.
+                                            DGWirelessInfo.Item(colnmbr, intcurrentrow).Value = tempArray(8)                  'Tare value P/F 1.
 
                                             colnmbr = colnmbr + 1
 
@@ -1319,43 +1319,43 @@ SkipallFine:
                                         End If
 
                                         If tempArray(3).Contains("TP") Or tempArray(3).Contains("241") Then 'THIS SEGMENT IS ONLY FOR THE TPS 300 MODEL unit = MM, settings are enabled
-                                            DGWirelessInfo.Item(intcurrentrow, colnmbr).Value = tempArray(10) & " / " & tempArray(15)          'RPH Values
+                                            DGWirelessInfo.Item(colnmbr, intcurrentrow).Value = tempArray(10) & " / " & tempArray(15)          'RPH Values
                                             colnmbr = colnmbr + 1
                                         Else
-                                            DGWirelessInfo.Item(intcurrentrow, colnmbr).Value = tempArray(10)
+                                            DGWirelessInfo.Item(colnmbr, intcurrentrow).Value = tempArray(10)
                                             colnmbr = colnmbr + 1
                                         End If
 
                                         If tempArray(3).Contains("TP") Or tempArray(3).Contains("241") Then 'THIS SEGMENT IS ONLY FOR THE TPS 300 MODEL unit = MM, settings are enabled
-                                            DGWirelessInfo.Item(intcurrentrow, colnmbr).Value = tempArray(11) & " / " & tempArray(16)              'Hold values if applicable 
+                                            DGWirelessInfo.Item(colnmbr, intcurrentrow).Value = tempArray(11) & " / " & tempArray(16)              'Hold values if applicable 
                                             colnmbr = colnmbr + 1
                                         Else
-                                            DGWirelessInfo.Item(intcurrentrow, colnmbr).Value = tempArray(11)
+                                            DGWirelessInfo.Item(colnmbr, intcurrentrow).Value = tempArray(11)
                                             colnmbr = colnmbr + 1
                                         End If
 
                                         If tempArray(3).Contains("TP") Or tempArray(3).Contains("241") Then 'THIS SEGMENT IS ONLY FOR THE TPS 300 MODEL unit = MM, settings are enabled
-                                            DGWirelessInfo.Item(intcurrentrow, colnmbr).Value = tempArray(12) & " / " & tempArray(17)      'Unit value
+                                            DGWirelessInfo.Item(colnmbr, intcurrentrow).Value = tempArray(12) & " / " & tempArray(17)      'Unit value
                                             colnmbr = colnmbr + 1
                                         Else
-                                            DGWirelessInfo.Item(intcurrentrow, colnmbr).Value = tempArray(12)
+                                            DGWirelessInfo.Item(colnmbr, intcurrentrow).Value = tempArray(12)
                                             colnmbr = colnmbr + 1
                                         End If
 
                                         If ConfigurationByteArray(0) = 1 Then
-                                            DGWirelessInfo.Item(intcurrentrow, colnmbr).Value = "MM"
+                                            DGWirelessInfo.Item(colnmbr, intcurrentrow).Value = "MM"
                                             _MMUnit = "MM"
                                         Else
-                                            DGWirelessInfo.Item(intcurrentrow, colnmbr).Value = "Inches"
+                                            DGWirelessInfo.Item(colnmbr, intcurrentrow).Value = "Inches"
                                             _MMUnit = "Inches"
                                         End If
                                         colnmbr = colnmbr + 1
 
                                         If ConfigurationByteArray(2) = 1 Then
-                                            DGWirelessInfo.Item(intcurrentrow, colnmbr).Value = "(+) Sign"
+                                            DGWirelessInfo.Item(colnmbr, intcurrentrow).Value = "(+) Sign"
                                             _sign = "+"
                                         Else
-                                            DGWirelessInfo.Item(intcurrentrow, colnmbr).Value = "(-) Sign"
+                                            DGWirelessInfo.Item(colnmbr, intcurrentrow).Value = "(-) Sign"
                                             _sign = "-"
                                         End If
 

@@ -34,7 +34,7 @@ Partial Public Class FrmWSetup
 
   Private count As Integer
 
-    Private SetupParameters As WSend_Parameters_to_Mobile_Device
+    Private SetupParameters As New WSend_Parameters_to_Mobile_Device
 
 #End Region
 

@@ -1,5 +1,11 @@
+<Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
 Partial Class FrmWSetup
     Inherits System.Windows.Forms.Form
+
+    Public Sub New()
+        'This call is required by the Windows Form Designer.
+        InitializeComponent()
+    End Sub
 
     'NOTE: The following procedure is required by the Windows Form Designer
     'It can be modified using the Windows Form Designer.  

@@ -94,7 +94,7 @@ Partial Public Class FrmWSetup
         End Try
     End Sub
 
-    Private Sub FrmWSetup_Load(sender As Object, e As EventArgs)
+    Private Sub FrmWSetup_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         Try
             Dim iTraverse As Integer = 0
 
@@ -106,6 +106,7 @@ Partial Public Class FrmWSetup
             End While
             FrmMain.Opacity = 0
 
+            SerialPortCOMControl_MC_USB()
             FindBaseInformation()
 
             ' Attached only after FindBaseInformation has written its command, so replies start
@@ -160,7 +161,7 @@ Partial Public Class FrmWSetup
     Public Sub FindBaseInformation()
         Dim flagPanID As Boolean = False
         Try
-            For Each _WirelessBaseResponse As String In _WirelessBaseArrayMessageINFO
+            For Each _WirelessBaseResponse As String In FindBaseStationArrayInformation
                 ' Select Case True takes the first Case that is true, so a line holding two of
                 ' these labels is handled only by the earlier one.
                 Select Case True
@@ -227,7 +228,7 @@ Partial Public Class FrmWSetup
     Public Sub FindWirelessGaugeInformation()
 
         Try
-            For Each _WirelessBaseResponse As String In _WirelessBaseArrayMessageINFO
+            For Each _WirelessBaseResponse As String In FindBaseStationArrayInformation
                 Select Case True
 
                     Case _WirelessBaseResponse.Contains("Serial number")

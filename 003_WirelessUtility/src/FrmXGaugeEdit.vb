@@ -113,6 +113,18 @@ Partial Public Class FrmXGaugeEdit
     ''' </summary>
     Private ReadOnly MutuallyExclusive As Dictionary(Of String, String)
 
+    Public Sub New()
+        'This call is required by the Windows Form Designer.
+        InitializeComponent()
+        ' The settings and time-at-level panels share one place on the page, so their buttons
+        ' exclude each other. The three panels the designer shows start out active.
+        MutuallyExclusive = New Dictionary(Of String, String) From {{"GaugeSettings", "GaugeTimer"}, {"GaugeTimer", "GaugeSettings"}}
+        ActiveButtons = New List(Of ToolStripButton) From {GaugeDisplay, GaugeSettings, GaugeDataSent}
+        For Each btn As ToolStripButton In ActiveButtons
+            btn.BackColor = System.Drawing.Color.LightSteelBlue
+        Next
+    End Sub
+
 #End Region
 
 End Class

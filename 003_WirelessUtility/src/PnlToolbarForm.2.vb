@@ -47,7 +47,7 @@ Partial Public Class PnlToolbarForm
         _ForceChartExpandedView = False
         _DistanceChartExpandedView = False
         ShowVelocityDistanceAnnotation = False
-        FrmCharts.Visible = True
+        If Owner Is Nothing Then FrmCharts.Visible = True Else Owner.Visible = True
         Me.Close()
     End Sub
 

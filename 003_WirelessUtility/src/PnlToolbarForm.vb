@@ -4,7 +4,7 @@ Partial Public Class PnlToolbarForm
     ''' <summary>
     ''' Receives each plotted sample in plot order, whichever quantity the chart shows.
     ''' </summary>
-    Private Veldata As ArrayList
+    Private Veldata As New ArrayList
     ''' <summary>
     ''' After loading, x and y hold the last plotted point.
     ''' </summary>
@@ -17,7 +17,7 @@ Partial Public Class PnlToolbarForm
     ''' velocity, then force, then distance, and slots before time within each. The first matching
     ''' flag and axis pair plots and returns, so only one chart is ever built per load.
     ''' </summary>
-    Private Sub PnlToolbarForm_Load(sender As Object, e As EventArgs)
+    Private Sub PnlToolbarForm_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         Try
 
             ' Start from the green, no-error look; the Catch block switches the panel to the red

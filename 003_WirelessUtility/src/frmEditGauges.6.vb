@@ -56,7 +56,7 @@ Partial Public Class FrmEditGauges
                 strDataCOM1 = serialCOMDiscover.ReadExisting
                 ' Empty lines are dropped, so blank carriage-return pairs do not count toward the
                 ' total checked below.
-                _BLEAppArrayMessageCHARTDataA = strDataCOM1.Split(vbCr, options:=StringSplitOptions.RemoveEmptyEntries)
+                _BLEAppArrayMessageCHARTDataA = strDataCOM1.Split({vbCr}, options:=StringSplitOptions.RemoveEmptyEntries)
                 Dim filecount As Integer = _BLEAppArrayMessageCHARTDataA.Count
                 ' Only a reply of exactly 1057 lines opens the chart. Any other count, short or
                 ' long, shows the error instead.
@@ -103,7 +103,7 @@ Partial Public Class FrmEditGauges
                 UserControl13.Visible = False
                 Me.Cursor = Cursors.Default
                 strDataCOM1 = serialCOMDiscover.ReadExisting
-                _BLEAppArrayMessageCHARTDataA = strDataCOM1.Split(vbCr, options:=StringSplitOptions.RemoveEmptyEntries)
+                _BLEAppArrayMessageCHARTDataA = strDataCOM1.Split({vbCr}, options:=StringSplitOptions.RemoveEmptyEntries)
                 Dim filecount As Integer = _BLEAppArrayMessageCHARTDataA.Count
                 If (filecount = 1057) Then
                     RuntimeLoadedCharts = True
@@ -123,7 +123,7 @@ Partial Public Class FrmEditGauges
         End Try
     End Sub
 
-    Private Sub btnRefresh_Click(sender As Object, e As EventArgs)
+    Private Sub btnRefresh_Click(sender As Object, e As EventArgs) Handles btnRefresh.Click
 
         Try
             ' Rows are cleared first. The grid stays hidden until the download notice gives way to

@@ -1,0 +1,6 @@
+''' <summary>
+''' Panel shown when a gauge is connected by USB.
+''' </summary>
+Public Class UC_USBConnection
+
+End Class

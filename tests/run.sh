@@ -1,0 +1,9 @@
+#!/bin/bash
+# Builds every project of the solution and runs the tests under Mono and Xvfb, with the device stand-in's pty library.
+set -euo pipefail
+cd "$(dirname "$0")/.."
+dotnet build WirelessUtility.sln -nologo -v q
+so="$PWD/stubs/ptyfix.so"
+gcc -shared -fPIC -o "$so" stubs/ptyfix.c -ldl
+export LD_PRELOAD="$so" MONO_IOMAP=all
+xvfb-run -a dotnet test tests/WirelessUtility.Tests.vbproj --no-build -nologo
