@@ -1,6 +1,7 @@
 ' STAND-IN: Mono never raises SerialPort.DataReceived on Linux. This SerialPort raises its
 ' DataReceived itself, by polling BytesToRead, while the port is open and a handler is attached.
-' Everything else is the real System.IO.Ports.SerialPort.
+' ReadExisting returns what has arrived without waiting, as on Windows (Mono's waits for a first
+' byte). Everything else is the real System.IO.Ports.SerialPort.
 Imports System.IO.Ports
 Imports System.Reflection
 
@@ -49,6 +50,11 @@ Namespace SerialStandIn
                 Threading.Interlocked.Exchange(Busy, 0)
             End Try
         End Sub
+
+        Public Shadows Function ReadExisting() As String
+            If BytesToRead = 0 Then Return String.Empty
+            Return MyBase.ReadExisting()
+        End Function
 
         ' SerialDataReceivedEventArgs has only an internal constructor.
         Private Shared Function NewArgs(kind As SerialData) As SerialDataReceivedEventArgs

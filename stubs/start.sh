@@ -92,6 +92,8 @@ fi
 
 log "device stand-in on $PORT (mode $MODE); control: echo 'push SG' > $RUN/control; log: $RUN/device.log"
 cd "$(dirname "$APP_EXE")"
+# The program's folders are Windows paths ("C:\ProgramData\..."); under MONO_IOMAP they are relative to here.
+mkdir -p "C:/ProgramData/EVDARIA Corporation/WU Setup Files"
 if [ -z "$DISPLAY" ]; then
     MONO_IOMAP=all LD_PRELOAD="$SO" xvfb-run -a mono "$APP_EXE" || true
 else

@@ -506,13 +506,21 @@ Partial Public Class FrmMain
                 End If
                 serialCOMDiscover.Write("<RS<*")
                 Thread.Sleep(1000)
-                If serialCOMDiscover.ReadExisting.Contains("MobileCollect USB Base") Then
+                Dim Found As String = If(serialCOMDiscover.ReadExisting.Contains("MobileCollect USB Base"), "Connected", Nothing)
+                If Found Is Nothing Then
+                    ' A gauge on a USB cable answers <info> itself.
+                    serialCOMDiscover.Write("<info>" & vbCr)
+                    Thread.Sleep(500)
+                    USBConnectionActive = serialCOMDiscover.ReadExisting.Split(ControlChars.Cr).Length > 20
+                    If USBConnectionActive Then Found = "USB Connection Active"
+                End If
+                If Found IsNot Nothing Then
                     lblCOMPort.Text = Port
-                    lblStatus.Text = "Connected"
+                    lblStatus.Text = Found
                     PnlMainStatus.BackColor = Color.LightGreen
                     PictureBox2.Visible = True
                     PictureBox2.Image = My.Resources.icons8_ok_40
-                    lblMainStatusText.Text = "A Wireless Base was found on " & Port & ". Use Wireless to set it up."
+                    lblMainStatusText.Text = If(USBConnectionActive, "A USB Gauge was found on ", "A Wireless Base was found on ") & Port
                     Exit Sub
                 End If
                 serialCOMDiscover.Close()
@@ -554,6 +562,7 @@ Partial Public Class FrmMain
     End Sub
 
     Private Sub btnUSBConnection_Click(sender As Object, e As EventArgs) Handles btnUSBConnection.Click
+        RemoveHandler serialCOMDiscover.DataReceived, AddressOf DataReceivedHandler
         FrmXGaugeEdit.Show()
     End Sub
 

@@ -25,7 +25,7 @@ Partial Public Class FrmMasterFile
     ''' the About form. The labels are the only source read here, and a label changes only when its
     ''' slide finishes, so a switch still moving is saved with its previous state.
     ''' </summary>
-    Private Sub btnInfo_Click(sender As Object, e As EventArgs)
+    Private Sub btnInfo_Click(sender As Object, e As EventArgs) Handles btnInfo.Click
         Dim frmInfo As New About
         ' The Catch is empty, so an exception at any step skips every step after it, including
         ' Save, Close and showing the About form, and the user gets no message.
@@ -156,9 +156,9 @@ Partial Public Class FrmMasterFile
     End Sub
 
     ''' <summary>
-    ''' Clicks on any of these four oval shapes drive the COM Window switch.
+    ''' Clicks on the COM Window knob drive the COM Window switch.
     ''' </summary>
-    Private Sub OSCOMWindow_Click(sender As Object, e As EventArgs) Handles OvalShape2.Click, OvalShape1.Click, OvalShape4.Click, OvalShape5.Click
+    Private Sub OSCOMWindow_Click(sender As Object, e As EventArgs) Handles OSCOMWindow.Click
         ' The switch knob rests at Left 201 (OFF) or 231 (ON). TmrShowCOM1 slides it right and
         ' TmrShowCOM2 slides it left. The other switches use the same pattern, some at 202/232.
         If OSCOMWindow.Left <= 231 Then
@@ -175,7 +175,7 @@ Partial Public Class FrmMasterFile
     ''' Moves 5 px per tick. From 201 it takes 6 ticks to reach 231, and only then does the label
     ''' read "ON".
     ''' </summary>
-    Private Sub TmrShowCOM1_Tick(sender As Object, e As EventArgs)
+    Private Sub TmrShowCOM1_Tick(sender As Object, e As EventArgs) Handles TmrShowCOM1.Tick
         OSCOMWindow.Left += 5
         If OSCOMWindow.Left >= 231 Then
             lblCOMToggleState.Text = "ON"
@@ -186,7 +186,7 @@ Partial Public Class FrmMasterFile
     ''' <summary>
     ''' Mirror of the right slide. The label reads "OFF" only once the knob is back at 201 or less.
     ''' </summary>
-    Private Sub TmrShowCOM2_Tick(sender As Object, e As EventArgs)
+    Private Sub TmrShowCOM2_Tick(sender As Object, e As EventArgs) Handles TmrShowCOM2.Tick
         OSCOMWindow.Left -= 5
         If OSCOMWindow.Left <= 201 Then
             TmrShowCOM2.Stop()
@@ -198,7 +198,7 @@ Partial Public Class FrmMasterFile
 #End Region
 
 #Region "Whitelist"
-    Private Sub OSWhitelist_Click(sender As Object, e As EventArgs)
+    Private Sub OSWhitelist_Click(sender As Object, e As EventArgs) Handles OSWhitelist.Click
 
         If OSWhitelist.Left <= 231 Then
             TmrShowWhitelist1.Start()
@@ -210,7 +210,7 @@ Partial Public Class FrmMasterFile
 
     End Sub
 
-    Private Sub TmrShowWhitelist1_Tick(sender As Object, e As EventArgs)
+    Private Sub TmrShowWhitelist1_Tick(sender As Object, e As EventArgs) Handles TmrShowWhitelist1.Tick
         OSWhitelist.Left += 5
         If OSWhitelist.Left >= 231 Then
             TmrShowWhitelist1.Stop()
@@ -218,7 +218,7 @@ Partial Public Class FrmMasterFile
         End If
     End Sub
 
-    Private Sub TmrShowWhitelist2_Tick(sender As Object, e As EventArgs)
+    Private Sub TmrShowWhitelist2_Tick(sender As Object, e As EventArgs) Handles TmrShowWhitelist2.Tick
         OSWhitelist.Left -= 5
         If OSWhitelist.Left <= 201 Then
             TmrShowWhitelist2.Stop()
@@ -246,7 +246,7 @@ Partial Public Class FrmMasterFile
         End If
     End Sub
 
-    Private Sub OSTopPanel_Click(sender As Object, e As EventArgs)
+    Private Sub OSTopPanel_Click(sender As Object, e As EventArgs) Handles OSTopPanel.Click
 
         If OSTopPanel.Left <= 231 Then
             TmrShowTopPanel1.Start()
@@ -280,7 +280,7 @@ Partial Public Class FrmMasterFile
         End If
     End Sub
 
-    Private Sub OSShowMessage_Click(sender As Object, e As EventArgs)
+    Private Sub OSShowMessage_Click(sender As Object, e As EventArgs) Handles OSShowMessage.Click
         If OSShowMessage.Left <= 231 Then
             TmrShowMessage1.Start()
         End If
@@ -297,7 +297,7 @@ Partial Public Class FrmMasterFile
     ''' The data-collection switch uses 202 (OFF) and 232 (ON) as its end positions instead of
     ''' 201/231.
     ''' </summary>
-    Private Sub OSExelDataCollection_Click(sender As Object, e As EventArgs)
+    Private Sub OSExelDataCollection_Click(sender As Object, e As EventArgs) Handles OSExcelDataCollection.Click
         If OSExcelDataCollection.Left <= 232 Then
             TmrExcelDataDumpCollection1.Start()
         End If
@@ -326,7 +326,7 @@ Partial Public Class FrmMasterFile
 #End Region
 
 #Region "Excel Data Dump"
-    Private Sub OSExcelDataDump_Click(sender As Object, e As EventArgs)
+    Private Sub OSExcelDataDump_Click(sender As Object, e As EventArgs) Handles OSExcelDataDump.Click
         If OSExcelDataDump.Left <= 232 Then
             TmrExcelDataDump1.Start()
         End If
@@ -355,7 +355,7 @@ Partial Public Class FrmMasterFile
 #End Region
 
 #Region "Excel Headers Functions"
-    Private Sub OSExcelHeaders_Click(sender As Object, e As EventArgs) Handles OvalShape8.Click
+    Private Sub OSExcelHeaders_Click(sender As Object, e As EventArgs) Handles OvalShape8.Click, OSExcelHeaders.Click
         If OSExcelHeaders.Left <= 232 Then
             TmrShowExcelOptions1.Start()
         End If
@@ -403,10 +403,10 @@ Partial Public Class FrmMasterFile
 #Region "Rectangle Shape Click Events"
 
     ''' <summary>
-    ''' Clicks on these rectangle shapes start the same slide as clicking the COM Window knob
+    ''' Clicks on this rectangle shape starts the same slide as clicking the COM Window knob
     ''' itself.
     ''' </summary>
-    Private Sub RSCOMWindow_Click(sender As Object, e As EventArgs) Handles RectangleShape2.Click, RectangleShape1.Click, RectangleShape3.Click, RectangleShape5.Click
+    Private Sub RSCOMWindow_Click(sender As Object, e As EventArgs) Handles RSCOMWindow.Click
         If OSCOMWindow.Left <= 231 Then
             TmrShowCOM1.Start()
         End If
@@ -416,7 +416,7 @@ Partial Public Class FrmMasterFile
         End If
     End Sub
 
-    Private Sub RSWhiteList_Click(sender As Object, e As EventArgs)
+    Private Sub RSWhiteList_Click(sender As Object, e As EventArgs) Handles RSWhiteList.Click
         If OSWhitelist.Left <= 231 Then
             TmrShowWhitelist1.Start()
         End If
@@ -426,7 +426,7 @@ Partial Public Class FrmMasterFile
         End If
     End Sub
 
-    Private Sub RSTopPanel_Click(sender As Object, e As EventArgs)
+    Private Sub RSTopPanel_Click(sender As Object, e As EventArgs) Handles RSTopPanel.Click
         If OSTopPanel.Left <= 231 Then
             TmrShowTopPanel1.Start()
         End If
@@ -436,7 +436,7 @@ Partial Public Class FrmMasterFile
         End If
     End Sub
 
-    Private Sub RSExcelDataCollection_Click(sender As Object, e As EventArgs)
+    Private Sub RSExcelDataCollection_Click(sender As Object, e As EventArgs) Handles RSExcelDataCollection.Click
         If OSExcelDataCollection.Left <= 232 Then
             TmrExcelDataDumpCollection1.Start()
         End If
@@ -446,7 +446,7 @@ Partial Public Class FrmMasterFile
         End If
     End Sub
 
-    Private Sub RSExcelDataDump_Click(sender As Object, e As EventArgs)
+    Private Sub RSExcelDataDump_Click(sender As Object, e As EventArgs) Handles RSExcelDataDump.Click
         If OSExcelDataDump.Left <= 232 Then
             TmrExcelDataDump1.Start()
         End If
@@ -473,7 +473,7 @@ Partial Public Class FrmMasterFile
 #End Region
 
 #Region "COM Window Menu MouseHover"
-    Private Sub lblShowCOMWindow_MouseHover(sender As Object, e As EventArgs)
+    Private Sub lblShowCOMWindow_MouseHover(sender As Object, e As EventArgs) Handles lblShowCOMWindow.MouseHover
         lblStartUpProgramOptions.Visible = True
         lblStartUpProgramOptions.Text = "Utility COM Window Option"
         lblStartUpProgramOptionsDescription.Visible = True
@@ -483,7 +483,7 @@ Partial Public Class FrmMasterFile
 #End Region
 
 #Region "Whitelist Menu MouseHover"
-    Private Sub lblShowWhitelist_MouseHover(sender As Object, e As EventArgs)
+    Private Sub lblShowWhitelist_MouseHover(sender As Object, e As EventArgs) Handles lblShowWhitelist.MouseHover
         lblStartUpProgramOptions.Visible = True
         lblStartUpProgramOptions.Text = "Wireless Paired Devices"
         lblStartUpProgramOptionsDescription.Visible = True
@@ -492,7 +492,7 @@ Partial Public Class FrmMasterFile
 #End Region
 
 #Region "Top Panel Menu Mouse Hover"
-    Private Sub lblShowTopPanel_MouseHover(sender As Object, e As EventArgs)
+    Private Sub lblShowTopPanel_MouseHover(sender As Object, e As EventArgs) Handles lblShowTopPanel.MouseHover
         lblStartUpProgramOptions.Visible = True
         lblStartUpProgramOptions.Text = "COM Port Display"
         lblStartUpProgramOptionsDescription.Visible = True
@@ -510,7 +510,7 @@ Partial Public Class FrmMasterFile
 #End Region
 
 #Region "Send Excel Menu Mouse Hover"
-    Private Sub lblExcelDataCollection_MouseHover(sender As Object, e As EventArgs)
+    Private Sub lblExcelDataCollection_MouseHover(sender As Object, e As EventArgs) Handles lblExcelDataCollection.MouseHover
         lblExportsOptionHeading.Visible = True
         lblExportsOptionHeading.Text = "Send Data to Excel"
         lblExportOptionDescription.Visible = True
@@ -521,7 +521,7 @@ Partial Public Class FrmMasterFile
 #End Region
 
 #Region "Excel Dump Menu Mouse Hover"
-    Private Sub lblExcelDump_MouseHover(sender As Object, e As EventArgs)
+    Private Sub lblExcelDump_MouseHover(sender As Object, e As EventArgs) Handles lblExcelDump.MouseHover
         lblExportsOptionHeading.Visible = True
         lblExportsOptionHeading.Text = "Download Saved Data to Excel"
         lblExportOptionDescription.Visible = True
@@ -531,7 +531,7 @@ Partial Public Class FrmMasterFile
 #End Region
 
 #Region "Excel Set Up Menu Mouse Hover"
-    Private Sub lblExcelOption_MouseHover(sender As Object, e As EventArgs)
+    Private Sub lblExcelOption_MouseHover(sender As Object, e As EventArgs) Handles lblExcelOption.MouseHover
         lblExportsOptionHeading.Visible = True
         lblExportsOptionHeading.Text = "Excel Sheet Setup."
         lblExportOptionDescription.Visible = True

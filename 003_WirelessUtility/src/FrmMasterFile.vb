@@ -50,7 +50,7 @@ Partial Public Class FrmMasterFile
     ''' reads back only the label text. An exception stops loading partway, and the controls after
     ''' that point keep their designer values.
     ''' </summary>
-    Private Sub FrmMasterFile_Load(sender As Object, e As EventArgs)
+    Private Sub FrmMasterFile_Load(sender As Object, e As EventArgs) Handles MyBase.Load
 
         Try
 
@@ -195,7 +195,7 @@ Partial Public Class FrmMasterFile
     ''' Saves every toggle from its label text, not from the oval position. A label holding neither
     ''' "ON" nor "OFF" leaves that setting unchanged.
     ''' </summary>
-    Private Sub btnClose_Click(sender As Object, e As EventArgs)
+    Private Sub btnClose_Click(sender As Object, e As EventArgs) Handles btnClose.Click
         Try
             If lblCOMToggleState.Text = "ON" Then
                 My.Settings.ShowCOMWindow = True

@@ -21,13 +21,13 @@ Partial Class FrmSetup
         '
         Me.lblModeDescription.Location = New System.Drawing.Point(20, 15)
         Me.lblModeDescription.Name = "lblModeDescription"
-        Me.lblModeDescription.Size = New System.Drawing.Size(420, 70)
+        Me.lblModeDescription.Size = New System.Drawing.Size(420, 80)
         Me.lblModeDescription.TabIndex = 0
         Me.lblModeDescription.Text = "Setup Mode: the Wireless Base takes the settings of its gauges." & Global.Microsoft.VisualBasic.ChrW(13) & Global.Microsoft.VisualBasic.ChrW(10) & "Normal Mode: the Wireless Base sends the gauges' readings."
         '
         'btnSetupMode
         '
-        Me.btnSetupMode.Location = New System.Drawing.Point(20, 95)
+        Me.btnSetupMode.Location = New System.Drawing.Point(20, 100)
         Me.btnSetupMode.Name = "btnSetupMode"
         Me.btnSetupMode.Size = New System.Drawing.Size(200, 40)
         Me.btnSetupMode.TabIndex = 1
@@ -36,7 +36,7 @@ Partial Class FrmSetup
         '
         'btnNormalMode
         '
-        Me.btnNormalMode.Location = New System.Drawing.Point(240, 95)
+        Me.btnNormalMode.Location = New System.Drawing.Point(240, 100)
         Me.btnNormalMode.Name = "btnNormalMode"
         Me.btnNormalMode.Size = New System.Drawing.Size(200, 40)
         Me.btnNormalMode.TabIndex = 2
@@ -45,14 +45,14 @@ Partial Class FrmSetup
         '
         'lblModeStatus
         '
-        Me.lblModeStatus.Location = New System.Drawing.Point(20, 145)
+        Me.lblModeStatus.Location = New System.Drawing.Point(20, 150)
         Me.lblModeStatus.Name = "lblModeStatus"
-        Me.lblModeStatus.Size = New System.Drawing.Size(420, 30)
+        Me.lblModeStatus.Size = New System.Drawing.Size(420, 50)
         Me.lblModeStatus.TabIndex = 3
         '
         'btnClose
         '
-        Me.btnClose.Location = New System.Drawing.Point(340, 180)
+        Me.btnClose.Location = New System.Drawing.Point(340, 205)
         Me.btnClose.Name = "btnClose"
         Me.btnClose.Size = New System.Drawing.Size(100, 35)
         Me.btnClose.TabIndex = 4
@@ -63,7 +63,7 @@ Partial Class FrmSetup
         '
         Me.AutoScaleDimensions = New System.Drawing.SizeF(9.0!, 20.0!)
         Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
-        Me.ClientSize = New System.Drawing.Size(460, 230)
+        Me.ClientSize = New System.Drawing.Size(460, 255)
         Me.Controls.Add(Me.btnClose)
         Me.Controls.Add(Me.lblModeStatus)
         Me.Controls.Add(Me.btnNormalMode)

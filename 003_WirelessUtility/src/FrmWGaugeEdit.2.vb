@@ -220,6 +220,8 @@ Partial Public Class FrmWGaugeEdit
             FrmWSetup.INFOCommandSent = False
             FrmWSetup.Show()
 
+        Finally
+            _WGaugeEditLoad = False
         End Try
     End Sub
 

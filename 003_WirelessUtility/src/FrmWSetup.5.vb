@@ -141,8 +141,8 @@ Partial Public Class FrmWSetup
                             End If
 
                             '4-5-2021
-                            WirelessArrayGWHIZ = strDataCOM1.Split(vbCrLf, StringSplitOptions.RemoveEmptyEntries)
-                            wirelessArray = strDataCOM1.Split(vbCrLf, StringSplitOptions.RemoveEmptyEntries)
+                            WirelessArrayGWHIZ = strDataCOM1.Split(vbCr, StringSplitOptions.RemoveEmptyEntries)
+                            wirelessArray = strDataCOM1.Split(vbCr, StringSplitOptions.RemoveEmptyEntries)
 
                             ' A complete G-200 reply has exactly 14 lines. The query is resent up
                             ' to 5 more times. If it still fails, the handler returns without a
@@ -154,8 +154,8 @@ Partial Public Class FrmWSetup
                                     System.Threading.Thread.Sleep(1500)
                                     Me.Cursor = Cursors.Arrow
                                     strDataCOM1 = serialCOMDiscover.ReadExisting()
-                                    WirelessArrayGWHIZ = strDataCOM1.Split(vbCrLf, StringSplitOptions.RemoveEmptyEntries)
-                                    wirelessArray = strDataCOM1.Split(vbCrLf, StringSplitOptions.RemoveEmptyEntries)
+                                    WirelessArrayGWHIZ = strDataCOM1.Split(vbCr, StringSplitOptions.RemoveEmptyEntries)
+                                    wirelessArray = strDataCOM1.Split(vbCr, StringSplitOptions.RemoveEmptyEntries)
                                     cnt += 1
                                 Loop Until WirelessArrayGWHIZ.Length = 14 Or cnt = 5
 
@@ -260,7 +260,7 @@ Partial Public Class FrmWSetup
                         MessageBox.Show("Please place the EVDARIA Wireless Gauge in Setup Mode: Hold Button untill LED light flashes", "EVDARIA Wireless -Setup Mode Notice")
                     Else
 
-                        wirelessArray = strDataCOM1.Split(vbCrLf, StringSplitOptions.RemoveEmptyEntries)
+                        wirelessArray = strDataCOM1.Split(vbCr, StringSplitOptions.RemoveEmptyEntries)
                         ' More than 15 lines are required. This also guarantees that indexes 3 and
                         ' 6 used below exist.
                         If wirelessArray.Length > 15 Then 'changed from 7 & 14
@@ -355,7 +355,7 @@ Partial Public Class FrmWSetup
 
                                 strDataCOM1 = serialCOMDiscover.ReadExisting()
 
-                                wirelessArray = strDataCOM1.Split(vbCrLf, StringSplitOptions.RemoveEmptyEntries)
+                                wirelessArray = strDataCOM1.Split(vbCr, StringSplitOptions.RemoveEmptyEntries)
                                 If wirelessArray.Length > 15 Then 'changed from 7 & 14
 
                                     Dim FrmGaugeEditBaseWhip As New FrmWGaugeEdit
@@ -468,8 +468,8 @@ Partial Public Class FrmWSetup
                                 End If
                             End If
 
-                            WirelessArrayGWHIZ = strDataCOM1.Split(vbCrLf, StringSplitOptions.RemoveEmptyEntries)
-                            wirelessArray = strDataCOM1.Split(vbCrLf, StringSplitOptions.RemoveEmptyEntries)
+                            WirelessArrayGWHIZ = strDataCOM1.Split(vbCr, StringSplitOptions.RemoveEmptyEntries)
+                            wirelessArray = strDataCOM1.Split(vbCr, StringSplitOptions.RemoveEmptyEntries)
                             ' A complete G-WHIZ reply has exactly 26 lines. Unlike the G-200 path
                             ' there is no retry, and the handler returns without a message.
                             If WirelessArrayGWHIZ.Length <> 26 Then

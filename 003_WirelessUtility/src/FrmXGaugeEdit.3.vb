@@ -331,8 +331,8 @@ Partial Public Class FrmXGaugeEdit
             serialCOMDiscover.Write("<batt_percent>")
             Thread.Sleep(500)
             strDataBatteryLevel = serialCOMDiscover.ReadExisting()
-            ' Carriage returns are removed so the label shows only the value, followed by " %".
-            BatterLevelData = strDataBatteryLevel.Replace(vbCr, "")
+            ' Line ends are removed so the label shows only the value, followed by " %".
+            BatterLevelData = strDataBatteryLevel.Replace(vbCr, "").Replace(vbLf, "")
             lblbatteryPercentage.Text = BatterLevelData & " %"
             TmrReadings.Enabled = True
             Thread.Sleep(1000)
@@ -575,7 +575,7 @@ Partial Public Class FrmXGaugeEdit
     ''' This marks the failed box, shows the message, and starts the timer that hides the
     ''' notification 2500 ms later. The box color stays until the next upload resets it.
     ''' </summary>
-    Private Sub ShowNAKUI(failedTextBox As TextBox, message As String)
+    Private Sub ShowNAKUI(failedTextBox As Control, message As String)
         Me.Invoke(New MethodInvoker(Sub()
                                         PnlBottomForm.BackColor = Color.LightCoral
                                         PicNotificationOK.Image = My.Resources.icons8_cancel_40
@@ -661,6 +661,366 @@ Partial Public Class FrmXGaugeEdit
         End Try
 
 
+    End Sub
+
+    Private Sub FrmXGaugeEdit_Load(sender As Object, e As EventArgs) Handles Me.Load
+        ' The limit and timeout inputs follow their check boxes from the start.
+        ChkToleranceON_CheckedChanged(ChkToleranceON, EventArgs.Empty)
+        chkSleepON_CheckedChanged(chkSleepON, EventArgs.Empty)
+        If CboDirection.Items.Count = 0 Then CboDirection.Items.AddRange(New Object() {"+", "-"})
+        ReadGaugeInformation()
+        TmrReadings.Enabled = True
+    End Sub
+
+    ''' <summary>
+    ''' Asks the gauge for its information (&lt;info&gt;, as the main window's USB path does) and
+    ''' fills the labels and the settings panels. The reply's entries become wirelessArray, with
+    ''' the model (200X, 241X, 241X-B or TPX) in entry 3, where the readings' parse looks for it.
+    ''' </summary>
+    Private Function ReadGaugeInformation() As Boolean
+        Dim ReadingsOn As Boolean = TmrReadings.Enabled
+        TmrReadings.Enabled = False
+        Try
+            serialCOMDiscover.DiscardInBuffer()
+            serialCOMDiscover.Write("<info>" & vbCr)
+            Thread.Sleep(500)
+            strDataCOM1 = serialCOMDiscover.ReadExisting()
+            If Not GWHIZInfoCommand() Then
+                ShowUploadResult(False, "The Gauge Information was not received. Please resend.")
+                Return False
+            End If
+            ' The model is the gauge's type (entry 4) without the padding of its 8 characters.
+            Gauges = GaugeInfoType.TrimEnd("-"c).Trim()
+            wirelessArray = CType(_BLEAppArrayMessageINFO.Clone(), String())
+            wirelessArray(3) = Gauges
+
+            lblXGaugeFrmHeader.Text = Gauges
+            lblGaugeModelData.Text = Gauges
+            lblGaugeLabelData.Text = GaugeInfoLabel
+            lblGaugeSerialData.Text = GaugeInfoModel
+            lblFirmwareData.Text = GaugeInfoFirmware
+            lblFirmwareVersionData.Text = GaugeInfoFirmware
+            lblFirmwareDateTimeData.Text = GaugeInfoFirmwareDate
+            lblFormwareVersionDateData.Text = GaugeInfoFirmwareDate
+            lblRadioVersion.Text = GaugeInfoRadioVersion
+            If GaugeInfoForceUnits = "m" Then
+                lblGaugeUnitData.Text = "mm - Metric"
+                CboUnits.Text = "Millimeters"
+            ElseIf GaugeInfoForceUnits = "e" Then
+                lblGaugeUnitData.Text = "e - English"
+                CboUnits.Text = "Inches"
+            End If
+
+            ' Settings: the label, the sleep timeout (240 x the minutes shown, 0 when it never
+            ' sleeps), the gauge ID in the output (29) and ACK/NAK (27).
+            txtGaugeLabelValue.Text = GaugeInfoLabel
+            Dim TimeOut As Integer
+            If Integer.TryParse(GaugeInfoTimeout, TimeOut) Then
+                chkSleepON.Checked = TimeOut > 0
+                If TimeOut > 0 Then CboTimeOut.Text = CStr(TimeOut \ 240)
+            End If
+            If wirelessArray.Length > 29 Then
+                chkSerialON.Checked = wirelessArray(29).Trim() = "y"
+                chkCOMON.Checked = wirelessArray(27).Trim() = "y"
+            End If
+
+            ' A 200X gives one reading; the others give a second, and a TPX has flush and gap.
+            lblReadingHeader2.Visible = Gauges <> "200X"
+            For Each TPControl As Control In New Control() {lblOffsetLabelFlush, txtOffsetFlush, lblOffsetLabelGap, txtOffsetGap, lblZeroFlush, lblZeroGap, ChkZeroGap}
+                TPControl.Visible = Gauges = "TPX"
+            Next
+            Return True
+        Catch ex As Exception
+            ShowUploadResult(False, "The Gauge Information was not received. Please resend.")
+            Return False
+        Finally
+            TmrReadings.Enabled = ReadingsOn
+        End Try
+    End Function
+
+    Private Sub btnDownloadSettings_Click(sender As Object, e As EventArgs) Handles btnDownloadSettings.Click
+        Me.Cursor = Cursors.WaitCursor
+        If ReadGaugeInformation() Then ShowUploadResult(True, "Gauge settings downloaded...")
+        Me.Cursor = Cursors.Default
+    End Sub
+
+    Private Sub btnUSBConnection_Click(sender As Object, e As EventArgs) Handles btnUSBConnection.Click
+        Me.Cursor = Cursors.WaitCursor
+        If ReadGaugeInformation() Then ShowUploadResult(True, "Gauge Information received from " & Gauges & ".")
+        Me.Cursor = Cursors.Default
+    End Sub
+
+    ''' <summary>
+    ''' Reads what the gauge sent since the last tick: its readings (distance, and for 241X, 241X-B
+    ''' and TPX the temperature) go to the reading labels and the readings grid. Every 30 seconds,
+    ''' and on the first tick, &lt;batt_percent&gt; is sent, and the next tick reads the percent.
+    ''' </summary>
+    Private Sub TmrReadings_Tick(sender As Object, e As EventArgs) Handles TmrReadings.Tick
+        ' While an upload waits for its reply (SendCommandAndWatchForNAK holds the port), the tick
+        ' leaves the port alone.
+        If TmrReadingsBusy OrElse Monitor.IsEntered(serialCOMDiscover) Then Exit Sub
+        TmrReadingsBusy = True
+        Try
+            Dim SerialPortData As String = If(serialCOMDiscover.BytesToRead > 0, serialCOMDiscover.ReadExisting(), "").Replace(Chr(6), "")
+            For Each Line As String In SerialPortData.Split(New Char() {ControlChars.Cr, ControlChars.Lf}, StringSplitOptions.RemoveEmptyEntries)
+                Line = Line.Trim()
+                Dim Percent As Integer
+                If ReadingStage = 1 AndAlso Integer.TryParse(Line, Percent) Then
+                    strDataBatteryLevel = Line
+                    BatterLevelData = Line
+                    lblbatteryPercentage.Text = BatterLevelData & " %"
+                    ReadingStage = 0
+                ElseIf Line <> String.Empty Then
+                    GaugeRequestTime = Date.Now
+                    _WGaugeArrayMessageData = Line.Split({","c}, StringSplitOptions.RemoveEmptyEntries)
+                    Dim SerialPortDataDistance As String = _WGaugeArrayMessageData(0)
+                    Dim SerialPortDataTemperature As String = If(_WGaugeArrayMessageData.Length > 1, _WGaugeArrayMessageData(1), "N/A")
+                    lblReadingHeader1.Text = SerialPortDataDistance
+                    If Gauges <> "200X" Then lblReadingHeader2.Text = SerialPortDataTemperature
+                    lblDateTimeData.Text = GaugeRequestTime.ToString("MM/dd/yyyy HH:mm:ss")
+                    GridViewXGaugeData.Rows.Add({lblDateTimeData.Text, SerialPortDataDistance, If(Gauges <> "200X", SerialPortDataTemperature, ""), BatterLevelData})
+                End If
+            Next
+
+            If (Date.Now - BatteryRequestTime).TotalSeconds >= 30 Then
+                serialCOMDiscover.Write("<batt_percent>")
+                BatteryRequestTime = Date.Now
+                ReadingStage = 1
+            End If
+        Catch ex As Exception
+        Finally
+            TmrReadingsBusy = False
+        End Try
+    End Sub
+
+    Private Sub btnZero_Click(sender As Object, e As EventArgs) Handles btnZero.Click
+        If SendCommandAndWatchForNAK("<zero>") Then
+            ShowUploadResult(True, "Gauge reading zeroed...")
+        Else
+            ShowUploadResult(False, "Device rejected the zero.")
+        End If
+    End Sub
+
+    Private Sub ChkToleranceON_CheckedChanged(sender As Object, e As EventArgs) Handles ChkToleranceON.CheckedChanged
+        ' The limits can only be entered while tolerance is checked.
+        txtLimitNeg.Enabled = ChkToleranceON.Checked
+        txtGaugeLabel.Enabled = ChkToleranceON.Checked
+        lblLimitHI.Visible = ChkToleranceON.Checked
+        txtGaugeLabel.Visible = ChkToleranceON.Checked
+    End Sub
+
+    ''' <summary>
+    ''' The gauge panel: label, sleep timeout, tolerance and its limits (HI in txtGaugeLabel, LO in
+    ''' txtLimitNeg), zero lock, the TPX flush and gap offsets, and the direction. Each is sent as it
+    ''' passes its check; a NAK marks the field and ends the upload.
+    ''' </summary>
+    Private Function UploadGaugeSettings() As Boolean
+        For Each Field As Control In New Control() {txtGaugeLabelValue, CboTimeOut, txtGaugeLabel, txtLimitNeg, txtOffsetFlush, txtOffsetGap, CboDirection}
+            Field.BackColor = SystemColors.Window
+        Next
+
+        If Not SendCommandAndWatchForNAK($"<label,{txtGaugeLabelValue.Text.Trim()}>") Then
+            ShowNAKUI(txtGaugeLabelValue, "Device rejected gauge label.")
+            Return False
+        End If
+
+        Dim TimeOut As Integer = 0
+        If chkSleepON.Checked AndAlso Not Integer.TryParse(CboTimeOut.Text, TimeOut) Then
+            ShowNAKUI(CboTimeOut, "Invalid sleep time.")
+            Return False
+        End If
+        If Not SendCommandAndWatchForNAK($"<timeout,{TimeOut}>") Then
+            ShowNAKUI(CboTimeOut, "Device rejected sleep time.")
+            Return False
+        End If
+
+        If ChkToleranceON.Checked Then
+            Dim LimitHI, LimitLO As Decimal
+            If Not Decimal.TryParse(txtGaugeLabel.Text, LimitHI) Then
+                ShowNAKUI(txtGaugeLabel, "Invalid limit (HI).")
+                Return False
+            End If
+            If Not Decimal.TryParse(txtLimitNeg.Text, LimitLO) Then
+                ShowNAKUI(txtLimitNeg, "Invalid limit (LO).")
+                Return False
+            End If
+            X200XUpperLimit = LimitHI.ToString(CultureInfo.InvariantCulture)
+            X200XNegativeLimit = LimitLO.ToString(CultureInfo.InvariantCulture)
+            If Not SendCommandAndWatchForNAK($"<tolerance,y,{X200XNegativeLimit},{X200XUpperLimit}>") Then
+                ShowNAKUI(txtLimitNeg, "Device rejected tolerance limits.")
+                Return False
+            End If
+        ElseIf Not SendCommandAndWatchForNAK("<tolerance,n>") Then
+            ShowNAKUI(txtLimitNeg, "Device rejected tolerance.")
+            Return False
+        End If
+
+        If Not SendCommandAndWatchForNAK($"<zero_lock,{If(ChkZeroLockON.Checked, "y", "n")}>") Then
+            ShowNAKUI(txtGaugeLabelValue, "Device rejected zero lock.")
+            Return False
+        End If
+
+        If txtOffsetFlush.Visible Then
+            Dim OffsetFlush, OffsetGap As Decimal
+            If Not Decimal.TryParse(txtOffsetFlush.Text, OffsetFlush) Then
+                ShowNAKUI(txtOffsetFlush, "Invalid flush offset.")
+                Return False
+            End If
+            If Not Decimal.TryParse(txtOffsetGap.Text, OffsetGap) Then
+                ShowNAKUI(txtOffsetGap, "Invalid gap offset.")
+                Return False
+            End If
+            X200OffsetFlush = OffsetFlush.ToString(CultureInfo.InvariantCulture)
+            X200Offsetgap = OffsetGap.ToString(CultureInfo.InvariantCulture)
+            If Not SendCommandAndWatchForNAK($"<offset,f,{X200OffsetFlush}>") Then
+                ShowNAKUI(txtOffsetFlush, "Device rejected flush offset.")
+                Return False
+            End If
+            If Not SendCommandAndWatchForNAK($"<offset,g,{X200Offsetgap}>") Then
+                ShowNAKUI(txtOffsetGap, "Device rejected gap offset.")
+                Return False
+            End If
+        End If
+
+        If CboDirection.Text <> String.Empty AndAlso Not SendCommandAndWatchForNAK($"<direction,{CboDirection.Text}>") Then
+            ShowNAKUI(CboDirection, "Device rejected direction.")
+            Return False
+        End If
+        Return True
+    End Function
+
+    ''' <summary>
+    ''' The display panel: units (m or e, as the gauge information gives them), inverted
+    ''' background and screen auto flip.
+    ''' </summary>
+    Private Function UploadDisplaySettings() As Boolean
+        CboUnits.BackColor = SystemColors.Window
+        If CboUnits.Text <> "Millimeters" AndAlso CboUnits.Text <> "Inches" Then
+            ShowNAKUI(CboUnits, "Choose the units.")
+            Return False
+        End If
+        If Not SendCommandAndWatchForNAK($"<f_units,{If(CboUnits.Text = "Inches", "e", "m")}>") Then
+            ShowNAKUI(CboUnits, "Device rejected units.")
+            Return False
+        End If
+        If Not SendCommandAndWatchForNAK($"<invert,{If(chkInvert.Checked, "y", "n")}>") Then
+            ShowNAKUI(CboUnits, "Device rejected invert background.")
+            Return False
+        End If
+        If Not SendCommandAndWatchForNAK($"<auto_flip,{If(ChkScreenAutoFlip.Checked, "y", "n")}>") Then
+            ShowNAKUI(CboUnits, "Device rejected screen auto flip.")
+            Return False
+        End If
+        Return True
+    End Function
+
+    ''' <summary>
+    ''' The communication panel: the gauge serial in the output, the end of line (as the G-Force
+    ''' screen sends it) and ACK/NAK.
+    ''' </summary>
+    Private Function UploadCommunicationSettings() As Boolean
+        cboEOL.BackColor = SystemColors.Window
+        Dim strSendEOL As String = Nothing
+        If cboEOL.Text = "CR" Then strSendEOL = "cr"
+        If cboEOL.Text = "CR+LF" Then strSendEOL = "crlf"
+        If cboEOL.Text = "TAB" Then strSendEOL = "tab"
+
+        If Not SendCommandAndWatchForNAK($"<gid,{If(chkSerialON.Checked, "y", "n")}>") Then
+            ShowNAKUI(cboEOL, "Device rejected gauge serial.")
+            Return False
+        End If
+        If strSendEOL IsNot Nothing AndAlso Not SendCommandAndWatchForNAK($"<eol,{strSendEOL}>") Then
+            ShowNAKUI(cboEOL, "Device rejected end of line.")
+            Return False
+        End If
+        If Not SendCommandAndWatchForNAK($"<ack_req,{If(chkCOMON.Checked, "y", "n")}>") Then
+            ShowNAKUI(cboEOL, "Device rejected ACK/NAK.")
+            Return False
+        End If
+        Return True
+    End Function
+
+    Private Sub btnGaugeSettings_Click(sender As Object, e As EventArgs) Handles btnGaugeSettings.Click
+        If UploadGaugeSettings() Then ShowUploadResult(True, "Gauge settings updated successfully...")
+    End Sub
+
+    Private Sub btnDidplay_Click(sender As Object, e As EventArgs) Handles btnDidplay.Click
+        If UploadDisplaySettings() Then ShowUploadResult(True, "Display settings updated successfully...")
+    End Sub
+
+    Private Sub btnGaugeCommunication_Click(sender As Object, e As EventArgs) Handles btnGaugeCommunication.Click
+        If UploadCommunicationSettings() Then ShowUploadResult(True, "Communication settings updated successfully...")
+    End Sub
+
+    Private Sub btnUploadSettings_Click(sender As Object, e As EventArgs) Handles btnUploadSettings.Click
+        If UploadGaugeSettings() AndAlso UploadDisplaySettings() AndAlso UploadCommunicationSettings() Then
+            ShowUploadResult(True, "All settings updated successfully...")
+        End If
+    End Sub
+
+    ''' <summary>
+    ''' Writes the gauge's information and settings, as the screen shows them, to a text file in the
+    ''' folder btnbrowse opens.
+    ''' </summary>
+    Private Sub btnExportSettings_Click(sender As Object, e As EventArgs) Handles btnExportSettings.Click
+        Try
+            If Not Directory.Exists("C:\ProgramData\EVDARIA Corporation\") Then
+                Directory.CreateDirectory("C:\ProgramData\EVDARIA Corporation\")
+            End If
+            Dim FilePath As String = "C:\ProgramData\EVDARIA Corporation\" & "XGaugeSettings_" & DateTime.Now.ToString("MMddyyyy_HHmmss") & ".txt"
+            Using LogFile As New StreamWriter(FilePath)
+                LogFile.Write("Gauge Model: " & lblGaugeModelData.Text & vbCrLf)
+                LogFile.Write("Gauge Label: " & lblGaugeLabelData.Text & vbCrLf)
+                LogFile.Write("Gauge Serial: " & lblGaugeSerialData.Text & vbCrLf)
+                LogFile.Write("Firmware Version: " & lblFirmwareData.Text & vbCrLf)
+                LogFile.Write("Firmware Date: " & lblFirmwareDateTimeData.Text & vbCrLf)
+                LogFile.Write("Radio Version: " & lblRadioVersion.Text & vbCrLf)
+                LogFile.Write("Gauge Units: " & lblGaugeUnitData.Text & vbCrLf)
+                LogFile.Write("Battery Level: " & lblbatteryPercentage.Text & vbCrLf)
+                LogFile.Write("Auto Sleep: " & If(chkSleepON.Checked, CboTimeOut.Text & " mins", "Off") & vbCrLf)
+                LogFile.Write("Tolerance: " & If(ChkToleranceON.Checked, txtLimitNeg.Text & " / " & txtGaugeLabel.Text, "Off") & vbCrLf)
+                LogFile.Write("Zero Lock: " & If(ChkZeroLockON.Checked, "On", "Off") & vbCrLf)
+                If txtOffsetFlush.Visible Then LogFile.Write("Offset (F/G): " & txtOffsetFlush.Text & " / " & txtOffsetGap.Text & vbCrLf)
+                LogFile.Write("Polarity: " & CboDirection.Text & vbCrLf)
+                LogFile.Write("Units: " & CboUnits.Text & vbCrLf)
+                LogFile.Write("Invert Background: " & If(chkInvert.Checked, "On", "Off") & vbCrLf)
+                LogFile.Write("Screen Auto Flip: " & If(ChkScreenAutoFlip.Checked, "On", "Off") & vbCrLf)
+                LogFile.Write("Gauge Serial Sent: " & If(chkSerialON.Checked, "On", "Off") & vbCrLf)
+                LogFile.Write("EOL Packet: " & cboEOL.Text & vbCrLf)
+                LogFile.Write("ACK/NAK: " & If(chkCOMON.Checked, "On", "Off") & vbCrLf)
+            End Using
+            ShowUploadResult(True, "Gauge settings exported to " & FilePath)
+        Catch ex As Exception
+            ShowUploadResult(False, "The gauge settings could not be exported.")
+        End Try
+    End Sub
+
+    Private Sub PicGaugeInfo_Click(sender As Object, e As EventArgs) Handles PicGaugeInfo.Click
+        btnInfo_Click(sender, e)
+    End Sub
+
+    Private Sub PicXGaugeFrmHeader_Click(sender As Object, e As EventArgs) Handles PicXGaugeFrmHeader.Click
+        ' Puts back what btnInfo_Click moved: the picture to its place, the panel hidden, and the
+        ' small info picture to open it again.
+        PnlAdditionalInfo.Visible = False
+        PicXGaugeFrmHeader.Location = New Point(781, 9)
+        PnlAdditionalInfo.Location = New Point(434, 9)
+        PicGaugeInfo.Visible = True
+    End Sub
+
+    ''' <summary>
+    ''' The notification the uploads show: green with OK, or red with cancel, hidden again by
+    ''' TmrUploadNotifications 2500 ms later.
+    ''' </summary>
+    Private Sub ShowUploadResult(accepted As Boolean, message As String)
+        PnlBottomForm.BackColor = If(accepted, Color.LightGreen, Color.LightCoral)
+        PicNotificationOK.Image = If(accepted, My.Resources.icons8_ok_40, My.Resources.icons8_cancel_40)
+        PicNotificationOK.Visible = True
+        lblUploadMessage.Visible = True
+        lblUploadMessage.Text = message
+        TmrUploadNotifications.Stop()
+        TmrUploadNotifications.Interval = 2500
+        TmrUploadNotifications.Start()
     End Sub
 
 End Class
