@@ -63,10 +63,6 @@ Namespace SerialStandIn
                 SerialDataReceivedEventArgs)
         End Function
 
-        Protected Overrides Sub Dispose(disposing As Boolean)
-            If disposing Then Poll.Dispose()
-            MyBase.Dispose(disposing)
-        End Sub
     End Class
 
 End Namespace

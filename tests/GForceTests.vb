@@ -1,4 +1,3 @@
-Imports System.Diagnostics
 Imports System.IO
 Imports System.Reflection
 Imports System.Runtime.Serialization.Formatters.Binary
@@ -7,58 +6,29 @@ Imports Xunit
 Namespace Wireless_Utility.Tests
 
     ''' <summary>
-    ''' The device stand-in (stubs/start.sh --device-only, BLE dongle with two G-Force gauges) on a
-    ''' pty, with serialCOMDiscover open on it, shared by the G-Force and chart tests.
+    ''' The G-Force gauge screen (FrmEditGauges) and its charts (FrmCharts), with the device stand-in
+    ''' answering a bare &lt;info&gt; as the BLE dongle's connected G-Force gauge (mode all).
     ''' </summary>
-    Public Class GForceDevice
-        Implements IDisposable
-        Private ReadOnly Starter As Process
+    <Collection("Device")>
+    Public Class GForceTests
 
-        Public Sub New()
-            Dim root = Path.GetFullPath(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "..", "..", "..", ".."))
-            Dim info As New ProcessStartInfo("bash", Path.Combine(root, "stubs", "start.sh") & " --device-only --mode ble --port /dev/ttyUSB" & (40 + Process.GetCurrentProcess().Id Mod 50)) With {
-                .UseShellExecute = False, .RedirectStandardOutput = True}
-            Starter = Process.Start(info)
-            Dim port As String = Nothing
-            Do
-                Dim line = Starter.StandardOutput.ReadLine()
-                If line Is Nothing Then Exit Do
-                If line.StartsWith("PORT=") Then port = line.Substring(5)
-                If line.StartsWith("LOG=") Then Exit Do
-            Loop
-            If serialCOMDiscover.IsOpen Then serialCOMDiscover.Close()
-            serialCOMDiscover.PortName = port
-            serialCOMDiscover.BaudRate = 9600
-            serialCOMDiscover.Open()
+        Public Sub New(Device As DeviceFixture)
+            Device.Send("mode all")
+            Device.Open()
+            USBConnectionActive = True
             BLEAppAssociatedGaugeList.Clear()
             BLEAppAssociatedGaugeList.Add("GFORCE01A1B2C3")
         End Sub
 
-        Public Sub Dispose() Implements IDisposable.Dispose
-            serialCOMDiscover.Close()
-            Starter.Kill()
-        End Sub
-    End Class
-
-    Public Class GForceTests
-        Implements IClassFixture(Of GForceDevice)
-
-        Public Sub New(device As GForceDevice)
-            USBConnectionActive = True
+        ' The handler of a control with no click of its own to perform (picture box, chart, timer, link).
+        Private Shared Sub Handler(form As Object, name As String, Optional e As EventArgs = Nothing)
+            form.GetType().GetMethod(name, BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(form, New Object() {form, If(e, EventArgs.Empty)})
         End Sub
 
-        Private Shared Function Ctl(form As Form, name As String) As Object
-            Return form.GetType().GetProperty(name, BindingFlags.Instance Or BindingFlags.Public Or BindingFlags.NonPublic).GetValue(form)
+        ' FrmEditGauges's tab control is Private.
+        Private Shared Function Tabs(f As FrmEditGauges) As Infragistics.Win.UltraWinTabControl.UltraTabControl
+            Return CType(f.GetType().GetProperty("UltraTabControl1", BindingFlags.Instance Or BindingFlags.NonPublic).GetValue(f), Infragistics.Win.UltraWinTabControl.UltraTabControl)
         End Function
-
-        Private Shared Function Chart(form As Form, name As String) As System.Windows.Forms.DataVisualization.Charting.Chart
-            Return CType(Ctl(form, name), System.Windows.Forms.DataVisualization.Charting.Chart)
-        End Function
-
-        Private Shared Sub Handler(form As Object, name As String)
-            Dim m = form.GetType().GetMethod(name, BindingFlags.Instance Or BindingFlags.NonPublic)
-            m.Invoke(form, If(m.GetParameters().Length = 0, Nothing, New Object() {form, If(m.GetParameters()(1).ParameterType Is GetType(EventArgs), EventArgs.Empty, Nothing)}))
-        End Sub
 
         Private Shared Function OpenedGauge() As FrmEditGauges
             Dim f As New FrmEditGauges
@@ -75,32 +45,32 @@ Namespace Wireless_Utility.Tests
         <Fact>
         Public Sub G1_OpeningReadsTheGaugeInformation()
             Dim f = OpenedGauge()
-            Assert.Equal("All Gauge Settings loaded correctly.", CType(Ctl(f, "lblGaugeEditScreenPageStatusText"), Label).Text)
-            Assert.Equal(_BLEAppArrayMessageINFO(6), CType(Ctl(f, "lblGaugeLabel"), Label).Text)
-            Assert.True(CType(Ctl(f, "TmrCheckBatt"), Timer).Enabled)
+            Assert.Equal("All Gauge Settings loaded correctly.", f.lblGaugeEditScreenPageStatusText.Text)
+            Assert.Equal(_BLEAppArrayMessageINFO(6), f.lblGaugeLabel.Text)
+            Assert.True(f.TmrCheckBatt.Enabled)
             f.Close()
         End Sub
 
         <Fact>
         Public Sub G2_UploadedSettingsComeBackInTheNextInfo()
             Dim f = OpenedGauge()
-            CType(Ctl(f, "cboTimeout"), ComboBox).Text = "7"
-            Handler(f, "btnUploadSettings_Click")
-            Handler(f, "ToolstripbtnGaugeReset_Click")
-            Assert.Equal("7", CType(Ctl(f, "lblTimeOut"), Label).Text)
-            Handler(f, "BtnParameterDefaults_Click")
-            Handler(f, "ToolstripbtnGaugeReset_Click")
-            Assert.NotEqual("7", CType(Ctl(f, "lblTimeOut"), Label).Text)
+            f.cboTimeout.Text = "7"
+            f.btnUploadSettings.PerformClick()
+            f.ToolstripbtnGaugeReset.PerformClick()
+            Assert.Equal("7", f.lblTimeOut.Text)
+            f.BtnParameterDefaults.PerformClick()
+            f.ToolstripbtnGaugeReset.PerformClick()
+            Assert.NotEqual("7", f.lblTimeOut.Text)
             f.Close()
         End Sub
 
         <Fact>
         Public Sub G3_LoadModelsFillsTheGridAndTheExportList()
             Dim f = OpenedGauge()
-            Handler(f, "UpdateGaugeEditGrid")
-            Dim grid = CType(Ctl(f, "DataGridView1"), DataGridView)
+            f.btnDownload.PerformClick()
+            Dim grid = f.DataGridView1
             Assert.Equal(50, grid.Rows.Count - If(grid.AllowUserToAddRows, 1, 0))
-            CType(Ctl(f, "UltraTabControl1"), Infragistics.Win.UltraWinTabControl.UltraTabControl).Tabs(3).Selected = True
+            Tabs(f).Tabs(3).Selected = True
             Assert.True(grid.Visible)
             Assert.Equal(10, _GForceArrayList.Count)
             Assert.Equal(46, CType(_GForceArrayList(0), String()).Length)
@@ -110,13 +80,13 @@ Namespace Wireless_Utility.Tests
         <Fact>
         Public Sub G4_UserListDownloadsAndUploads()
             Dim f = OpenedGauge()
-            Handler(f, "TSUserDownload_Click")
-            Dim users = CType(Ctl(f, "DataGridUsers"), DataGridView)
-            Assert.Equal("All G-Force User list loaded correctly.", CType(Ctl(f, "lblGaugeEditScreenPageStatusText"), Label).Text)
+            f.TSUserDownload.PerformClick()
+            Dim users = f.DataGridUsers
+            Assert.Equal("All G-Force User list loaded correctly.", f.lblGaugeEditScreenPageStatusText.Text)
             Assert.False(CStr(users.Rows(0).Cells(0).Value).Contains("_A"))
             users.Rows(1).Cells(0).Value = "ZED"
-            Handler(f, "TSUserUpload_Click")
-            Handler(f, "TSUserDownload_Click")
+            f.TSUserUpload.PerformClick()
+            f.TSUserDownload.PerformClick()
             Assert.Equal("ZED", CStr(users.Rows(1).Cells(0).Value))
             f.Close()
         End Sub
@@ -125,30 +95,29 @@ Namespace Wireless_Utility.Tests
         Public Sub G5_BatteryPollShowsTheLevel()
             Dim f = OpenedGauge()
             Handler(f, "TmrCheckBatt_Tick")
-            Assert.Equal("Battery Status: 87 %", CType(Ctl(f, "lblBatteryLevel"), Label).Text)
-            Assert.True(CType(Ctl(f, "IMGBatteryLevel"), PictureBox).Visible)
+            Assert.Equal("Battery Status: 87 %", f.lblBatteryLevel.Text)
+            Assert.True(f.IMGBatteryLevel.Visible)
             f.Close()
         End Sub
 
         <Fact>
         Public Sub G6_TabsShowTheRecordCountAndTheLists()
             Dim f = OpenedGauge()
-            Dim tabs = CType(Ctl(f, "UltraTabControl1"), Infragistics.Win.UltraWinTabControl.UltraTabControl)
-            tabs.Tabs(3).Selected = True
-            Assert.True(CType(Ctl(f, "PnlRecordCount"), Panel).Visible)
-            tabs.Tabs(4).Selected = True
-            Assert.False(CType(Ctl(f, "PnlRecordCount"), Panel).Visible)
-            Assert.True(CType(Ctl(f, "TSShift"), ToolStrip).Visible)
-            Assert.True(CType(Ctl(f, "DataGridLines"), DataGridView).Height > 100)
+            Tabs(f).Tabs(3).Selected = True
+            Assert.True(f.PnlRecordCount.Visible)
+            Tabs(f).Tabs(4).Selected = True
+            Assert.False(f.PnlRecordCount.Visible)
+            Assert.True(f.TSShift.Visible)
+            Assert.True(f.DataGridLines.Height > 100)
             f.Close()
         End Sub
 
         <Fact>
         Public Sub G7_CurveDownloadOpensTheCharts()
             Dim f = OpenedGauge()
-            Handler(f, "ToolstripbtnGaugeCharts2_Click")
+            f.ToolstripbtnGaugeCharts2.PerformClick()
             Dim charts = Application.OpenForms.OfType(Of FrmCharts)().Last()
-            Assert.Equal(350, Chart(charts, "GUVelocityChart").Series(0).Points.Count)
+            Assert.Equal(350, charts.GUVelocityChart.Series(0).Points.Count)
             charts.Close()
             f.Close()
         End Sub
@@ -156,9 +125,9 @@ Namespace Wireless_Utility.Tests
         <Fact>
         Public Sub G8_EndOfLineIsAcknowledged()
             Dim f = OpenedGauge()
-            CType(Ctl(f, "cboEOLItems"), ComboBox).Text = "CR+LF"
-            Handler(f, "ToolStripButton4_Click")
-            Assert.Contains("End Of Line Command..- OK", CType(Ctl(f, "LstStatusWindow"), ListBox).Items.Cast(Of String)())
+            f.cboEOLItems.Text = "CR+LF"
+            f.ToolStripButton4.PerformClick()
+            Assert.Contains("End Of Line Command..- OK", f.LstStatusWindow.Items.Cast(Of String)())
             f.Close()
         End Sub
 
@@ -193,9 +162,9 @@ Namespace Wireless_Utility.Tests
         <Fact>
         Public Sub C1_OpeningPlotsTheCurve()
             Dim c = OpenedCharts()
-            Assert.Equal(350, Chart(c, "GUVelocityChart").Series(0).Points.Count)
-            Assert.Equal("VD 1.2", CType(Ctl(c, "lblVelVD"), Label).Text)
-            Assert.Equal("Velocity (m/s)", Chart(c, "GUVelocityChart").ChartAreas(0).AxisY.Title)
+            Assert.Equal(350, c.GUVelocityChart.Series(0).Points.Count)
+            Assert.Equal("VD 1.2", c.lblVelVD.Text)
+            Assert.Equal("Velocity (m/s)", c.GUVelocityChart.ChartAreas(0).AxisY.Title)
             c.Close()
         End Sub
 
@@ -203,20 +172,20 @@ Namespace Wireless_Utility.Tests
         Public Sub C2_DownloadAndResetReplot()
             Dim c = OpenedCharts()
             Handler(c, "btnDownloadForce_Click")
-            Assert.Equal(350, Chart(c, "GUForceChart").Series(0).Points.Count)
-            Chart(c, "GUVelocityChart").Series(0).Points.Clear()
+            Assert.Equal(350, c.GUForceChart.Series(0).Points.Count)
+            c.GUVelocityChart.Series(0).Points.Clear()
             Handler(c, "btnResetVel_Click")
-            Assert.Equal(350, Chart(c, "GUVelocityChart").Series(0).Points.Count)
+            Assert.Equal(350, c.GUVelocityChart.Series(0).Points.Count)
             c.Close()
         End Sub
 
         <Fact>
         Public Sub C3_XAxisSwitchesToSeconds()
             Dim c = OpenedCharts()
-            CType(Ctl(c, "CboFormChoiceSetup"), ComboBox).Text = "Time"
-            Handler(c, "LnkRequestChangeYES_LinkClicked")
+            c.CboFormChoiceSetup.Text = "Time"
+            Handler(c, "LnkRequestChangeYES_LinkClicked", New LinkLabelLinkClickedEventArgs(New LinkLabel.Link()))
             Assert.True(XAxisTime)
-            Assert.Equal(349 * 0.005, Chart(c, "GUVelocityChart").Series(0).Points(349).XValue, 6)
+            Assert.Equal(349 * 0.005, c.GUVelocityChart.Series(0).Points(349).XValue, 6)
             XAxisTime = False
             XAxisSlots = True
             c.Close()
@@ -227,12 +196,12 @@ Namespace Wireless_Utility.Tests
             Dim c = OpenedCharts()
             Handler(c, "GUVelocityChart_Click")
             Handler(c, "GUForceChart_Click")
-            Assert.True(CType(Ctl(c, "btnAddChart"), Button).Visible)
-            Handler(c, "btnAddChart_Click")
-            Assert.True(CType(Ctl(c, "GUDualCharts"), Control).Visible)
-            Assert.Equal(350, Chart(c, "GUDualCharts").Series(1).Points.Count)
-            Handler(c, "btnCloseDualCharts_Click")
-            Assert.False(CType(Ctl(c, "GUDualCharts"), Control).Visible)
+            Assert.True(c.btnAddChart.Visible)
+            c.btnAddChart.PerformClick()
+            Assert.True(c.GUDualCharts.Visible)
+            Assert.Equal(350, c.GUDualCharts.Series(1).Points.Count)
+            c.btnCloseDualCharts.PerformClick()
+            Assert.False(c.GUDualCharts.Visible)
             c.Close()
         End Sub
 
@@ -243,9 +212,9 @@ Namespace Wireless_Utility.Tests
             Handler(c, "btnExpandScreenVel_Click")
             Dim expanded = Application.OpenForms.OfType(Of PnlToolbarForm)().Last()
             Assert.False(c.Visible)
-            Assert.Equal(350, Chart(expanded, "ExpandedChartView").Series(0).Points.Count)
-            Handler(expanded, "btnIncreaseLine_Click")
-            Handler(expanded, "btnClose_Click")
+            Assert.Equal(350, expanded.ExpandedChartView.Series(0).Points.Count)
+            expanded.btnIncreaseLine.PerformClick()
+            expanded.btnClose.PerformClick()
             Assert.True(c.Visible)
             c.Close()
         End Sub
@@ -253,9 +222,9 @@ Namespace Wireless_Utility.Tests
         <Fact>
         Public Sub C7_ResetClearsTheCharts()
             Dim c = OpenedCharts()
-            Handler(c, "btnResetChartForm_Click")
-            Assert.Equal(0, Chart(c, "GUVelocityChart").Series(0).Points.Count)
-            Assert.False(CType(Ctl(c, "btnResetChartForm"), Button).Visible)
+            c.btnResetChartForm.PerformClick()
+            Assert.Equal(0, c.GUVelocityChart.Series(0).Points.Count)
+            Assert.False(c.btnResetChartForm.Visible)
             c.Close()
         End Sub
 

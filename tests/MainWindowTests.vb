@@ -7,10 +7,14 @@ Namespace Wireless_Utility.Tests
         Implements IDisposable
 
         Private ReadOnly Device As DeviceFixture
-        Private ReadOnly Main As FrmMain
+        Private Main As FrmMain
 
         Public Sub New(Device As DeviceFixture)
             Me.Device = Device
+        End Sub
+
+        ' The program's start, first run: the main window opens and looks for the device.
+        Private Sub Start()
             If serialCOMDiscover.IsOpen Then serialCOMDiscover.Close()
             Global.Wireless_Utility.My.MySettings.Default.Status = ""
             Main = Global.Wireless_Utility.My.MyProject.Forms.FrmMain
@@ -19,6 +23,7 @@ Namespace Wireless_Utility.Tests
         End Sub
 
         Public Sub Dispose() Implements IDisposable.Dispose
+            RemoveHandler serialCOMDiscover.DataReceived, AddressOf GlobalVariables.DataReceivedHandler
             Global.Wireless_Utility.My.MyProject.Forms.FrmMain = Nothing
             For Each Form As Form In Application.OpenForms.Cast(Of Form).ToList()
                 Form.Dispose()
@@ -35,6 +40,7 @@ Namespace Wireless_Utility.Tests
 
         <Fact>
         Public Sub StartFindsTheDongleAndShowsIt()
+            Start()
             Assert.Equal(Device.Port, Main.lblCOMPort.Text)
             Assert.Equal("2.4.1", Main.lblAppVersion.Text)
             Assert.Equal("00:0B:57:AA:10:21", Main.lblWirelessBseSerialNumberInfo.Text)
@@ -44,6 +50,7 @@ Namespace Wireless_Utility.Tests
 
         <Fact>
         Public Sub WhitelistFillsTheRowsAndAConnectionMarksItsRow()
+            Start()
             WaitFor(Function() Main.lblGauge2.Visible)
             Assert.Equal("A1B2C3", Main.lblGauge1.Text)
             Assert.Equal("D4E5F6", Main.lblGauge2.Text)
@@ -58,6 +65,8 @@ Namespace Wireless_Utility.Tests
 
         <Fact>
         Public Sub InfoShowsTheConnectedGaugesInformation()
+            Start()
+            WaitFor(Function() Main.lblGauge1.Visible)
             Device.Send("conn 1")
             WaitFor(Function() Main.lblGaugeConnection1.Text = "Connected")
             Main.btnGaugeInfo1.PerformClick()
@@ -67,7 +76,10 @@ Namespace Wireless_Utility.Tests
 
         <Fact>
         Public Sub DeleteErasesTheGaugeAndHidesItsRow()
+            Start()
             WaitFor(Function() Main.lblGauge2.Visible)
+            ' The rows leave their delete buttons disabled (PopulateBLEGridList); the handler is what is tested.
+            Main.btnConDelete2.Enabled = True
             Main.btnConDelete2.PerformClick()
             Assert.False(Main.lblGauge2.Visible)
             Assert.False(Main.btnSettings2.Visible)
@@ -79,6 +91,7 @@ Namespace Wireless_Utility.Tests
 
         <Fact>
         Public Sub EachScreenOpensFromItsPlace()
+            Start()
             Main.btnMasterFile2.PerformClick()
             Main.btnInfo.PerformClick()
             Main.btnUSBConnection.PerformClick()

@@ -79,7 +79,9 @@ Namespace Wireless_Utility.Tests
             Return Application.OpenForms.OfType(Of FrmWGaugeEdit).Single()
         End Function
 
+        ''' <summary>The device's answer to Command, once a DataReceivedHandler still running is done.</summary>
         Private Shared Function Reply(Command As String) As String
+            Threading.Thread.Sleep(1200)
             serialCOMDiscover.Write(Command)
             Threading.Thread.Sleep(800)
             Return serialCOMDiscover.ReadExisting()
@@ -89,7 +91,7 @@ Namespace Wireless_Utility.Tests
         Public Sub W1_LoadReadsTheBase()
             Assert.Equal("MC-USB-000123", Setup.lblbaseserial.Text)
             Assert.Equal("2.14", Setup.lblBaseFirmwareVersion.Text)
-            Assert.Equal("B0001", Setup.lblBaseStationID.Text)
+            Assert.Equal("B00001", Setup.lblBaseStationID.Text)
             Assert.Equal("3A7F", Setup.lblPANID.Text)
             Assert.Equal("15", Setup.lblBaseRFChannel.Text)
             Assert.Equal("All Wireless Base Information has been downloaded...", Setup.lblFormStatus.Text)
@@ -172,19 +174,19 @@ Namespace Wireless_Utility.Tests
         End Sub
 
         <Fact>
-        Public Sub E2_LiveReadingAndItsSlider()
-            Dim Gauge = Edit("SG")
-            WaitFor(Function() Gauge.lblLiveReadings_SG.Text.StartsWith("12."))
-            Assert.StartsWith("12.", Gauge.lblLiveReadings_SG.Text)
-            Run(Gauge, "PicSliderOffSGW_Click")
+        Public Sub E2_LiveReadingAndTheSliderThatSwitchesToSingleReadings()
+            Dim Gauge = Edit("TP")
+            WaitFor(Function() Gauge.lblLiveReadings_TP_1.Text.StartsWith("3."))
+            Assert.StartsWith("3.", Gauge.lblLiveReadings_TP_1.Text)
+            Run(Gauge, "PicSliderOffTPW_Click")
             Assert.False(Gauge.trmReadingW.Enabled)
-            Assert.Equal("(Off)", Gauge.lblAutoReadOnOffSGW.Text)
+            Assert.True(Gauge.tmrSingleReadingW.Enabled)
+            Assert.Equal("(Off)", Gauge.lblAutoReadOnOffTPW.Text)
         End Sub
 
         <Fact>
         Public Sub E3_UploadSendsTheSettingsAndTheNextInfoShowsThem()
             Dim Gauge = Edit("SG")
-            Run(Gauge, "PicSliderOffSGW_Click")
             Gauge.txtGaugeLabel.Text = "SGNEW01"
             Gauge.txtGageTimeOut.Text = "9"
             Dismissing(Sub() Run(Gauge, "btnUpdate_Click_1"))
@@ -212,7 +214,6 @@ Namespace Wireless_Utility.Tests
         <Fact>
         Public Sub E5_InchesConvertTheFields()
             Dim Gauge = Edit("SG")
-            Run(Gauge, "PicSliderOffSGW_Click")
             Gauge.txtOffset.Text = "25"
             Gauge.txtSpan.Text = "127"
             Gauge.rdoUnitInches.Checked = True

@@ -222,6 +222,8 @@ Partial Public Class FrmWGaugeEdit
 
         Finally
             _WGaugeEditLoad = False
+            SGFormLoaded = False
+            TPFormLoaded = False
         End Try
     End Sub
 
