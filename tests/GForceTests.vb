@@ -7,17 +7,25 @@ Namespace Wireless_Utility.Tests
 
     ''' <summary>
     ''' The G-Force gauge screen (FrmEditGauges) and its charts (FrmCharts), with the device stand-in
-    ''' answering a bare &lt;info&gt; as the BLE dongle's connected G-Force gauge (mode all).
+    ''' answering a bare &lt;info&gt; as the BLE dongle's connected G-Force gauge (mode ble).
     ''' </summary>
     <Collection("Device")>
     Public Class GForceTests
+        Implements IDisposable
+
+        Private ReadOnly Device As DeviceFixture
 
         Public Sub New(Device As DeviceFixture)
-            Device.Send("mode all")
+            Me.Device = Device
+            Device.Send("mode ble")
             Device.Open()
             USBConnectionActive = True
             BLEAppAssociatedGaugeList.Clear()
             BLEAppAssociatedGaugeList.Add("GFORCE01A1B2C3")
+        End Sub
+
+        Public Sub Dispose() Implements IDisposable.Dispose
+            Device.Send("mode all")
         End Sub
 
         ' The handler of a control with no click of its own to perform (picture box, chart, timer, link).

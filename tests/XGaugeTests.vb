@@ -40,10 +40,15 @@ Namespace Wireless_Utility.Tests
             Form.GetType().GetMethod(name, BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(Form, New Object() {Form, EventArgs.Empty})
         End Sub
 
-        ' The "Gauge Settings" tab, where the settings, time @ level and clock buttons are.
+        ' The "Gauge Settings" tab, where the settings and time @ level panels are.
         Private Sub SettingsTab()
             Form.UltraTabControl1.Tabs(1).Selected = True
             Application.DoEvents()
+        End Sub
+
+        Private Sub TimeAtLevelPanel()
+            SettingsTab()
+            Form.GaugeTimer.PerformClick()
         End Sub
 
         Private Function Message() As String
@@ -91,8 +96,8 @@ Namespace Wireless_Utility.Tests
 
         <Fact>
         Public Sub X4_SyncTimeSetsTheGaugeClock()
-            SettingsTab()
-            Form.btnSyncTime.PerformClick()
+            ' The screen keeps its clock button hidden.
+            Handler("btnSyncTime_Click")
             Assert.True(Form.PictureBox2.Visible)
             Assert.Matches("<- <set_time,\d\d,\d\d,\d\d,\d," & Now.ToString("MM,yyyy") & ">", File.ReadAllText(Log))
         End Sub
@@ -125,7 +130,7 @@ Namespace Wireless_Utility.Tests
 
         <Fact>
         Public Sub X6_TimeAtLevelIsSwitchedOnAndItsSettingsUploaded()
-            SettingsTab()
+            TimeAtLevelPanel()
             Form.BtnTimeAtLevelActive.PerformClick()
             Assert.True(Form.btnTimeAtLevelUpload.Enabled)
             Form.txtDwellTime.Text = "2"
@@ -138,7 +143,7 @@ Namespace Wireless_Utility.Tests
 
         <Fact>
         Public Sub X6_DwellValueTheGaugeRejectsIsMarked()
-            SettingsTab()
+            TimeAtLevelPanel()
             Form.BtnTimeAtLevelActive.PerformClick()
             Form.txtDwellTime.Text = "2"
             Form.txtLevelSensitivity.Text = "50"

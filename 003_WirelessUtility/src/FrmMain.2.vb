@@ -499,8 +499,10 @@ Partial Public Class FrmMain
                     For i As Integer = First + 1 To If(First < 0, -1, Lines.Length - 1)
                         BLEAppAssociatedGaugeList.Add(Lines(i).Trim())
                     Next
+                    MainWindow = Me
                     AddHandler serialCOMDiscover.DataReceived, AddressOf DataReceivedHandler
                     If My.Settings.Status = "Started" Then BLEDongleRunning() Else BLEDongleDetected()
+                    PopulateBLEGridList()
                     TmrConnectedGauges.Enabled = True
                     Exit Sub
                 End If
@@ -542,7 +544,7 @@ Partial Public Class FrmMain
     ''' Keeps the gauge rows current: when the whitelist grows or shrinks, the rows are laid out again.
     ''' </summary>
     Private Sub TmrConnectedGauges_Tick(sender As Object, e As EventArgs) Handles TmrConnectedGauges.Tick
-        Static ShownCount As Integer = -1
+        Static ShownCount As Integer = BLEAppAssociatedGaugeList.Count
         If BLEAppAssociatedGaugeList.Count <> ShownCount Then
             ShownCount = BLEAppAssociatedGaugeList.Count
             PopulateBLEGridList()
@@ -550,14 +552,17 @@ Partial Public Class FrmMain
     End Sub
 
     Private Sub BtnWireless_Click(sender As Object, e As EventArgs) Handles BtnWireless.Click
+        RemoveHandler serialCOMDiscover.DataReceived, AddressOf DataReceivedHandler
         FrmWSetup.Show()
     End Sub
 
     Private Sub btnSettings_Click(sender As Object, e As EventArgs) Handles btnSettings1.Click, btnSettings2.Click, btnSettings3.Click, btnSettings4.Click, btnSettings5.Click, btnSettings6.Click, btnSettings7.Click, btnSettings8.Click, btnGaugeSettings.Click
+        RemoveHandler serialCOMDiscover.DataReceived, AddressOf DataReceivedHandler
         FrmEditGauges.Show()
     End Sub
 
     Private Sub btnChart_Click(sender As Object, e As EventArgs) Handles btnVelocityChart.Click, btnDitanceChart.Click, btnForceChart.Click
+        RemoveHandler serialCOMDiscover.DataReceived, AddressOf DataReceivedHandler
         FrmCharts.Show()
     End Sub
 

@@ -87,7 +87,7 @@ Namespace Classes
 
         ' The main window that UpdateBLEBaseDevice joined to the dongle (DataReceivedHandler runs on
         ' the port's polling thread, where the default instance is another form).
-        Private MainWindow As FrmMain
+        Friend MainWindow As FrmMain
 #End Region
 
 #Region "Wireless base and gauges"
