@@ -6,7 +6,7 @@
 # (default /dev/ttyUSB9, needs write access to /dev), starts the stand-in on the other end and then
 # the program under Mono. Everything it started is stopped and removed on exit.
 #
-#   stubs/start.sh [--mode all|base|ble|usb] [--port /dev/ttyUSB9]
+#   stubs/start.sh [--mode all|base|ble|usb|gusb] [--port /dev/ttyUSB9]
 #   stubs/start.sh --device-only [--mode ...] [--port ...]
 #       starts only the device and prints PORT=, CONTROL=, PRELOAD=, LOG= lines, then stays until
 #       killed (TERM/INT); tests use it to reach the same pieces.

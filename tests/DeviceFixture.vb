@@ -13,7 +13,7 @@ Namespace Wireless_Utility.Tests
     Public Class DeviceFixture
         Implements IDisposable
 
-        Public ReadOnly Port As String = "/dev/ttyUSB8"
+        Public ReadOnly Port As String = If(Environment.GetEnvironmentVariable("WU_TEST_PORT"), "/dev/ttyUSB8")
         Public ReadOnly Control As String
         Private ReadOnly Script As Process
 

@@ -28,7 +28,8 @@ Namespace Wireless_Utility.Tests
             Device.Send("mode all")
         End Sub
 
-        ' The handler of a control with no click of its own to perform (picture box, chart, timer, link).
+        ' The handler of a control with no click of its own to perform (picture box, chart, timer, link)
+        ' or one the screen never shows or enables.
         Private Shared Sub Handler(form As Object, name As String, Optional e As EventArgs = Nothing)
             form.GetType().GetMethod(name, BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(form, New Object() {form, If(e, EventArgs.Empty)})
         End Sub
@@ -63,10 +64,11 @@ Namespace Wireless_Utility.Tests
         Public Sub G2_UploadedSettingsComeBackInTheNextInfo()
             Dim f = OpenedGauge()
             f.cboTimeout.Text = "7"
-            f.btnUploadSettings.PerformClick()
+            ' The upload and defaults buttons stay hidden, so their handlers are called.
+            Handler(f, "btnUploadSettings_Click")
             f.ToolstripbtnGaugeReset.PerformClick()
             Assert.Equal("7", f.lblTimeOut.Text)
-            f.BtnParameterDefaults.PerformClick()
+            Handler(f, "BtnParameterDefaults_Click")
             f.ToolstripbtnGaugeReset.PerformClick()
             Assert.NotEqual("7", f.lblTimeOut.Text)
             f.Close()
@@ -123,7 +125,8 @@ Namespace Wireless_Utility.Tests
         <Fact>
         Public Sub G7_CurveDownloadOpensTheCharts()
             Dim f = OpenedGauge()
-            f.ToolstripbtnGaugeCharts2.PerformClick()
+            ' The charts button is never enabled, so its handler is called.
+            Handler(f, "ToolstripbtnGaugeCharts2_Click")
             Dim charts = Application.OpenForms.OfType(Of FrmCharts)().Last()
             Assert.Equal(350, charts.GUVelocityChart.Series(0).Points.Count)
             charts.Close()

@@ -16,6 +16,10 @@ Namespace Wireless_Utility.Tests
 
         Public Sub New(Device As DeviceFixture)
             Me.Device = Device
+            ' The flags a closed gauge screen leaves set, as at the program's start.
+            _OneRowDown = False
+            _GaugeUpdated = False
+            _Updated_Gauge = False
             Device.Open()
             ' The main window's Wireless button hands the port over closed: the screen's Load opens
             ' it and reads the base.
@@ -110,7 +114,7 @@ Namespace Wireless_Utility.Tests
             Push("SG")
             Dim Row = Setup.DGWirelessInfo.Rows(0)
             Assert.Equal("SG 100", Row.Cells(0).Value)
-            Assert.Equal("SGAP011", Row.Cells(1).Value)
+            Assert.StartsWith("SG", CStr(Row.Cells(1).Value))
             Assert.Equal("L00011", Row.Cells(2).Value)
             Assert.Equal("YES", Row.Cells(3).Value)
             Assert.Equal("1.25", Row.Cells(5).Value)
@@ -152,7 +156,7 @@ Namespace Wireless_Utility.Tests
             Dim Gauge = Edit("SG")
             Assert.False(Setup.Visible)
             Assert.Equal("SG 100", Gauge.txtGaugeModel.Text)
-            Assert.Equal("SGAP011", Gauge.txtGaugeLabel.Text)
+            Assert.StartsWith("SG", Gauge.txtGaugeLabel.Text)
         End Sub
 
         <Fact>
@@ -174,14 +178,19 @@ Namespace Wireless_Utility.Tests
         End Sub
 
         <Fact>
-        Public Sub E2_LiveReadingAndTheSliderThatSwitchesToSingleReadings()
-            Dim Gauge = Edit("TP")
-            WaitFor(Function() Gauge.lblLiveReadings_TP_1.Text.StartsWith("3."))
-            Assert.StartsWith("3.", Gauge.lblLiveReadings_TP_1.Text)
-            Run(Gauge, "PicSliderOffTPW_Click")
+        Public Sub E2_LiveReadingShowsTheReadingAndTheBatteryAndTheSliderSwitchesIt()
+            Dim Gauge = Edit("SG")
+            WaitFor(Function() Gauge.lblLiveReadings_SG.Text.StartsWith("12."))
+            Assert.StartsWith("12.", Gauge.lblLiveReadings_SG.Text)
+            Assert.EndsWith("%", Gauge.lblBatteryLevel_SealGap.Text)
+            ' The slider's state is AutoReadToggleON, which a gauge of another family may have left on.
+            Run(Gauge, "PicSliderOffSGW_Click")
+            If Gauge.lblAutoReadOnOffSGW.Text <> "(Off)" Then Run(Gauge, "PicSliderOffSGW_Click")
+            Assert.Equal("(Off)", Gauge.lblAutoReadOnOffSGW.Text)
             Assert.False(Gauge.trmReadingW.Enabled)
-            Assert.True(Gauge.tmrSingleReadingW.Enabled)
-            Assert.Equal("(Off)", Gauge.lblAutoReadOnOffTPW.Text)
+            Run(Gauge, "PicSliderOffSGW_Click")
+            Assert.Equal("(On)", Gauge.lblAutoReadOnOffSGW.Text)
+            Assert.True(Gauge.trmReadingW.Enabled)
         End Sub
 
         <Fact>

@@ -35,20 +35,16 @@ Namespace Wireless_Utility.Tests
             Device.Send("mode all")
         End Sub
 
-        ' The handler of a control with no click of its own to perform (label, picture box).
+        ' The handler of a control with no click of its own to perform (label, picture box) or of one
+        ' the screen keeps hidden.
         Private Sub Handler(name As String)
             Form.GetType().GetMethod(name, BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(Form, New Object() {Form, EventArgs.Empty})
         End Sub
 
-        ' The "Gauge Settings" tab, where the settings and time @ level panels are.
+        ' The "Gauge Settings" tab, where the settings panel is.
         Private Sub SettingsTab()
             Form.UltraTabControl1.Tabs(1).Selected = True
             Application.DoEvents()
-        End Sub
-
-        Private Sub TimeAtLevelPanel()
-            SettingsTab()
-            Form.GaugeTimer.PerformClick()
         End Sub
 
         Private Function Message() As String
@@ -130,25 +126,23 @@ Namespace Wireless_Utility.Tests
 
         <Fact>
         Public Sub X6_TimeAtLevelIsSwitchedOnAndItsSettingsUploaded()
-            TimeAtLevelPanel()
-            Form.BtnTimeAtLevelActive.PerformClick()
+            ' The time @ level panel's tool button is hidden, so its handlers are called.
+            Handler("BtnTimeAtLevelActive_Click")
             Assert.True(Form.btnTimeAtLevelUpload.Enabled)
             Form.txtDwellTime.Text = "2"
             Form.txtLevelSensitivity.Text = "5"
             Form.txtStartOffset.Text = "10"
-            Form.btnTimeAtLevelUpload.PerformClick()
+            Handler("btnTimeAtLevelUpload_Click")
             Assert.Equal("Time @ level settings updated successfully...", Message())
             Assert.Contains("<- <time_at_level,", File.ReadAllText(Log))
         End Sub
 
         <Fact>
         Public Sub X6_DwellValueTheGaugeRejectsIsMarked()
-            TimeAtLevelPanel()
-            Form.BtnTimeAtLevelActive.PerformClick()
             Form.txtDwellTime.Text = "2"
             Form.txtLevelSensitivity.Text = "50"
             Form.txtStartOffset.Text = "10"
-            Form.btnTimeAtLevelUpload.PerformClick()
+            Handler("btnTimeAtLevelUpload_Click")
             Assert.Equal("Device rejected dwell sensitivity.", Message())
             Assert.Equal(Color.LightCoral, Form.txtLevelSensitivity.BackColor)
         End Sub

@@ -8,7 +8,7 @@ Public Class DlgWInformation
         LvInformation.Items.Clear()
         If _WirelessBase = True Then
             lblHeader.Text = "Wireless Base Information"
-            AddReplyLines(_WirelessBaseArrayMessageINFO)
+            AddReplyLines(FindBaseStationArrayInformation)
         ElseIf _WirelessGauge = True Then
             lblHeader.Text = "Wireless Gauge Information"
             AddReplyLines(wirelessArray)

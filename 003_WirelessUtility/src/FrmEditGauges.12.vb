@@ -75,4 +75,9 @@ Partial Public Class FrmEditGauges
             DataGridLines.Visible = True
         End If
     End Sub
+
+    Private Sub btnClose_Click(sender As Object, e As EventArgs) Handles btnClose.Click
+        Me.Close()
+    End Sub
+
 End Class

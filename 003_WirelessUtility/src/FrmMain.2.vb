@@ -553,6 +553,7 @@ Partial Public Class FrmMain
 
     Private Sub BtnWireless_Click(sender As Object, e As EventArgs) Handles BtnWireless.Click
         RemoveHandler serialCOMDiscover.DataReceived, AddressOf DataReceivedHandler
+        serialCOMDiscover.Close()
         FrmWSetup.Show()
     End Sub
 

@@ -42,7 +42,6 @@ Namespace Classes
         Public ConfigurationByteArray As New List(Of Integer)
         Public FindBaseStationArrayInformation() As String = {}
         Public MC_Remove_AssociationInformation() As String = {}
-        Public _WirelessBaseArrayMessageINFO() As String = {}
         Public _WGaugeArrayMessageData() As String = {}
 #End Region
 
