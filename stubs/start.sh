@@ -95,7 +95,7 @@ cd "$(dirname "$APP_EXE")"
 # The program's folders are Windows paths ("C:\ProgramData\..."); under MONO_IOMAP they are relative to here.
 mkdir -p "C:/ProgramData/EVDARIA Corporation/WU Setup Files"
 if [ -z "$DISPLAY" ]; then
-    MONO_IOMAP=all LD_PRELOAD="$SO" xvfb-run -a mono "$APP_EXE" || true
+    MONO_IOMAP=all LD_PRELOAD="$SO" xvfb-run -a -s "-screen 0 1600x1000x24" mono "$APP_EXE" || true
 else
     MONO_IOMAP=all LD_PRELOAD="$SO" mono "$APP_EXE" || true
 fi
