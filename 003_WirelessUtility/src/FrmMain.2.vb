@@ -563,6 +563,10 @@ Partial Public Class FrmMain
     End Sub
 
     Private Sub btnChart_Click(sender As Object, e As EventArgs) Handles btnVelocityChart.Click, btnDitanceChart.Click, btnForceChart.Click
+        TabChartEntryVelocity = sender Is btnVelocityChart
+        TabChartEntryDistance = sender Is btnDitanceChart
+        TabChartEntryForce = sender Is btnForceChart
+        TabChartEntryAcceleration = False
         RemoveHandler serialCOMDiscover.DataReceived, AddressOf DataReceivedHandler
         FrmCharts.Show()
     End Sub
