@@ -472,7 +472,7 @@ Partial Public Class FrmMain
     End Sub
 
     ''' <summary>
-    ''' The start: finds the COM port where the BLE dongle (or else the wireless base) answers,
+    ''' The start: finds the COM port where the BLE dongle (else the wireless base, else a USB gauge) answers,
     ''' opens serialCOMDiscover on it, and shows the dongle's details and its gauge list.
     ''' </summary>
     Private Sub FrmMain_Load(sender As Object, e As EventArgs) Handles MyBase.Load
@@ -533,7 +533,7 @@ Partial Public Class FrmMain
         PnlMainStatus.BackColor = Color.Tomato
         PictureBox2.Visible = True
         PictureBox2.Image = My.Resources.icons8_cancel_40
-        lblMainStatusText.Text = "No BLE Dongle or Wireless Base answered on any COM port."
+        lblMainStatusText.Text = "No BLE Dongle, Wireless Base or USB Gauge answered on any COM port."
         lblStatus.Text = "Not Connected"
         UC_DeviceConnected1.Visible = False
         UC_Wireless_StartUp1.Visible = True
