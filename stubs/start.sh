@@ -35,6 +35,11 @@ SO="$STUBS/ptyfix.so"
 if [ ! -f "$SO" ] || [ "$STUBS/ptyfix.c" -nt "$SO" ]; then
     gcc -shared -fPIC -o "$SO" "$STUBS/ptyfix.c" -ldl
 fi
+# The Notepad stand-in that the G-Force models export starts.
+if [ ! -f "$STUBS/notepad.exe" ] || [ "$STUBS/notepad.c" -nt "$STUBS/notepad.exe" ]; then
+    gcc -o "$STUBS/notepad.exe" "$STUBS/notepad.c"
+fi
+export PATH="$STUBS:$PATH"
 
 # The stand-in.
 DEV_EXE="$STUBS/device/bin/Debug/net48/DeviceStandIn.exe"
@@ -93,7 +98,7 @@ fi
 log "device stand-in on $PORT (mode $MODE); control: echo 'push SG' > $RUN/control; log: $RUN/device.log"
 cd "$(dirname "$APP_EXE")"
 # The program's folders are Windows paths ("C:\ProgramData\..."); under MONO_IOMAP they are relative to here.
-mkdir -p "C:/ProgramData/EVDARIA Corporation/WU Setup Files"
+mkdir -p "C:/ProgramData/EVDARIA Corporation/WU Setup Files" "C:/ProgramData/EVDARIA Corporation/GForce Settings"
 if [ -z "$DISPLAY" ]; then
     MONO_IOMAP=all LD_PRELOAD="$SO" xvfb-run -a -s "-screen 0 1600x1000x24" mono "$APP_EXE" || true
 else

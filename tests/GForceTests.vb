@@ -75,7 +75,7 @@ Namespace Wireless_Utility.Tests
         End Sub
 
         <Fact>
-        Public Sub G3_LoadModelsFillsTheGridAndTheExportList()
+        Public Sub G3_LoadModelsFillsTheGridAndExportWritesThem()
             Dim f = OpenedGauge()
             f.btnDownload.PerformClick()
             Dim grid = f.DataGridView1
@@ -84,6 +84,13 @@ Namespace Wireless_Utility.Tests
             Assert.True(grid.Visible)
             Assert.Equal(10, _GForceArrayList.Count)
             Assert.Equal(46, CType(_GForceArrayList(0), String()).Length)
+            Dim folder = "C:/ProgramData/EVDARIA Corporation/GForce Settings"
+            Directory.CreateDirectory(folder)
+            Dim before = Directory.GetFiles(folder).Length
+            f.btnExportNotepad.PerformClick()
+            Dim written = Directory.GetFiles(folder).OrderBy(Function(n) File.GetLastWriteTime(n)).Last()
+            Assert.Equal(before + 1, Directory.GetFiles(folder).Length)
+            Assert.StartsWith("MODEL-0" & vbCr & "DOOR 0-1" & vbCr, File.ReadAllText(written))
             f.Close()
         End Sub
 

@@ -5,5 +5,6 @@ cd "$(dirname "$0")/.."
 dotnet build WirelessUtility.sln -nologo -v q
 so="$PWD/stubs/ptyfix.so"
 gcc -shared -fPIC -o "$so" stubs/ptyfix.c -ldl
-export LD_PRELOAD="$so" MONO_IOMAP=all
+gcc -o stubs/notepad.exe stubs/notepad.c
+export LD_PRELOAD="$so" MONO_IOMAP=all PATH="$PWD/stubs:$PATH"
 xvfb-run -a dotnet test tests/WirelessUtility.Tests.vbproj --no-build -nologo
