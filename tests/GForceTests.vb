@@ -132,8 +132,7 @@ Namespace Wireless_Utility.Tests
         <Fact>
         Public Sub G7_CurveDownloadOpensTheCharts()
             Dim f = OpenedGauge()
-            ' The charts button is never enabled, so its handler is called.
-            Handler(f, "ToolstripbtnGaugeCharts2_Click")
+            f.ToolstripbtnGaugeCharts2.PerformClick()
             Dim charts = Application.OpenForms.OfType(Of FrmCharts)().Last()
             Assert.Equal(350, charts.GUVelocityChart.Series(0).Points.Count)
             charts.Close()

@@ -245,7 +245,7 @@ Partial Public Class FrmEditGauges
                     ToolstripbtnGaugeInfo.Enabled = True
                     ToolstripbtnGaugeTimeSync.Enabled = True
                     ToolstripEditscreen.Enabled = True
-                    ToolstripbtnGaugeCharts.Enabled = True
+                    ToolstripbtnGaugeCharts2.Enabled = True
 
                 Else
                     ' Short reply: hides progress, re-enables the reset button for a retry and
@@ -455,7 +455,7 @@ Partial Public Class FrmEditGauges
                     ToolstripbtnGaugeInfo.Enabled = True
                     ToolstripbtnGaugeTimeSync.Enabled = True
                     ToolstripEditscreen.Enabled = True
-                    ToolstripbtnGaugeCharts.Enabled = True
+                    ToolstripbtnGaugeCharts2.Enabled = True
 
                 Else
                     ' Short USB reply: stops the battery timer and shows the failure status.

@@ -70,7 +70,7 @@ Partial Public Class FrmEditGauges
 
     End Sub
 
-    Private Sub ToolstripbtnGaugeCharts_MouseEnter(sender As Object, e As EventArgs) Handles ToolstripbtnGaugeCharts.MouseEnter
+    Private Sub ToolstripbtnGaugeCharts_MouseEnter(sender As Object, e As EventArgs) Handles ToolstripbtnGaugeCharts.MouseEnter, ToolstripbtnGaugeCharts2.MouseEnter
 
         lblGaugeEditScreenPageStatusText.Text = "Select the G-Force Charts."
         pnlEditBottom.BackColor = Color.LightGreen
@@ -79,7 +79,7 @@ Partial Public Class FrmEditGauges
 
     End Sub
 
-    Private Sub ToolstripbtnGaugeCharts_MouseLeave(sender As Object, e As EventArgs) Handles ToolstripbtnGaugeCharts.MouseLeave
+    Private Sub ToolstripbtnGaugeCharts_MouseLeave(sender As Object, e As EventArgs) Handles ToolstripbtnGaugeCharts.MouseLeave, ToolstripbtnGaugeCharts2.MouseLeave
 
         lblGaugeEditScreenPageStatusText.Text = ""
         pnlEditBottom.BackColor = Color.LightGreen
@@ -455,7 +455,7 @@ Partial Public Class FrmEditGauges
                         ToolstripbtnGaugeInfo.Enabled = True
                         ToolstripbtnGaugeTimeSync.Enabled = True
                         ToolstripEditscreen.Enabled = True
-                        ToolstripbtnGaugeCharts.Enabled = True
+                        ToolstripbtnGaugeCharts2.Enabled = True
 
                         ' Return skips the Catch block and the rest of the method. The cursor is
                         ' not reset on this path.
@@ -679,7 +679,7 @@ Partial Public Class FrmEditGauges
                         ToolstripbtnGaugeInfo.Enabled = True
                         ToolstripbtnGaugeTimeSync.Enabled = True
                         ToolstripEditscreen.Enabled = True
-                        ToolstripbtnGaugeCharts.Enabled = True
+                        ToolstripbtnGaugeCharts2.Enabled = True
 
                         Return
 

@@ -434,7 +434,7 @@ Partial Public Class FrmEditGauges
                         ToolstripbtnGaugeInfo.Enabled = True
                         ToolstripbtnGaugeTimeSync.Enabled = True
                         ToolstripEditscreen.Enabled = True
-                        ToolstripbtnGaugeCharts.Enabled = True
+                        ToolstripbtnGaugeCharts2.Enabled = True
 
                     Else
                         ' The battery timer is stopped only on this short-reply path and is not
@@ -468,7 +468,7 @@ Partial Public Class FrmEditGauges
                 ToolstripbtnGaugeInfo.Enabled = True
                 ToolstripbtnGaugeTimeSync.Enabled = True
                 ToolstripEditscreen.Enabled = True
-                ToolstripbtnGaugeCharts.Enabled = True
+                ToolstripbtnGaugeCharts2.Enabled = True
                 Me.Cursor = Cursors.Default
                 UserControl11.Visible = False
 
@@ -853,7 +853,7 @@ Partial Public Class FrmEditGauges
                         ToolstripbtnGaugeInfo.Enabled = True
                         ToolstripbtnGaugeTimeSync.Enabled = True
                         ToolstripEditscreen.Enabled = True
-                        ToolstripbtnGaugeCharts.Enabled = True
+                        ToolstripbtnGaugeCharts2.Enabled = True
                         Me.Cursor = Cursors.Default
                     Else
                         TmrCheckBatt.Enabled = False
@@ -884,7 +884,7 @@ Partial Public Class FrmEditGauges
                 ToolstripbtnGaugeInfo.Enabled = True
                 ToolstripbtnGaugeTimeSync.Enabled = True
                 ToolstripEditscreen.Enabled = True
-                ToolstripbtnGaugeCharts.Enabled = True
+                ToolstripbtnGaugeCharts2.Enabled = True
                 Me.Cursor = Cursors.Default
                 ' Only the USB path then calls TSButtonUplaod_Click, with Nothing for sender and
                 ' e, so that handler must not rely on them. The call is inside the Try, so an
