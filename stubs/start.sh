@@ -99,8 +99,11 @@ log "device stand-in on $PORT (mode $MODE); control: echo 'push SG' > $RUN/contr
 cd "$(dirname "$APP_EXE")"
 # The program's folders are Windows paths ("C:\ProgramData\..."); under MONO_IOMAP they are relative to here.
 mkdir -p "C:/ProgramData/EVDARIA Corporation/WU Setup Files" "C:/ProgramData/EVDARIA Corporation/GForce Settings"
+# The program's restart starts a new instance and exits; the device stays until the last one ends.
+export APP_EXE
+APP_RUN='mono "$APP_EXE" || true; while pgrep -f -- "$APP_EXE" >/dev/null; do sleep 1; done'
 if [ -z "$DISPLAY" ]; then
-    MONO_IOMAP=all LD_PRELOAD="$SO" xvfb-run -a -s "-screen 0 1600x1000x24" mono "$APP_EXE" || true
+    MONO_IOMAP=all LD_PRELOAD="$SO" xvfb-run -a -s "-screen 0 1600x1000x24" bash -c "$APP_RUN" || true
 else
-    MONO_IOMAP=all LD_PRELOAD="$SO" mono "$APP_EXE" || true
+    MONO_IOMAP=all LD_PRELOAD="$SO" bash -c "$APP_RUN" || true
 fi
