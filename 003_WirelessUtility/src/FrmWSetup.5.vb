@@ -41,8 +41,8 @@ Partial Public Class FrmWSetup
             Dim strGageModel As String
             Dim StrWID_Info As String
 
-            strGageModel = DGWirelessInfo.Rows(0).Cells(0).Value
-            StrWID_Info = CStr(DGWirelessInfo.Rows(0).Cells(1).Value)
+            strGageModel = row.Cells(0).Value
+            StrWID_Info = CStr(row.Cells(1).Value)
 
             Edit_Mode_Active = True
             Grid_Selected = True 'Set this = to true ... the Grid of the Wireless Gauges has been selected 
