@@ -1,10 +1,11 @@
 #!/bin/bash
 # Start script for the program with the device stand-in (a plain stand-in for the wireless base,
 # its gauges, the BLE dongle and a USB X gauge; see stubs/device/Program.vb). It builds the
-# LD_PRELOAD pty fix (stubs/ptyfix.c), the stand-in and, if not built, the program; makes a
-# pseudo-terminal pair with socat, links the program's end as a serial port name Mono lists
-# (default /dev/ttyUSB9, needs write access to /dev), starts the stand-in on the other end and then
-# the program under Mono. Everything it started is stopped and removed on exit.
+# LD_PRELOAD pty fix (stubs/ptyfix.c), the Notepad stand-in (stubs/notepad.c), the stand-in and, if
+# not built, the program; makes a pseudo-terminal pair with socat, links the program's end as a
+# serial port name Mono lists (default /dev/ttyUSB9, needs write access to /dev), starts the
+# stand-in on the other end and then the program under Mono. Everything it started is stopped and
+# removed once the program (and any instance its restart started) has ended.
 #
 #   stubs/start.sh [--mode all|base|ble|usb|gusb] [--port /dev/ttyUSB9]
 #   stubs/start.sh --device-only [--mode ...] [--port ...]
