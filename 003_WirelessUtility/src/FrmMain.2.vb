@@ -499,9 +499,13 @@ Partial Public Class FrmMain
                     For i As Integer = First + 1 To If(First < 0, -1, Lines.Length - 1)
                         BLEAppAssociatedGaugeList.Add(Lines(i).Trim())
                     Next
-                    MainWindow = Me
-                    AddHandler serialCOMDiscover.DataReceived, AddressOf DataReceivedHandler
-                    If My.Settings.Status = "Started" Then BLEDongleRunning() Else BLEDongleDetected()
+                    ' BLEDongleDetected takes the dongle's identity itself; BLEDongleRunning shows it.
+                    If My.Settings.Status = "Started" Then
+                        UpdateBLEBaseDevice()
+                        BLEDongleRunning()
+                    Else
+                        BLEDongleDetected()
+                    End If
                     PopulateBLEGridList()
                     TmrConnectedGauges.Enabled = True
                     Exit Sub
