@@ -164,7 +164,7 @@ Namespace Wireless_Utility.Tests
             Handler("PicXGaugeFrmHeader_Click")
             Assert.False(Form.PnlAdditionalInfo.Visible)
             Assert.True(Form.PicGaugeInfo.Visible)
-            Handler("PicGaugeInfo_Click")
+            GetType(Control).GetMethod("OnClick", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(Form.PicGaugeInfo, New Object() {EventArgs.Empty})
             Assert.True(Form.PnlAdditionalInfo.Visible)
         End Sub
 

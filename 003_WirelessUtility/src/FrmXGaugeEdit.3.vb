@@ -351,7 +351,7 @@ Partial Public Class FrmXGaugeEdit
     End Sub
 
 
-    Private Sub btnInfo_Click(sender As Object, e As EventArgs) Handles btnInfo.Click
+    Private Sub btnInfo_Click(sender As Object, e As EventArgs) Handles btnInfo.Click, PicGaugeInfo.Click
         Try
 
             PnlAdditionalInfo.Visible = True
@@ -993,10 +993,6 @@ Partial Public Class FrmXGaugeEdit
         Catch ex As Exception
             ShowUploadResult(False, "The gauge settings could not be exported.")
         End Try
-    End Sub
-
-    Private Sub PicGaugeInfo_Click(sender As Object, e As EventArgs) Handles PicGaugeInfo.Click
-        btnInfo_Click(sender, e)
     End Sub
 
     Private Sub PicXGaugeFrmHeader_Click(sender As Object, e As EventArgs) Handles PicXGaugeFrmHeader.Click
