@@ -182,6 +182,15 @@ Namespace Wireless_Utility.Tests
             Assert.Equal(350, c.GUVelocityChart.Series(0).Points.Count)
             Assert.Equal("VD 1.2", c.lblVelVD.Text)
             Assert.Equal("Velocity (m/s)", c.GUVelocityChart.ChartAreas(0).AxisY.Title)
+            ' The save icon writes the curve to the file its notice names; the screenshot icon writes its picture.
+            Directory.CreateDirectory("C:/ProgramData/EVDARIA Corporation")
+            Handler(c, "btnSaveVelChart_Click")
+            Assert.True(c.PnlVelocityChartDataDownloadNotification.Visible)
+            Dim Saved = "C:/ProgramData/EVDARIA Corporation/" & c.Label7.Text.Substring("Data was saved ! - ".Length)
+            Assert.Equal(_BLEAppArrayMessageCHARTDataV, File.ReadAllLines(Saved))
+            File.Delete("c:\screenshot.png")
+            GetType(Control).GetMethod("OnClick", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(c.btnScreenShot, New Object() {EventArgs.Empty})
+            Assert.True(File.Exists("c:\screenshot.png"))
             c.Close()
         End Sub
 
@@ -223,17 +232,31 @@ Namespace Wireless_Utility.Tests
         End Sub
 
         <Fact>
-        Public Sub C5_ExpandedChartReturnsToTheCharts()
-            Dim c = OpenedCharts()
-            _BLEAppArrayMessageINFO = Enumerable.Repeat("G-FORCE", 32).ToArray()
+        Public Sub C5_ExpandedChartFromTheMainWindowShowsTheGaugeAndReturns()
+            ' The main window starts on a G-Force gauge on USB, and its Charts menu opens the velocity chart.
+            Device.Send("mode gusb")
+            serialCOMDiscover.Close()
+            _BLEAppArrayMessageINFO = {}
+            _BLEAppArrayMessageCHARTDataV = Curve(350, 3)
+            _BLEAppArrayMessageCHARTDataF = Curve(350, 40)
+            Dim Main = Global.Wireless_Utility.My.MyProject.Forms.FrmMain
+            Main.Show()
+            Main.btnVelocityChart.PerformClick()
+            Dim c = Global.Wireless_Utility.My.MyProject.Forms.FrmCharts
             Handler(c, "btnExpandScreenVel_Click")
             Dim expanded = Application.OpenForms.OfType(Of PnlToolbarForm)().Last()
             Assert.False(c.Visible)
+            Assert.Equal("A1B2C3", expanded.lblGaugeID.Text)
             Assert.Equal(350, expanded.ExpandedChartView.Series(0).Points.Count)
             expanded.btnIncreaseLine.PerformClick()
             expanded.btnClose.PerformClick()
             Assert.True(c.Visible)
-            c.Close()
+            ' The close clears every downloaded curve.
+            c.btnClose.PerformClick()
+            Assert.True(c.IsDisposed)
+            Assert.All(_BLEAppArrayMessageCHARTDataF, Sub(v) Assert.Null(v))
+            Main.Dispose()
+            Global.Wireless_Utility.My.MyProject.Forms.FrmMain = Nothing
         End Sub
 
         <Fact>

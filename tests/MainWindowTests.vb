@@ -61,6 +61,12 @@ Namespace Wireless_Utility.Tests
             Assert.Equal("Connected", Main.lblGaugeConnection2.Text)
             Assert.Equal("Paired", Main.lblGaugeConnection1.Text)
             Assert.True(Main.btnSettings2.Enabled)
+
+            ' A gauge the dongle adds gets its row; it leaves the stand-in's whitelist again.
+            Device.Send("add G7H8I9")
+            WaitFor(Function() Main.lblGauge3.Visible)
+            serialCOMDiscover.Write("eraseg,G7H8I9" & vbCr)
+            Assert.Equal("G7H8I9", Main.lblGauge3.Text)
         End Sub
 
         <Fact>
@@ -72,6 +78,10 @@ Namespace Wireless_Utility.Tests
             Main.btnGaugeInfo1.PerformClick()
             Assert.Equal("DOOR-1", GaugeInfoLabel)
             Assert.Contains(Application.OpenForms.Cast(Of Form), Function(f) TypeOf f Is DlgGaugeInfo)
+            ' The rows follow the dongle again after the Info's own read.
+            Device.Send("conn 2")
+            WaitFor(Function() Main.lblGaugeConnection2.Text = "Connected")
+            Assert.Equal("Connected", Main.lblGaugeConnection2.Text)
         End Sub
 
         <Fact>
@@ -83,9 +93,7 @@ Namespace Wireless_Utility.Tests
             Main.btnConDelete2.PerformClick()
             Assert.False(Main.lblGauge2.Visible)
             Assert.False(Main.btnSettings2.Visible)
-            serialCOMDiscover.Write("whitelist" & vbCr)
-            Threading.Thread.Sleep(500)
-            Assert.DoesNotContain("D4E5F6", serialCOMDiscover.ReadExisting())
+            Assert.Contains("<- eraseg,D4E5F6", IO.File.ReadAllText(IO.Path.Combine(IO.Path.GetDirectoryName(Device.Control), "device.log")))
             Device.Send("add D4E5F6")
         End Sub
 

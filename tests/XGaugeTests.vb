@@ -148,13 +148,20 @@ Namespace Wireless_Utility.Tests
         End Sub
 
         <Fact>
-        Public Sub X7_ExportWritesTheSettingsFile()
+        Public Sub X7_ExportAfterAnUploadWritesTheGaugesNewSettings()
             ' The machine's ProgramData folder, as the program's C:\ProgramData paths reach it here.
             Directory.CreateDirectory("C:/ProgramData/EVDARIA Corporation")
+            SettingsTab()
+            Form.CboUnits.Text = "Inches"
+            Form.btnDidplay.PerformClick()
             Form.btnExportSettings.PerformClick()
             Assert.StartsWith("Gauge settings exported to ", Message())
-            Dim FilePath = Message().Substring("Gauge settings exported to ".Length)
-            Assert.Contains("Gauge Model: 200X", File.ReadAllText(FilePath))
+            Dim Export = File.ReadAllText(Message().Substring("Gauge settings exported to ".Length))
+            ' The stand-in's gauge goes back to millimetres for the other tests.
+            Form.CboUnits.Text = "Millimeters"
+            Form.btnDidplay.PerformClick()
+            Assert.Contains("Gauge Model: 200X", Export)
+            Assert.Contains("Gauge Units: e - English", Export)
         End Sub
 
         <Fact>

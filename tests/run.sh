@@ -7,4 +7,4 @@ so="$PWD/stubs/ptyfix.so"
 gcc -shared -fPIC -o "$so" stubs/ptyfix.c -ldl
 gcc -o stubs/notepad.exe stubs/notepad.c
 export LD_PRELOAD="$so" MONO_IOMAP=all PATH="$PWD/stubs:$PATH"
-xvfb-run -a dotnet test tests/WirelessUtility.Tests.vbproj --no-build -nologo
+xvfb-run -a -s "-screen 0 1800x1000x24" dotnet test tests/WirelessUtility.Tests.vbproj --no-build -nologo

@@ -209,7 +209,7 @@ Partial Public Class FrmCharts
         PrintForm1.PrintAction = PrintAction.PrintToPreview
         PrintForm1.Print()
     End Sub
-    Private Sub GetScreenshot()
+    Private Sub GetScreenshot() Handles btnScreenShot.Click
         Try
             Dim Location As Point = Me.Bounds.Location
             ' The bitmap is 10 px larger than the form in each direction. The copy starts 5 px

@@ -288,11 +288,35 @@ Partial Public Class FrmCharts
 
     '******************************END CHART FORMAT*********************************
     Private Sub btnSaveVelChart_Click(sender As Object, e As EventArgs) Handles btnSaveVelChart.Click
+        SaveChartData("Velocity", _BLEAppArrayMessageCHARTDataV, PnlVelocityChartDataDownloadNotification, Label7)
     End Sub
     Private Sub btnSaveForceChart_Click(sender As Object, e As EventArgs) Handles btnSaveForceChart.Click
+        SaveChartData("Force", _BLEAppArrayMessageCHARTDataF, PnlForceChartDataDownloadNotification, Label8)
     End Sub
     Private Sub btnSaveDisChart_Click(sender As Object, e As EventArgs) Handles btnSaveDisChart.Click
+        SaveChartData("Distance", _BLEAppArrayMessageCHARTDataD, PnlDistanceChartDataDownloadNotification, Label9)
+    End Sub
 
+    ''' <summary>
+    ''' Writes a chart's downloaded curve, a value a line, to a text file in the program's
+    ''' ProgramData folder, and names the file in the chart's notice.
+    ''' </summary>
+    Private Sub SaveChartData(CurveName As String, Curve() As String, Notice As Panel, NoticeText As Label)
+        Try
+            If Not IO.Directory.Exists("C:\ProgramData\EVDARIA Corporation\") Then
+                IO.Directory.CreateDirectory("C:\ProgramData\EVDARIA Corporation\")
+            End If
+            Dim FilePath As String = "C:\ProgramData\EVDARIA Corporation\" & CurveName & "Data_" & DateTime.Now.ToString("MMddyyyy_HHmmss") & ".txt"
+            Using LogFile As New IO.StreamWriter(FilePath)
+                For Each Value As String In Curve
+                    LogFile.Write(Value & vbCrLf)
+                Next
+            End Using
+            NoticeText.Text = "Data was saved ! - " & IO.Path.GetFileName(FilePath)
+            Notice.Visible = True
+        Catch ex As Exception
+            MsgBox(ex.Message)
+        End Try
     End Sub
 
 

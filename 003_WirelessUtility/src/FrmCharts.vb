@@ -74,11 +74,10 @@ Partial Public Class FrmCharts
 
     ''' <summary>
     ''' ArrayList stores Object, so every entry read back must be converted to a number. Veldata is
-    ''' Public, so code outside this form can replace or change it. The list is Nothing until
-    ''' assigned, so a check is needed before Count or For Each.
+    ''' Public, so code outside this form can replace or change it.
     ''' </summary>
     Public Veldata As New ArrayList
-    Dim VelTime As ArrayList
+    Dim VelTime As New ArrayList
     ''' <summary>
     ''' The peak values are Doubles that start at 0 until a value is assigned. A reading of 0 cannot
     ''' be told apart from one never set.

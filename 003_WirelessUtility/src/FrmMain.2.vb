@@ -517,7 +517,8 @@ Partial Public Class FrmMain
                     ' A gauge on a USB cable answers <info> itself.
                     serialCOMDiscover.Write("<info>" & vbCr)
                     Thread.Sleep(500)
-                    USBConnectionActive = serialCOMDiscover.ReadExisting.Split(ControlChars.Cr).Length > 20
+                    strDataCOM1 = serialCOMDiscover.ReadExisting
+                    USBConnectionActive = GWHIZInfoCommand()
                     If USBConnectionActive Then Found = "USB Connection Active"
                 End If
                 If Found IsNot Nothing Then
@@ -564,6 +565,7 @@ Partial Public Class FrmMain
     Private Sub btnSettings_Click(sender As Object, e As EventArgs) Handles btnSettings1.Click, btnSettings2.Click, btnSettings3.Click, btnSettings4.Click, btnSettings5.Click, btnSettings6.Click, btnSettings7.Click, btnSettings8.Click, btnGaugeSettings.Click
         RemoveHandler serialCOMDiscover.DataReceived, AddressOf DataReceivedHandler
         FrmEditGauges.Show()
+        AddHandler FrmEditGauges.FormClosed, AddressOf ListenToDongle
     End Sub
 
     Private Sub btnChart_Click(sender As Object, e As EventArgs) Handles btnVelocityChart.Click, btnDitanceChart.Click, btnForceChart.Click
@@ -573,11 +575,23 @@ Partial Public Class FrmMain
         TabChartEntryAcceleration = False
         RemoveHandler serialCOMDiscover.DataReceived, AddressOf DataReceivedHandler
         FrmCharts.Show()
+        AddHandler FrmCharts.FormClosed, AddressOf ListenToDongle
     End Sub
 
     Private Sub btnUSBConnection_Click(sender As Object, e As EventArgs) Handles btnUSBConnection.Click
         RemoveHandler serialCOMDiscover.DataReceived, AddressOf DataReceivedHandler
         FrmXGaugeEdit.Show()
+        AddHandler FrmXGaugeEdit.FormClosed, AddressOf ListenToDongle
+    End Sub
+
+    ''' <summary>
+    ''' In dongle mode (this is the window UpdateBLEBaseDevice joined to the dongle) the main window
+    ''' hears the dongle's pushes again once a read of its own, or a screen opened from it, is done.
+    ''' </summary>
+    Private Sub ListenToDongle()
+        If MainWindow IsNot Me Then Exit Sub
+        RemoveHandler serialCOMDiscover.DataReceived, AddressOf DataReceivedHandler
+        AddHandler serialCOMDiscover.DataReceived, AddressOf DataReceivedHandler
     End Sub
 
     Private Sub btnInfo_Click(sender As Object, e As EventArgs) Handles btnInfo.Click

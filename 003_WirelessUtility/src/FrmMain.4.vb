@@ -77,6 +77,7 @@ Partial Public Class FrmMain
             strDataCOM1 = serialCOMDiscover.ReadExisting
             ' strDataCOM1 is assigned before this call, so the call runs after this click's read.
             GWHIZInfoCommand()
+            ListenToDongle()
             UserControl11.Visible = False
             Me.Cursor = Cursors.Default
         End If
@@ -119,6 +120,7 @@ Partial Public Class FrmMain
         Loop While UPT < 90
         strDataCOM1 = serialCOMDiscover.ReadExisting
         GWHIZInfoCommand()
+        ListenToDongle()
         UserControl11.Visible = False
         Me.Cursor = Cursors.Default
     End Sub
@@ -158,6 +160,7 @@ Partial Public Class FrmMain
         Loop While UPT < 90
         strDataCOM1 = serialCOMDiscover.ReadExisting
         GWHIZInfoCommand()
+        ListenToDongle()
         UserControl11.Visible = False
         Me.Cursor = Cursors.Default
     End Sub
@@ -197,6 +200,7 @@ Partial Public Class FrmMain
         Loop While UPT < 90
         strDataCOM1 = serialCOMDiscover.ReadExisting
         GWHIZInfoCommand()
+        ListenToDongle()
         UserControl11.Visible = False
         Me.Cursor = Cursors.Default
     End Sub
@@ -236,6 +240,7 @@ Partial Public Class FrmMain
         Loop While UPT < 90
         strDataCOM1 = serialCOMDiscover.ReadExisting
         GWHIZInfoCommand()
+        ListenToDongle()
         UserControl11.Visible = False
         Me.Cursor = Cursors.Default
     End Sub
@@ -275,6 +280,7 @@ Partial Public Class FrmMain
         Loop While UPT < 90
         strDataCOM1 = serialCOMDiscover.ReadExisting
         GWHIZInfoCommand()
+        ListenToDongle()
         UserControl11.Visible = False
         Me.Cursor = Cursors.Default
     End Sub
@@ -314,6 +320,7 @@ Partial Public Class FrmMain
         Loop While UPT < 90
         strDataCOM1 = serialCOMDiscover.ReadExisting
         GWHIZInfoCommand()
+        ListenToDongle()
         UserControl11.Visible = False
         Me.Cursor = Cursors.Default
     End Sub
@@ -353,6 +360,7 @@ Partial Public Class FrmMain
         Loop While UPT < 90
         strDataCOM1 = serialCOMDiscover.ReadExisting
         GWHIZInfoCommand()
+        ListenToDongle()
         UserControl11.Visible = False
         Me.Cursor = Cursors.Default
     End Sub
@@ -403,6 +411,7 @@ Partial Public Class FrmMain
             Loop While UPT < 90
             strDataCOM1 = serialCOMDiscover.ReadExisting
             GWHIZInfoCommand()
+            ListenToDongle()
             UserControl11.Visible = False
             Me.Cursor = Cursors.Default
             ' Show is modeless and returns at once, so this handler ends while the dialog stays
@@ -429,6 +438,7 @@ Partial Public Class FrmMain
         Thread.Sleep(5000)
         strDataCOM1 = serialCOMDiscover.ReadExisting
         GWHIZInfoCommand()
+        ListenToDongle()
         UserControl11.Visible = False
         Me.Cursor = Cursors.Default
         frm.Show()
@@ -458,6 +468,7 @@ Partial Public Class FrmMain
         Loop While UPT < 90
         strDataCOM1 = serialCOMDiscover.ReadExisting
         GWHIZInfoCommand()
+        ListenToDongle()
         UserControl11.Visible = False
         Me.Cursor = Cursors.Default
         frm.Show()
@@ -487,6 +498,7 @@ Partial Public Class FrmMain
         Loop While UPT < 90
         strDataCOM1 = serialCOMDiscover.ReadExisting
         GWHIZInfoCommand()
+        ListenToDongle()
         UserControl11.Visible = False
         Me.Cursor = Cursors.Default
         frm.Show()
@@ -516,6 +528,7 @@ Partial Public Class FrmMain
         Loop While UPT < 90
         strDataCOM1 = serialCOMDiscover.ReadExisting
         GWHIZInfoCommand()
+        ListenToDongle()
         UserControl11.Visible = False
         Me.Cursor = Cursors.Default
         frm.Show()
@@ -545,6 +558,7 @@ Partial Public Class FrmMain
         Loop While UPT < 90
         strDataCOM1 = serialCOMDiscover.ReadExisting
         GWHIZInfoCommand()
+        ListenToDongle()
         UserControl11.Visible = False
         Me.Cursor = Cursors.Default
         frm.Show()
@@ -574,6 +588,7 @@ Partial Public Class FrmMain
         Loop While UPT < 90
         strDataCOM1 = serialCOMDiscover.ReadExisting
         GWHIZInfoCommand()
+        ListenToDongle()
         UserControl11.Visible = False
         Me.Cursor = Cursors.Default
         frm.Show()
@@ -603,6 +618,7 @@ Partial Public Class FrmMain
         Loop While UPT < 90
         strDataCOM1 = serialCOMDiscover.ReadExisting
         GWHIZInfoCommand()
+        ListenToDongle()
         UserControl11.Visible = False
         Me.Cursor = Cursors.Default
         frm.Show()

@@ -941,19 +941,19 @@ Partial Public Class FrmXGaugeEdit
     End Function
 
     Private Sub btnGaugeSettings_Click(sender As Object, e As EventArgs) Handles btnGaugeSettings.Click
-        If UploadGaugeSettings() Then ShowUploadResult(True, "Gauge settings updated successfully...")
+        If UploadGaugeSettings() AndAlso ReadGaugeInformation() Then ShowUploadResult(True, "Gauge settings updated successfully...")
     End Sub
 
     Private Sub btnDidplay_Click(sender As Object, e As EventArgs) Handles btnDidplay.Click
-        If UploadDisplaySettings() Then ShowUploadResult(True, "Display settings updated successfully...")
+        If UploadDisplaySettings() AndAlso ReadGaugeInformation() Then ShowUploadResult(True, "Display settings updated successfully...")
     End Sub
 
     Private Sub btnGaugeCommunication_Click(sender As Object, e As EventArgs) Handles btnGaugeCommunication.Click
-        If UploadCommunicationSettings() Then ShowUploadResult(True, "Communication settings updated successfully...")
+        If UploadCommunicationSettings() AndAlso ReadGaugeInformation() Then ShowUploadResult(True, "Communication settings updated successfully...")
     End Sub
 
     Private Sub btnUploadSettings_Click(sender As Object, e As EventArgs) Handles btnUploadSettings.Click
-        If UploadGaugeSettings() AndAlso UploadDisplaySettings() AndAlso UploadCommunicationSettings() Then
+        If UploadGaugeSettings() AndAlso UploadDisplaySettings() AndAlso UploadCommunicationSettings() AndAlso ReadGaugeInformation() Then
             ShowUploadResult(True, "All settings updated successfully...")
         End If
     End Sub

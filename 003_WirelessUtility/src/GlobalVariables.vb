@@ -411,6 +411,7 @@ Namespace Classes
                 Thread.Sleep(200)
                 strDataCOM1 = serialCOMDiscover.ReadExisting()
                 If strDataCOM1.Trim() = String.Empty OrElse MainWindow Is Nothing Then Exit Sub
+                If strDataCOM1.Contains(" gauge added ") Then MainWindow.NewWhitelistEntry = True
                 MainWindow.Invoke(New MethodInvoker(AddressOf MainWindow.UpdateGridButtons))
             Catch ex As Exception
             End Try
