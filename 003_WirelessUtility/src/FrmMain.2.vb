@@ -586,9 +586,10 @@ Partial Public Class FrmMain
 
     ''' <summary>
     ''' In dongle mode (this is the window UpdateBLEBaseDevice joined to the dongle) the main window
-    ''' hears the dongle's pushes again once a read of its own, or a screen opened from it, is done.
+    ''' hears the dongle's pushes, once: from that join, and again once a read of its own, or a
+    ''' screen opened from it, is done.
     ''' </summary>
-    Private Sub ListenToDongle()
+    Friend Sub ListenToDongle()
         If MainWindow IsNot Me Then Exit Sub
         RemoveHandler serialCOMDiscover.DataReceived, AddressOf DataReceivedHandler
         AddHandler serialCOMDiscover.DataReceived, AddressOf DataReceivedHandler

@@ -360,8 +360,7 @@ Namespace Classes
             Next
 
             MainWindow = FrmMain
-            RemoveHandler serialCOMDiscover.DataReceived, AddressOf DataReceivedHandler
-            AddHandler serialCOMDiscover.DataReceived, AddressOf DataReceivedHandler
+            MainWindow.ListenToDongle()
         End Sub
 
         ''' <summary>
