@@ -320,13 +320,14 @@ Partial Public Class FrmCharts
 
                     Dim _CalloutVeloctiyDistance As DataVisualization.Charting.CalloutAnnotation = New DataVisualization.Charting.CalloutAnnotation()
                     Chart4.Annotations.Add(_CalloutVeloctiyDistance)
+                    btnPrintAcc.Enabled = True
+                    AccDATAPopulated = True
 
                 End If
+                Me.Cursor = Cursors.Default
 
             End If
             ' Reached after the acceleration branch, and also when no entry flag is set.
-            btnPrintAcc.Enabled = True
-            AccDATAPopulated = True
             RuntimeLoadedCharts = False
 
             btnResetChartForm.Visible = True
@@ -398,7 +399,7 @@ Partial Public Class FrmCharts
                     _CalloutVeloctiyDistance.CalloutStyle = CalloutStyle.SimpleLine
                     _CalloutVeloctiyDistance.ForeColor = Drawing.Color.Red
                     _CalloutVeloctiyDistance.Font = _
-                    New Font("Tahoma", 8, FontStyle.Bold)
+                    CalloutFont
                     _CalloutVeloctiyDistance.CalloutAnchorCap = _
                     LineAnchorCapStyle.None
                     _CalloutVeloctiyDistance.CalloutStyle = _
