@@ -96,6 +96,7 @@ Partial Public Class FrmCharts
     Private Sub btnAnalyzeAccelerationCurve_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnAnalyzeAccelerationCurve.Click
         ShowAccelerationAnnotation = True
     End Sub
+    Private ReadOnly CalloutFont As New Font("Tahoma", 8, System.Drawing.FontStyle.Bold)
     Private Sub Chart2_MouseMove(sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Chart2.MouseMove
         Dim result As HitTestResult = Chart2.HitTest(e.X, e.Y)
         Try
@@ -121,7 +122,7 @@ Partial Public Class FrmCharts
                     ann.Text = "Dis:  " & (CSng(Chart2.Series(0).Points(result.PointIndex).YValues(0)))
                     ann.CalloutStyle = CalloutStyle.SimpleLine
                     ann.ForeColor = Color.Red
-                    ann.Font = New Font("Tahoma", 8, System.Drawing.FontStyle.Bold)
+                    ann.Font = CalloutFont
                     ann.CalloutAnchorCap = LineAnchorCapStyle.None
                     ann.CalloutStyle = CalloutStyle.Rectangle
                     ' Slot 0 is replaced rather than added to, so one callout follows the pointer
@@ -253,7 +254,7 @@ Partial Public Class FrmCharts
                     ann.Text = "For:  " & (CSng(Chart3.Series(0).Points(result.PointIndex).YValues(0)))
                     ann.CalloutStyle = CalloutStyle.SimpleLine
                     ann.ForeColor = Color.Red
-                    ann.Font = New Font("Tahoma", 8, System.Drawing.FontStyle.Bold)
+                    ann.Font = CalloutFont
                     ann.CalloutAnchorCap = LineAnchorCapStyle.None
                     ann.CalloutStyle = CalloutStyle.Rectangle
                     Chart3.Annotations(0) = (ann)
@@ -287,7 +288,7 @@ Partial Public Class FrmCharts
                 ann.Text = "Acc:  " & (CSng(Chart4.Series(0).Points(result.PointIndex).YValues(0)))
                 ann.CalloutStyle = CalloutStyle.SimpleLine
                 ann.ForeColor = Color.Red
-                ann.Font = New Font("Tahoma", 8, System.Drawing.FontStyle.Bold)
+                ann.Font = CalloutFont
                 ann.CalloutAnchorCap = LineAnchorCapStyle.None
                 ann.CalloutStyle = CalloutStyle.Rectangle
                 Chart4.Annotations(0) = (ann)
@@ -306,10 +307,14 @@ Partial Public Class FrmCharts
                 ann1.Text = "Acc:  " & (CSng(Chart4.Series(1).Points(result.PointIndex).YValues(0)))
                 ann1.CalloutStyle = CalloutStyle.SimpleLine
                 ann1.ForeColor = Color.Black
-                ann1.Font = New Font("Tahoma", 8, System.Drawing.FontStyle.Bold)
+                ann1.Font = CalloutFont
                 ann1.CalloutAnchorCap = LineAnchorCapStyle.None
                 ann1.CalloutStyle = CalloutStyle.Rectangle
-                Chart4.Annotations(0) = (ann1)
+                If Chart4.Annotations.Count > 1 Then
+                    Chart4.Annotations(1) = (ann1)
+                Else
+                    Chart4.Annotations.Add(ann1)
+                End If
                 Chart4.Invalidate()
             End If
         End If
@@ -369,14 +374,15 @@ Partial Public Class FrmCharts
                             count += 1
                         Next
 
+                        Chart1.Series(0).Points.Clear()
                         For i As Integer = 0 To tempArray.Length - 3
                             Veldata.Add(tempArray(i))
                             ' X is the sample index, which is why the axis is titled in time slots
                             ' rather than seconds.
                             x = i
                             ' CDbl parses with the current culture. A line that does not parse
-                            ' throws to the outer Catch, so the points added before it stay on the
-                            ' chart and no populated flag is set.
+                            ' throws to the outer Catch, which clears the points added before it,
+                            ' and no populated flag is set.
                             y = CDbl(tempArray(i))
                             Chart1.Series(0).Points.AddXY(x, y)
                         Next
@@ -448,6 +454,7 @@ Partial Public Class FrmCharts
                             count += 1
                         Next
 
+                        Chart1.Series(0).Points.Clear()
                         For i As Integer = 0 To tempArray.Length - 3
                             Veldata.Add(tempArray(i))
                             x = i
@@ -489,8 +496,10 @@ Partial Public Class FrmCharts
             End If
 
         Catch ex As Exception
-
-
+            Chart1.Series(0).Points.Clear()
+            UserControl11.Visible = False
+            Cursor = Cursors.Default
+            MsgBox(ex.Message)
         End Try
     End Sub
 End Class
