@@ -68,8 +68,7 @@ Partial Public Class FrmCharts
                         For J As Integer = 703 To tempArray.Length - 5
                             x = J - 703
                             ' Assigning the string to a Double converts it. An entry that is not a
-                            ' number throws, and the Catch ends the method with only the points
-                            ' added so far.
+                            ' number throws, and the Catch clears the points added so far.
                             y = tempArray(J)
                             Chart4.Series(1).Points.AddXY(x, y)
                         Next
@@ -97,7 +96,7 @@ Partial Public Class FrmCharts
                         Dim yCallout1 As New DataVisualization.Charting.CalloutAnnotation()
                         Chart4.Annotations.Add(yCallout1)
                     End If
-                    btnPrintForce.Enabled = True
+                    btnPrintAcc.Enabled = True
                     AccDATAPopulated = True
                 Else
                     UserControl14.Visible = False
@@ -164,7 +163,7 @@ Partial Public Class FrmCharts
                         Dim yCallout1 As New DataVisualization.Charting.CalloutAnnotation()
                         Chart4.Annotations.Add(yCallout1)
                     End If
-                    btnPrintForce.Enabled = True
+                    btnPrintAcc.Enabled = True
                     AccDATAPopulated = True
                 Else
                     UserControl14.Visible = False
@@ -172,6 +171,12 @@ Partial Public Class FrmCharts
                 End If
             End If
         Catch ex As Exception
+            Me.Cursor = Cursors.Default
+            UserControl14.Visible = False
+            btnDownloadAccChart.Visible = True
+            Chart4.Series(0).Points.Clear()
+            Chart4.Series(1).Points.Clear()
+            MsgBox(ex.Message)
         End Try
     End Sub
 
@@ -278,7 +283,8 @@ Partial Public Class FrmCharts
             lblVelRate.Text = tempArray(351).ToString
             VelDATAPopulated = True
         Catch ex As Exception
-
+            Me.Cursor = Cursors.Default
+            MsgBox(ex.Message)
         End Try
     End Sub
 
@@ -286,6 +292,7 @@ Partial Public Class FrmCharts
         Try
             Me.Cursor = Cursors.WaitCursor
             Chart2.Series(0).Points.Clear()
+            Veldata.Clear()
 
             Chart2.ChartAreas(0).AxisX.ScaleView.ZoomReset(0)
             Chart2.ChartAreas(0).AxisY.ScaleView.ZoomReset(0)
@@ -326,9 +333,10 @@ Partial Public Class FrmCharts
             End If
             lblDisVD.Text = tempArray(350).ToString
             lblDisRate.Text = tempArray(351).ToString
-            VelDATAPopulated = True
+            DisDATAPopulated = True
         Catch ex As Exception
-
+            Me.Cursor = Cursors.Default
+            MsgBox(ex.Message)
         End Try
     End Sub
 
@@ -336,6 +344,7 @@ Partial Public Class FrmCharts
         Try
             Me.Cursor = Cursors.WaitCursor
             Chart3.Series(0).Points.Clear()
+            Veldata.Clear()
 
             Chart3.ChartAreas(0).AxisX.ScaleView.ZoomReset(0)
             Chart3.ChartAreas(0).AxisY.ScaleView.ZoomReset(0)
@@ -372,11 +381,12 @@ Partial Public Class FrmCharts
                 Chart3.ChartAreas(0).AxisY.Title = "Force"
                 Chart3.ChartAreas(0).AxisX.Title = ("Time Slots")
                 Dim yCallout1 As New DataVisualization.Charting.CalloutAnnotation()
-                Chart4.Annotations.Add(yCallout1)
+                Chart3.Annotations.Add(yCallout1)
             End If
-            VelDATAPopulated = True
+            ForceDATAPopulated = True
         Catch ex As Exception
-
+            Me.Cursor = Cursors.Default
+            MsgBox(ex.Message)
         End Try
     End Sub
 
