@@ -22,9 +22,8 @@ Partial Public Class FrmCharts
             tempArray = _BLEAppArrayMessageCHARTDataA
 
             If tempArray.Length > 0 Then
-                ' This needs at least 702 entries. A shorter array throws here, and the empty
-                ' Catch swallows it. The cursor then stays as WaitCursor and AccDATAPopulated
-                ' stays False.
+                ' This needs at least 702 entries. A shorter array throws here, and the Catch
+                ' restores the cursor and shows the error. AccDATAPopulated stays False.
                 For i As Integer = 352 To 701 Step 1
                     ' Shifts the x value so the first plotted entry sits at x = 0. For example, i
                     ' = 352 gives x = 0 and i = 701 gives x = 349.
@@ -57,12 +56,14 @@ Partial Public Class FrmCharts
                 Chart4.ChartAreas(0).AxisX.Title = "Time Slots"
                 Dim SpikeAnnotation As New DataVisualization.Charting.CalloutAnnotation
                 Chart4.Annotations.Add(SpikeAnnotation)
+                btnPrintAcc.Enabled = True
+                AccDATAPopulated = True
             End If
-            btnPrintForce.Enabled = True
-            AccDATAPopulated = True
             Me.Cursor = Cursors.Default
 
-        Catch
+        Catch ex As Exception
+            Me.Cursor = Cursors.Default
+            MessageBox.Show(ex.Message)
         End Try
 
     End Sub
@@ -378,10 +379,11 @@ Partial Public Class FrmCharts
                 GUVelocityChart.Annotations.Add(SpikeAnnotation)
 
             End If
-            ' This is read outside the length check and there is no Try here. An array with fewer
-            ' than 352 entries, including an empty one, throws out of this handler.
-            lblVelVD.Text = tempArray(350).ToString
-            lblVelRate.Text = tempArray(351).ToString
+            ' These labels are only set when the array holds at least 352 entries.
+            If tempArray.Length > 351 Then
+                lblVelVD.Text = tempArray(350).ToString
+                lblVelRate.Text = tempArray(351).ToString
+            End If
             VelDATAPopulated = True
             btnPrint.Enabled = True
             RuntimeLoadedCharts = False
@@ -431,8 +433,10 @@ Partial Public Class FrmCharts
             End If
 
             ' This has the same 352-entry requirement as the slot branch.
-            lblVelVD.Text = tempArray(350).ToString
-            lblVelRate.Text = tempArray(351).ToString
+            If tempArray.Length > 351 Then
+                lblVelVD.Text = tempArray(350).ToString
+                lblVelRate.Text = tempArray(351).ToString
+            End If
             VelDATAPopulated = True
             btnPrint.Enabled = True
             RuntimeLoadedCharts = False
