@@ -17,6 +17,7 @@ Partial Public Class FrmCharts
             Me.Cursor = Cursors.WaitCursor
 
             GUForceChart.Series(0).Points.Clear()
+            Veldata.Clear()
 
             ' Slots is checked first and returns early. If both XAxisSlots and XAxisTime are set,
             ' only the slot layout is drawn.
@@ -33,8 +34,6 @@ Partial Public Class FrmCharts
                         resetcounter = resetcounter + 1
                     Next
                     For i As Integer = 0 To tempArray.Length - 3
-                        ' Veldata is not cleared here. The plotted samples are appended after
-                        ' whatever it already holds, including velocity data.
                         Veldata.Add(tempArray(i))
                         x = i
                         y = tempArray(i)
@@ -63,7 +62,7 @@ Partial Public Class FrmCharts
                 End If
 
                 ' This runs even when tempArray is empty, so an empty array throws here and the
-                ' Catch swallows it.
+                ' Catch shows the error.
                 lblForceVD.Text = tempArray(350).ToString
                 lblForceRate.Text = tempArray(351).ToString
                 ' This marks force data as present, and the print button is enabled alongside it.
@@ -115,6 +114,8 @@ Partial Public Class FrmCharts
                 Me.Cursor = Cursors.Default
             End If
         Catch ex As Exception
+            Me.Cursor = Cursors.Default
+            MessageBox.Show(ex.Message)
             Return
         End Try
     End Sub
@@ -128,6 +129,7 @@ Partial Public Class FrmCharts
         Me.Cursor = Cursors.WaitCursor
 
         GUDistanceChart.Series(0).Points.Clear()
+        Veldata.Clear()
         x = 0
         If XAxisSlots = True Then
             System.Windows.Forms.Application.DoEvents()
@@ -277,8 +279,8 @@ Partial Public Class FrmCharts
                             Veldata.Add(tempArray(i))
                             x = i
                             ' Assigning the string entry to the Double y converts it implicitly. A
-                            ' non-numeric entry throws, and the Catch below ends the handler with
-                            ' no message.
+                            ' non-numeric entry throws, and the Catch below shows the error and
+                            ' ends the handler.
                             y = tempArray(i)
                             GUVelocityChart.Series(0).Points.AddXY(x, y)
                             GUVelocityChart.Series(0).BorderWidth = 3
@@ -385,6 +387,9 @@ Partial Public Class FrmCharts
                 End If
             End If
         Catch ex As Exception
+            UserControl15.Visible = False
+            Me.Cursor = Cursors.Default
+            MessageBox.Show(ex.Message)
             Return
         End Try
     End Sub
