@@ -87,8 +87,8 @@ Partial Public Class FrmCharts
                             Veldata.Add(tempArray(j))
                             x = j
                             ' The string converts to Double here. A non-numeric line throws, the
-                            ' empty Catch ends the download, and the chart keeps only the points
-                            ' added so far.
+                            ' Catch ends the download and shows the error, and the chart keeps
+                            ' only the points added so far.
                             y = (tempArray(j))
                             GUDistanceChart.Series(0).Points.AddXY(x, y)
 
@@ -191,7 +191,8 @@ Partial Public Class FrmCharts
 
                     lblDisVD.Text = tempArray(350).ToString()
                     lblDisRate.Text = tempArray(351).ToString()
-                    VelDATAPopulated = True
+                    DoesDataExistDis = True
+                    DisDATAPopulated = True
                     btnPrint.Enabled = True
                     RuntimeLoadedCharts = False
                     GUDistanceChart.Visible = True
@@ -204,6 +205,9 @@ Partial Public Class FrmCharts
                 End If
             End If
         Catch ex As Exception
+            UserControl17.Visible = False
+            Me.Cursor = Cursors.Default
+            MessageBox.Show(ex.Message)
         End Try
 
     End Sub
