@@ -219,6 +219,7 @@ Partial Public Class FrmCharts
 
                     lblForceVD.Text = tempArray(350).ToString()
                     lblForceRate.Text = tempArray(351).ToString()
+                    DoesDataExistForce = True
 
                     ForceDATAPopulated = True
 
@@ -242,7 +243,9 @@ Partial Public Class FrmCharts
 
             End If
         Catch ex As Exception
-
+            UserControl16.Visible = False
+            Cursor = Cursors.Default
+            MessageBox.Show(ex.Message)
         End Try
 
 
@@ -507,7 +510,7 @@ Partial Public Class FrmCharts
                     GUForceChart.ChartAreas(0).CursorY.AutoScroll = True
 
                     '=======SETTING X-AXIS INTERVAL =============
-                    GUForceChart.ChartAreas(0).AxisX.Interval = 50
+                    GUForceChart.ChartAreas(0).AxisX.Interval = 0.25
                     GUForceChart.ChartAreas(0).AxisX.MajorGrid.LineDashStyle = DataVisualization.Charting.ChartDashStyle.NotSet
                     GUForceChart.ChartAreas(0).AxisY2.MajorGrid.LineDashStyle = DataVisualization.Charting.ChartDashStyle.NotSet
                     '=================================================================================================
@@ -523,7 +526,7 @@ Partial Public Class FrmCharts
 
                 lblForceVD.Text = tempArray(350).ToString
                 lblForceRate.Text = tempArray(351).ToString
-                VelDATAPopulated = True
+                ForceDATAPopulated = True
                 btnPrint.Enabled = True
                 RuntimeLoadedCharts = False
 
