@@ -201,7 +201,14 @@ Partial Public Class FrmEditGauges
             UserControl15.Visible = False
             TSUserDownload_Click(Nothing, Nothing)
         Catch ex As Exception
-
+            Cursor = Cursors.Default
+            pnlEditBottom.BackColor = Color.Tomato
+            PicOK.Image = My.Resources.icons8_cancel_40
+            PicOK.Visible = True
+            lblGaugeEditScreenPageStatusText.Text = "There was an issue with the command being set to the device."
+            Application.DoEvents()
+            UPT = 0
+            UserControl15.Visible = False
         End Try
 
     End Sub
