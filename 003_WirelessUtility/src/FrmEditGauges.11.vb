@@ -15,12 +15,8 @@ Partial Public Class FrmEditGauges
             For RowIndx As Integer = 0 To DataGridShifts.RowCount - 1
                 If Not DataGridShifts.Rows(RowIndx).Cells(0).Value = "" And DataGridShifts.Rows(RowIndx).Cells(1).Value = True Then
                     Dim columnA As String = DataGridShifts.Rows(RowIndx).Cells(0).Value
-                    ' Unlike the curve and end-of-line commands, this one is sent without a
-                    ' trailing carriage return.
-                    serialCOMDiscover.Write("<shift," & columnA & ">")
                     intChecked = intChecked + 1
-                    ' The second ticked row's command is written before this check stops the
-                    ' upload.
+                    ' A second ticked row stops the upload before its command is written.
                     If intChecked > 1 Then
                         Cursor = Cursors.Default
                         pnlEditBottom.BackColor = Color.Tomato
@@ -30,6 +26,9 @@ Partial Public Class FrmEditGauges
                         Application.DoEvents()
                         Exit Sub
                     End If
+                    ' Unlike the curve and end-of-line commands, this one is sent without a
+                    ' trailing carriage return.
+                    serialCOMDiscover.Write("<shift," & columnA & ">")
                 End If
 
                 System.Threading.Thread.Sleep(1000)
@@ -74,7 +73,6 @@ Partial Public Class FrmEditGauges
             For RowIndx As Integer = 0 To DataGridLines.RowCount - 1
                 If Not DataGridLines.Rows(RowIndx).Cells(0).Value = "" And DataGridLines.Rows(RowIndx).Cells(1).Value = True Then
                     Dim columnA As String = DataGridLines.Rows(RowIndx).Cells(0).Value
-                    serialCOMDiscover.Write("<line," & columnA & ">")
                     intChecked = intChecked + 1
                     If intChecked > 1 Then
                         Cursor = Cursors.Default
@@ -85,6 +83,7 @@ Partial Public Class FrmEditGauges
                         Application.DoEvents()
                         Exit Sub
                     End If
+                    serialCOMDiscover.Write("<line," & columnA & ">")
                 End If
 
                 System.Threading.Thread.Sleep(1000)
@@ -206,6 +205,7 @@ Partial Public Class FrmEditGauges
                 System.Threading.Thread.Sleep(1000)
                 intA = intA + 1
             Loop
+            UserControl14.Visible = False
 
             lblGaugeEditScreenPageStatusText.Text = "All G-Force Shift Values Updated."
             pnlEditBottom.BackColor = Color.LightGreen
@@ -218,6 +218,7 @@ Partial Public Class FrmEditGauges
             PicOK.Image = My.Resources.icons8_cancel_40
             PicOK.Visible = True
             lblGaugeEditScreenPageStatusText.Text = "Issue with reloading default Shift values in the grid..."
+            UserControl14.Visible = False
         End Try
     End Sub
 
@@ -432,9 +433,8 @@ Partial Public Class FrmEditGauges
 
     ''' <summary>
     ''' Downloads the velocity, distance and force curves in that order and opens the chart form
-    ''' only when all three are long enough. It runs only while USBConnectionActive is True, blocks
-    ''' the UI thread, and swallows any exception. Starting from UPT 0 the fixed waits add up to
-    ''' about 13 s: 2.7 + 5 + 0.3 + 5 + 0.3.
+    ''' only when all three are long enough. It runs only while USBConnectionActive is True and
+    ''' blocks the UI thread. The fixed waits add up to about 18 s: 2.7 + 5 + 2.7 + 5 + 2.7.
     ''' </summary>
     Private Sub ToolstripbtnGaugeCharts_Click(sender As Object, e As EventArgs)
         Try
@@ -454,10 +454,9 @@ Partial Public Class FrmEditGauges
                 UserControl11.Visible = True
                 Application.DoEvents()
                 serialCOMDiscover.Write("<dl_curves,v>" & Chr(13))
-                ' The Do body always runs at least once. UPT is not reset in this method, so the
-                ' wait depends on its value on entry. From 0 it takes 9 passes of 300 ms, about
-                ' 2.7 s, to reach 90. The distance and force waits then start at 90 or more and
-                ' make a single pass.
+                UPT = 0
+                ' UPT starts from 0 for each curve, so each wait takes 9 passes of 300 ms, about
+                ' 2.7 s, to reach 90.
                 Do
                     Me.Cursor = Cursors.WaitCursor
                     UPT = UPT + 10
@@ -482,6 +481,7 @@ Partial Public Class FrmEditGauges
 
 
                 serialCOMDiscover.Write("<dl_curves,d>" & Chr(13))
+                UPT = 0
 
                 Do
                     Me.Cursor = Cursors.WaitCursor
@@ -503,6 +503,7 @@ Partial Public Class FrmEditGauges
 
 
                 serialCOMDiscover.Write("<dl_curves,f>" & Chr(13))
+                UPT = 0
 
                 Do
                     Me.Cursor = Cursors.WaitCursor
@@ -532,7 +533,13 @@ Partial Public Class FrmEditGauges
 
             End If
         Catch ex As Exception
-
+            UserControl11.Visible = False
+            Cursor = Cursors.Default
+            pnlEditBottom.BackColor = Color.Tomato
+            PicOK.Image = My.Resources.icons8_cancel_40
+            PicOK.Visible = True
+            lblGaugeEditScreenPageStatusText.Text = "There was an issue downloading the charts from the device."
+            Application.DoEvents()
         End Try
 
     End Sub
@@ -557,6 +564,7 @@ Partial Public Class FrmEditGauges
                 UserControl11.Visible = True
                 Application.DoEvents()
                 serialCOMDiscover.Write("<dl_curves,v>" & Chr(13))
+                UPT = 0
                 Do
                     Me.Cursor = Cursors.WaitCursor
                     UPT = UPT + 10
@@ -577,6 +585,7 @@ Partial Public Class FrmEditGauges
 
 
                 serialCOMDiscover.Write("<dl_curves,d>" & Chr(13))
+                UPT = 0
 
                 Do
                     Me.Cursor = Cursors.WaitCursor
@@ -598,6 +607,7 @@ Partial Public Class FrmEditGauges
 
 
                 serialCOMDiscover.Write("<dl_curves,f>" & Chr(13))
+                UPT = 0
 
                 Do
                     Me.Cursor = Cursors.WaitCursor
@@ -624,7 +634,13 @@ Partial Public Class FrmEditGauges
 
             End If
         Catch ex As Exception
-
+            UserControl11.Visible = False
+            Cursor = Cursors.Default
+            pnlEditBottom.BackColor = Color.Tomato
+            PicOK.Image = My.Resources.icons8_cancel_40
+            PicOK.Visible = True
+            lblGaugeEditScreenPageStatusText.Text = "There was an issue downloading the charts from the device."
+            Application.DoEvents()
         End Try
 
     End Sub
