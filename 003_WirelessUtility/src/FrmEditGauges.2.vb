@@ -51,10 +51,9 @@ Partial Public Class FrmEditGauges
                 ' ID, 30 data mode, 31 velocity only.
                 _BLEAppArrayMessageINFO = strDataCOM1.Split({CChar(vbCr)}, StringSplitOptions.RemoveEmptyEntries)
 
-                ' This check covers indexes up to 20 only. A reply with 21 to 31 fields passes
-                ' it, but reading index 25 and up then throws, and the Catch reports the
-                ' failure.
-                If _BLEAppArrayMessageINFO.Length > 20 Then
+                ' Firmware "4.9" needs indexes up to 20. Other firmware also reads indexes 25
+                ' to 31, so it needs more than 31 fields.
+                If _BLEAppArrayMessageINFO.Length > 20 AndAlso (_BLEAppArrayMessageINFO(1) = "4.9" OrElse _BLEAppArrayMessageINFO.Length > 31) Then
 
                     For Each val As String In _BLEAppArrayMessageINFO
                         ' Labels are filled from the fixed indexes, not from the matching
@@ -240,17 +239,17 @@ Partial Public Class FrmEditGauges
                     PicOK.Visible = True
                     lblGaugeEditScreenPageStatusText.Text = "All Gauge Settings loaded correctly."
 
-                    ' These toolstrip items are enabled on success only. The failure path
-                    ' leaves ToolstripEditscreen disabled.
+                    ' The info, time sync and chart buttons are enabled on success only.
                     ToolstripbtnGaugeInfo.Enabled = True
                     ToolstripbtnGaugeTimeSync.Enabled = True
                     ToolstripEditscreen.Enabled = True
                     ToolstripbtnGaugeCharts2.Enabled = True
 
                 Else
-                    ' Short reply: hides progress, re-enables the reset button for a retry and
-                    ' stops the battery timer.
+                    ' Short reply: hides progress, re-enables the toolstrip and reset button for
+                    ' a retry and stops the battery timer.
                     UserControl13.Visible = False
+                    ToolstripEditscreen.Enabled = True
                     ToolstripbtnGaugeReset.Enabled = True
                     Me.Cursor = Cursors.Default
                     TmrCheckBatt.Enabled = False
@@ -284,9 +283,8 @@ Partial Public Class FrmEditGauges
                 strDataCOM1 = serialCOMDiscover.ReadExisting 'Get response string
                 _BLEAppArrayMessageINFO = strDataCOM1.Split({CChar(vbCr)}, StringSplitOptions.RemoveEmptyEntries)
 
-                ' Same length rule as the other path. Indexes 25 to 31 can still throw into
-                ' the Catch.
-                If _BLEAppArrayMessageINFO.Length > 20 Then
+                ' Same length rule as the other path.
+                If _BLEAppArrayMessageINFO.Length > 20 AndAlso (_BLEAppArrayMessageINFO(1) = "4.9" OrElse _BLEAppArrayMessageINFO.Length > 31) Then
 
                     For Each val As String In _BLEAppArrayMessageINFO
                         If DataFound = val.Contains("G-FORCE") Then
@@ -370,8 +368,7 @@ Partial Public Class FrmEditGauges
                         lblMode.Text = "Metric"
                     End If
                     If _BLEAppArrayMessageINFO(1) <> "4.9" Then
-                        ' In this path the Audit mode code compared is "e".
-                        If _BLEAppArrayMessageINFO(25) = "e" Then
+                        If _BLEAppArrayMessageINFO(25) = "a" Then
                             lblGaugeMode.Text = "Audit"
                             cboMode.Text = "AUDIT"
                         ElseIf _BLEAppArrayMessageINFO(25) = "l" Then
@@ -458,7 +455,11 @@ Partial Public Class FrmEditGauges
                     ToolstripbtnGaugeCharts2.Enabled = True
 
                 Else
-                    ' Short USB reply: stops the battery timer and shows the failure status.
+                    ' Short USB reply: hides progress, re-enables the toolstrip, stops the
+                    ' battery timer and shows the failure status.
+                    UserControl13.Visible = False
+                    ToolstripEditscreen.Enabled = True
+                    Me.Cursor = Cursors.Default
                     TmrCheckBatt.Enabled = False
                     pnlEditBottom.Visible = True
                     pnlEditBottom.BackColor = Color.Tomato
