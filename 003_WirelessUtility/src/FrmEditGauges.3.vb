@@ -7,6 +7,8 @@ Imports Infragistics.Win.UltraWinTabControl
 Partial Public Class FrmEditGauges
     Inherits System.Windows.Forms.Form
 
+    Private UploadSettingsRunning As Boolean = False
+
     ''' <summary>
     ''' Pushes the editor's settings to the gauge as twelve "&lt;name,value&gt;" frames, sent one
     ''' after another. Each frame must be acknowledged before the next one is sent. The first frame
@@ -20,6 +22,8 @@ Partial Public Class FrmEditGauges
         Dim WorkSendFlag As String = "0"
         Dim otherflag As String = "0"
         Dim otherflag2 As String = "0"
+        If UploadSettingsRunning Then Exit Sub
+        UploadSettingsRunning = True
         Try
             ' The Sleep calls below block the UI thread for the whole upload. The wait cursor and
             ' the DoEvents calls are the only signs of progress the user gets.
@@ -377,7 +381,7 @@ Partial Public Class FrmEditGauges
                 serialCOMDiscover.DiscardInBuffer()
                 serialCOMDiscover.DiscardOutBuffer()
                 strDataCOM1 = String.Empty
-                If cboVelocityUnits.Text = "Nm" Then
+                If cboVelocityUnits.Text = "m/sec" Then
                     WorkLabel = "n"
                 End If
                 If cboVelocityUnits.Text = "fps(e)" Then
@@ -734,7 +738,7 @@ Partial Public Class FrmEditGauges
             serialCOMDiscover.DiscardInBuffer()
             serialCOMDiscover.DiscardOutBuffer()
             strDataCOM1 = String.Empty
-            If cboVelocityUnits.Text = "Nm" Then
+            If cboVelocityUnits.Text = "m/sec" Then
                 WorkLabel = "n"
             End If
             If cboVelocityUnits.Text = "fps(e)" Then
@@ -779,6 +783,8 @@ Partial Public Class FrmEditGauges
             PicOK.Image = My.Resources.icons8_cancel_40
             PicOK.Visible = True
             lblGaugeEditScreenPageStatusText.Text = "Issue with uploading commands to the G-Force."
+        Finally
+            UploadSettingsRunning = False
         End Try
     End Sub
 
