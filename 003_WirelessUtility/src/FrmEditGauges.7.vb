@@ -245,16 +245,22 @@ Partial Public Class FrmEditGauges
                                     If ArrayGWHIZModel(Q2_Index) <> "0" Then
                                         If ArrayGWHIZModel(Q2_Index) = "A" Then
                                             VelocityGradientText = "400 Peak Velocity"
+                                            ForceGreen = True
                                         ElseIf ArrayGWHIZModel(Q2_Index) = "Q" Then
                                             VelocityGradientText = "400 Closing Velocity"
+                                            ForceGreen = True
                                         ElseIf ArrayGWHIZModel(Q2_Index) = "I" Then
                                             VelocityGradientText = "200 Peak Velocity"
+                                            ForceGreen = True
                                         ElseIf ArrayGWHIZModel(Q2_Index) = "Y" Then
                                             VelocityGradientText = "200 Closing Velocity"
+                                            ForceGreen = True
                                         ElseIf ArrayGWHIZModel(Q2_Index) = "a" Then
                                             VelocityGradientText = "100 Peak Velocity"
+                                            ForceGreen = True
                                         ElseIf ArrayGWHIZModel(Q2_Index) = "i" Then
                                             VelocityGradientText = "100 Closing Velocity"
+                                            ForceGreen = True
                                         End If
                                     End If
                                     Q3_Index = COLUMNCNT + 1
@@ -283,10 +289,11 @@ Partial Public Class FrmEditGauges
                 UserControl12.Visible = False
                 ToolStripGaugeOptions.Enabled = True
                 Cursor = Cursors.Default
-                ' 50 rows is 10 models × 5 rows, so upload is enabled only when every model's
-                ' reply was accepted.
+                ' 50 rows is 10 models × 5 rows, so upload and the model panel are enabled only
+                ' when every model's reply was accepted.
                 If DataGridView1.Rows.Count >= 50 Then
                     btnUpload.Enabled = True
+                    PnlLoadModels.Enabled = True
                 End If
                 btnDefaults.Enabled = True
                 btnRefresh.Enabled = True
@@ -340,16 +347,22 @@ Partial Public Class FrmEditGauges
                                 If ArrayGWHIZModel(Q2_Index) <> "0" Then
                                     If ArrayGWHIZModel(Q2_Index) = "A" Then
                                         VelocityGradientText = "400 Peak Velocity"
+                                        ForceGreen = True
                                     ElseIf ArrayGWHIZModel(Q2_Index) = "Q" Then
                                         VelocityGradientText = "400 Closing Velocity"
+                                        ForceGreen = True
                                     ElseIf ArrayGWHIZModel(Q2_Index) = "I" Then
                                         VelocityGradientText = "200 Peak Velocity"
+                                        ForceGreen = True
                                     ElseIf ArrayGWHIZModel(Q2_Index) = "Y" Then
                                         VelocityGradientText = "200 Closing Velocity"
+                                        ForceGreen = True
                                     ElseIf ArrayGWHIZModel(Q2_Index) = "a" Then
                                         VelocityGradientText = "100 Peak Velocity"
+                                        ForceGreen = True
                                     ElseIf ArrayGWHIZModel(Q2_Index) = "i" Then
                                         VelocityGradientText = "100 Closing Velocity"
+                                        ForceGreen = True
                                     End If
                                 End If
                                 Q3_Index = COLUMNCNT + 1
@@ -496,8 +509,7 @@ Partial Public Class FrmEditGauges
                 UserControl12.Visible = False
                 ToolStripGaugeOptions.Enabled = True
                 Cursor = Cursors.Default
-                ' Same 50-row rule as the other path. Here the model panel is also re-enabled only
-                ' after a complete load.
+                ' Same 50-row rule as the other path.
                 If DataGridView1.Rows.Count >= 50 Then
                     btnUpload.Enabled = True
                     PnlLoadModels.Enabled = True
@@ -519,6 +531,9 @@ Partial Public Class FrmEditGauges
 
         Catch ex As Exception
             Cursor = Cursors.Default
+            UserControl12.Visible = False
+            ToolStripGaugeOptions.Enabled = True
+            PnlLoadModels.Enabled = True
             pnlEditBottom.BackColor = Color.Tomato
             PicOK.Image = My.Resources.icons8_cancel_40
             PicOK.Visible = True
