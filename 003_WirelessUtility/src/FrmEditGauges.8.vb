@@ -77,11 +77,10 @@ Partial Public Class FrmEditGauges
                     PicOK.Visible = True
                     Application.DoEvents()
 
-                    ' Passing needs only 21 entries, but index 24 is read whenever an entry
-                    ' contains "G-FORCE", and indexes 25 to 31 are read unless firmware is "4.9".
-                    ' A shorter reply raises IndexOutOfRangeException and ends in the Catch block
-                    ' with the default-command message.
-                    If _BLEAppArrayMessageINFO.Length > 20 Then
+                    ' Index 24 is read whenever an entry contains "G-FORCE", and indexes 25 to 31
+                    ' are read unless firmware is "4.9", so passing needs 32 entries, or 25 for
+                    ' "4.9". A shorter reply takes the short-reply path below.
+                    If _BLEAppArrayMessageINFO.Length > 31 OrElse (_BLEAppArrayMessageINFO.Length > 24 AndAlso _BLEAppArrayMessageINFO(1) = "4.9") Then
                         For Each v As String In _BLEAppArrayMessageINFO
 
                             ' The labels are filled from fixed positions, not from v. Each entry
@@ -447,6 +446,7 @@ Partial Public Class FrmEditGauges
                         lblGaugeEditScreenPageStatusText.Text = "Not all Gauge Default loaded correctly. Please reload Gauge settings."
                         Application.DoEvents()
                         Me.Cursor = Cursors.Default
+                        UserControl11.Visible = False
                         ' Leaves early, so the success status set after this block is not shown.
                         Exit Sub
                     End If
@@ -457,6 +457,8 @@ Partial Public Class FrmEditGauges
                     PicOK.Visible = True
                     lblGaugeEditScreenPageStatusText.Text = "The command was not received. Please try again."
                     Application.DoEvents()
+                    UserControl11.Visible = False
+                    Exit Sub
                 End If
 
                 pnlEditBottom.Visible = True
@@ -516,7 +518,7 @@ Partial Public Class FrmEditGauges
                     UserControl11.Update()
                     UserControl11.Refresh()
 
-                    If _BLEAppArrayMessageINFO.Length > 20 Then
+                    If _BLEAppArrayMessageINFO.Length > 31 OrElse (_BLEAppArrayMessageINFO.Length > 24 AndAlso _BLEAppArrayMessageINFO(1) = "4.9") Then
                         For Each v As String In _BLEAppArrayMessageINFO
 
                             If v.Contains(SearchForTextCurrent_ID) = TryAgain_FoundFromID Then
@@ -864,6 +866,7 @@ Partial Public Class FrmEditGauges
                         lblGaugeEditScreenPageStatusText.Text = "Not all Gauge Default loaded correctly. Please reload Gauge settings."
                         Application.DoEvents()
                         Me.Cursor = Cursors.Default
+                        UserControl11.Visible = False
                         Exit Sub
                     End If
                 Else
@@ -873,6 +876,8 @@ Partial Public Class FrmEditGauges
                     PicOK.Visible = True
                     lblGaugeEditScreenPageStatusText.Text = "The command was not received. Please try again."
                     Application.DoEvents()
+                    UserControl11.Visible = False
+                    Exit Sub
                 End If
 
                 pnlEditBottom.Visible = True
