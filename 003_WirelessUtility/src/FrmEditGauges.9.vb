@@ -7,6 +7,8 @@ Imports System.Net.Sockets
 Partial Public Class FrmEditGauges
     Inherits Form
 
+    Private _uploadInProgress As Boolean
+
 #Region "Upload EDIT SCREEN Items to G_Force"
 
     ''' <summary>
@@ -42,6 +44,9 @@ Partial Public Class FrmEditGauges
         Dim ProgressUpload As Integer
 
 
+        If _uploadInProgress Then Exit Sub
+        _uploadInProgress = True
+
         Try
 
             ' Every way out of this handler sets the cursor back to Default: success, a refused
@@ -62,8 +67,8 @@ Partial Public Class FrmEditGauges
             ' these calls.
             Application.DoEvents()
 
-            ' TmrCheckBatt stays off while commands are in flight. It is switched back on at the
-            ' normal end, at the early AUDIT finish and in the Catch block.
+            ' TmrCheckBatt stays off while commands are in flight. It is switched back on in the
+            ' Finally block, whichever way the handler is left.
             TmrCheckBatt.Enabled = False
 
             ' False selects the path where each command gets a 4 s reply window and, for most
@@ -376,7 +381,7 @@ Partial Public Class FrmEditGauges
                     lblDescriptionONOFF.Text = "<OFF>"
                 End If
                 serialCOMDiscover.Write("<desc," + DescriptionONOFF + ">")
-                lblGaugeEditScreenPageStatusText.Text = "G-Force Gauge description is not active.............."
+                If chkDescriptionONOFF.Checked = False Then lblGaugeEditScreenPageStatusText.Text = "G-Force Gauge description is not active.............."
                 System.Threading.Thread.Sleep(4000)
                 strDataCOM1 = serialCOMDiscover.ReadExisting
                 If strDataCOM1.Contains("" + Chr(6) + "") Then
@@ -388,7 +393,7 @@ Partial Public Class FrmEditGauges
                     'TRY THIS AGAIN
                     System.Threading.Thread.Sleep(1000)
                     serialCOMDiscover.Write("<desc," + DescriptionONOFF + ">")
-                    lblGaugeEditScreenPageStatusText.Text = "G-Force Gauge description is not active.............."
+                    If chkDescriptionONOFF.Checked = False Then lblGaugeEditScreenPageStatusText.Text = "G-Force Gauge description is not active.............."
                     System.Threading.Thread.Sleep(4000)
                     strDataCOM1 = serialCOMDiscover.ReadExisting
                     If strDataCOM1.Contains("" + Chr(6) + "") Then
@@ -674,10 +679,9 @@ Partial Public Class FrmEditGauges
                     If Not cboGaugeRange.Text = String.Empty Then
                         GaugeRange = CDbl(cboGaugeRange.Text)
                     End If
-                    ' CStr formats with the current culture. 12.5 goes out as "<range,12.5>" with
-                    ' a dot decimal separator and as "<range,12,5>" where the separator is a
-                    ' comma.
-                    serialCOMDiscover.Write("<range," + CStr(GaugeRange) + ">")
+                    ' The value is formatted with the invariant culture, so 12.5 goes out as
+                    ' "<range,12.5>" whatever the local decimal separator is.
+                    serialCOMDiscover.Write("<range," + GaugeRange.ToString(System.Globalization.CultureInfo.InvariantCulture) + ">")
                     System.Threading.Thread.Sleep(4000)
                     strDataCOM1 = serialCOMDiscover.ReadExisting
                     If strDataCOM1.Contains("" + Chr(6) + "") Then
@@ -689,7 +693,7 @@ Partial Public Class FrmEditGauges
                     Else
                         'try Again
                         System.Threading.Thread.Sleep(1000)
-                        serialCOMDiscover.Write("<range," + CStr(GaugeRange) + ">")
+                        serialCOMDiscover.Write("<range," + GaugeRange.ToString(System.Globalization.CultureInfo.InvariantCulture) + ">")
                         System.Threading.Thread.Sleep(4000)
                         strDataCOM1 = serialCOMDiscover.ReadExisting
                         If strDataCOM1.Contains("" + Chr(6) + "") Then
@@ -712,6 +716,7 @@ Partial Public Class FrmEditGauges
 
                     ' AUDIT success ends here with the same final status text as the full path,
                     ' but without the "All Commands Loaded" list entry.
+                    UserControl11.Visible = False
                     Cursor = Cursors.Default
                     lblGaugeEditScreenPageStatusText.Text = "All G-Force Gauge Parameters loaded correctly."
                     pnlEditBottom.BackColor = Color.LightGreen
@@ -916,6 +921,7 @@ Partial Public Class FrmEditGauges
                         Application.DoEvents()
                         'Save parameter
                         My.Settings.AngleEnable = True
+                        My.Settings.AngleAutoRetest = False
                         My.Settings.Save()
                     Else
                         Cursor = Cursors.Default
@@ -965,6 +971,7 @@ Partial Public Class FrmEditGauges
                         Application.DoEvents()
                         'Save parameter
                         My.Settings.AngleEnable = False
+                        My.Settings.AngleAutoRetest = False
                         My.Settings.Save()
                     Else
                         Cursor = Cursors.Default
@@ -1373,7 +1380,7 @@ Partial Public Class FrmEditGauges
 
                     If strDataCOM1.Contains("" + Chr(6) + "") Then
                         LstStatusWindow.Items.Add("Gauge ID Command..- OK")
-                        lblGaugeEditScreenPageStatusText.Text = "G-Force Gauge ID is now active.............."
+                        lblGaugeEditScreenPageStatusText.Text = If(chkGaugeID.Checked, "G-Force Gauge ID is now active..............", "G-Force Gauge ID is not active..............")
                         pnlEditBottom.BackColor = Color.LightGreen
                         PicOK.Image = My.Resources.icons8_ok_40
                         PicOK.Visible = True
@@ -1436,11 +1443,12 @@ Partial Public Class FrmEditGauges
                         strDataCOM1 = String.Empty
 
                         ' Same rules as on the other path: empty text sends 0, non-numeric text
-                        ' throws into the Catch block, and CStr formats with the current culture.
+                        ' throws into the Catch block, and the value is formatted with the
+                        ' invariant culture.
                         If Not cboGaugeRange.Text = "" Then
                             GaugeRange = CDbl(cboGaugeRange.Text)
                         End If
-                        serialCOMDiscover.Write("<range," + CStr(GaugeRange) + ">")
+                        serialCOMDiscover.Write("<range," + GaugeRange.ToString(System.Globalization.CultureInfo.InvariantCulture) + ">")
                         System.Threading.Thread.Sleep(2000)
 
                         strDataCOM1 = serialCOMDiscover.ReadExisting
@@ -1613,8 +1621,6 @@ Partial Public Class FrmEditGauges
                         Application.DoEvents()
                         'Save Parameter
                         My.Settings.AngleEnable = True
-                        ' In the enabled-without-retest case, this path also sets AngleAutoRetest
-                        ' to False before saving.
                         My.Settings.AngleAutoRetest = False
                         My.Settings.Save()
                     Else
@@ -1820,6 +1826,9 @@ Partial Public Class FrmEditGauges
             lblGaugeEditScreenPageStatusText.Text = "Issue with uploading commands to the G-Force."
             TmrCheckBatt.Enabled = True
             Exit Sub
+        Finally
+            TmrCheckBatt.Enabled = True
+            _uploadInProgress = False
         End Try
 
     End Sub
