@@ -47,9 +47,8 @@ Partial Public Class FrmMain
         ' A new whitelist entry is taken from the first ID of this response. Clearing the flag
         ' makes sure it is added only once.
         If NewWhitelistEntry = True Then
-            ' With an empty array, index 0 throws here. This is outside the Try below, so the
-            ' exception goes to the caller and the flag is not cleared.
-            BLEAppAssociatedGaugeList.Add(_GaugeIDList(0))
+            ' With an empty array nothing is added, but the flag is cleared all the same.
+            If _GaugeIDList.Length > 0 Then BLEAppAssociatedGaugeList.Add(_GaugeIDList(0))
             NewWhitelistEntry = False
             lblGaugeListNotification.Visible = True
         Else
