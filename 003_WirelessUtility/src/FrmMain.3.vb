@@ -121,6 +121,65 @@ Partial Public Class FrmMain
         'Loop though each item in the associated gauge arraylist and dispaly it's information in it's appropriate location. 
         'The list will be created in the order of gauge added to the BLE Dongle.
 
+        ' Hide every row first. The count block below shows the rows in use again, so rows past
+        ' the current count stay hidden. A list longer than eight has no block, so its rows are
+        ' left as they are.
+        If BLEAppAssociatedGaugeList.Count <= 8 Then
+            lblGauge1.Visible = False
+            lblGauge2.Visible = False
+            lblGauge3.Visible = False
+            lblGauge4.Visible = False
+            lblGauge5.Visible = False
+            lblGauge6.Visible = False
+            lblGauge7.Visible = False
+            lblGauge8.Visible = False
+
+            lblGaugeConnection1.Visible = False
+            lblGaugeConnection2.Visible = False
+            lblGaugeConnection3.Visible = False
+            lblGaugeConnection4.Visible = False
+            lblGaugeConnection5.Visible = False
+            lblGaugeConnection6.Visible = False
+            lblGaugeConnection7.Visible = False
+            lblGaugeConnection8.Visible = False
+
+            btnConnDis1.Visible = False
+            btnConnDis2.Visible = False
+            btnConnDis3.Visible = False
+            btnConnDis4.Visible = False
+            btnConnDis5.Visible = False
+            btnConnDis6.Visible = False
+            btnConnDis7.Visible = False
+            btnConnDis8.Visible = False
+
+            btnSettings1.Visible = False
+            btnSettings2.Visible = False
+            btnSettings3.Visible = False
+            btnSettings4.Visible = False
+            btnSettings5.Visible = False
+            btnSettings6.Visible = False
+            btnSettings7.Visible = False
+            btnSettings8.Visible = False
+
+            btnConDelete1.Visible = False
+            btnConDelete2.Visible = False
+            btnConDelete3.Visible = False
+            btnConDelete4.Visible = False
+            btnConDelete5.Visible = False
+            btnConDelete6.Visible = False
+            btnConDelete7.Visible = False
+            btnConDelete8.Visible = False
+
+            btnGaugeInfo1.Visible = False
+            btnGaugeInfo2.Visible = False
+            btnGaugeInfo3.Visible = False
+            btnGaugeInfo4.Visible = False
+            btnGaugeInfo5.Visible = False
+            btnGaugeInfo6.Visible = False
+            btnGaugeInfo7.Visible = False
+            btnGaugeInfo8.Visible = False
+        End If
+
         For Each item As Object In BLEAppAssociatedGaugeList
 
             'Check if only one gauge is in the list
@@ -436,6 +495,11 @@ Partial Public Class FrmMain
                 btnSettings4.Visible = True
                 btnConDelete4.Visible = True
                 btnGaugeInfo4.Visible = True
+
+                btnConnDis4.Enabled = False
+                btnSettings4.Enabled = False
+                btnConDelete4.Enabled = False
+                btnGaugeInfo4.Enabled = False
 
             End If
 
