@@ -578,6 +578,7 @@ Partial Public Class FrmMasterFile
 
             ' Adds ten rows, "Model1" to "Model10", with intImageCount running from 1 to 10 beside
             ' the zero-based loop index.
+            DataGridViewModels.Rows.Clear()
             For intWhiteListArrayIndex = 0 To intCount - 1
                 strText = "Model" & intImageCount
                 DataGridViewModels.Rows.Add(strText)
@@ -592,8 +593,8 @@ Partial Public Class FrmMasterFile
         If OSModelSearch.Left <= 202 Then
             TmrModelSearch2.Stop()
             lblShowModelStartUp.Text = "OFF"
-            ' Turning OFF only hides the grid and does not remove rows. Each later ON adds another
-            ' ten rows.
+            ' Turning OFF only hides the grid and does not remove rows. Each later ON replaces them
+            ' with the same ten rows.
             DataGridViewModels.Visible = False
         End If
     End Sub
@@ -624,6 +625,8 @@ Partial Public Class FrmMasterFile
         ' leaves without any message.
         If strDataCOM1.Contains(ChrW(6)) = True Then
             Application.DoEvents()
+            Me.Cursor = Cursors.Default
+            MessageBox.Show("All gauges paired with the BLE Device have been deleted.")
         Else
             Me.Cursor = Cursors.Default
             Exit Sub
