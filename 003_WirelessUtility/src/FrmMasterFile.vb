@@ -178,14 +178,15 @@ Partial Public Class FrmMasterFile
     End Sub
 
     ''' <summary>
-    ''' Writes the defaults straight to storage. The controls are not reloaded, so closing the
-    ''' window afterwards saves what they still show over the defaults.
+    ''' Writes the defaults straight to storage and reloads the controls from them, so closing the
+    ''' window afterwards saves the defaults.
     ''' </summary>
     Private Sub btnReset_Click(sender As Object, e As EventArgs) Handles btnReset.Click
 
         Try
             My.Settings.Reset()
             My.Settings.Save()
+            FrmMasterFile_Load(Me, EventArgs.Empty)
         Catch ex As Exception
 
         End Try
