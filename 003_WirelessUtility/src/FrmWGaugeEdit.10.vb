@@ -50,7 +50,7 @@ Partial Public Class FrmWGaugeEdit
                         DataSeries_1 = serialCOMDiscover.ReadExisting
                         Threading.Thread.Sleep(250)
 
-                        If i > 9 Then
+                        If i > 9 And (DataSeries_1 = "BAD READING" Or DataSeries_1 = String.Empty) Then
                             Exit Sub
                         End If
 
@@ -89,7 +89,7 @@ Partial Public Class FrmWGaugeEdit
                         _WGaugeArrayMessageData = DataSeries_1.Split(",".ToCharArray, StringSplitOptions.RemoveEmptyEntries)
 
 
-                        If i > 9 Then
+                        If i > 9 And (DataSeries_1 = "BAD READING" Or DataSeries_1 = String.Empty) Then
 
                             Exit Sub
                         End If
@@ -150,7 +150,7 @@ Partial Public Class FrmWGaugeEdit
                         DataSeries_2 = serialCOMDiscover.ReadExisting
                         Threading.Thread.Sleep(150)
 
-                        If i > 9 Then
+                        If i > 9 And (DataSeries_2 = "BAD READING" Or DataSeries_2 = String.Empty) Then
                             Exit Sub
                         End If
 
@@ -186,7 +186,7 @@ Partial Public Class FrmWGaugeEdit
                 Threading.Thread.Sleep(300)
                 _WGaugeArrayMessageData = DataSeries_2.Split(",".ToCharArray, StringSplitOptions.RemoveEmptyEntries)
 
-                lblLiveReadings_SG.Text = _WGaugeArrayMessageData(0)
+                If _WGaugeArrayMessageData.Length > 0 Then lblLiveReadings_SG.Text = _WGaugeArrayMessageData(0)
 
                 For i = 0 To TryToGetReading Step 1
 
@@ -196,7 +196,7 @@ Partial Public Class FrmWGaugeEdit
                         DataSeries_2 = serialCOMDiscover.ReadExisting
                         Threading.Thread.Sleep(150)
 
-                        If i > 9 Then
+                        If i > 9 And (DataSeries_2 = "BAD READING" Or DataSeries_2 = String.Empty) Then
                             Exit Sub
                         End If
 
@@ -235,7 +235,7 @@ Partial Public Class FrmWGaugeEdit
 
                                 Case 4.3 To 5
 
-                                Case 3.9 To 4.2
+                                Case 3.9 To 4.3
                                     lblBatteryLevel_SealGap.Text = "100%"
                                     PicSGBetteryLevel.Image = My.Resources.XU_Battery_Full
                                     lblGaugeEditScreenPageStatusText.Text = ""
@@ -252,7 +252,7 @@ Partial Public Class FrmWGaugeEdit
                                     lblGaugeEditScreenPageStatusText.Text = ""
 
                                 Case 2 To 3.2
-                                    lblBatteryLevel_SealGap.Text = "25%"
+                                    lblBatteryLevel_SealGap.Text = "0%"
                                     PicSGBetteryLevel.Image = My.Resources.XU_Battery_Empty
                                     lblGaugeEditScreenPageStatusText.Text = ""
 
@@ -304,23 +304,42 @@ Partial Public Class FrmWGaugeEdit
 
                         _WGaugeArrayMessageData = DataSeries_2.Split(",".ToCharArray, StringSplitOptions.RemoveEmptyEntries)
 
-                        SG_Data_1 = _WGaugeArrayMessageData(0)
-                        SG_Data_2 = _WGaugeArrayMessageData(1)
+                        If _WGaugeArrayMessageData.Length > 1 Then
+                            SG_Data_1 = _WGaugeArrayMessageData(0)
+                            SG_Data_2 = _WGaugeArrayMessageData(1)
 
-                        lblLiveReadings_TP_1.Text = SG_Data_1
-                        lblLiveReadings_TP_2.Text = SG_Data_2
+                            lblLiveReadings_TP_1.Text = SG_Data_1
+                            lblLiveReadings_TP_2.Text = SG_Data_2
 
 
-                        DataGridView3.Rows.Add(txtTimeStamp, SG_Data_1, SG_Data_2)
+                            DataGridView3.Rows.Add(txtTimeStamp, SG_Data_1, SG_Data_2)
 
-                        DataGridView3.FirstDisplayedScrollingRowIndex = DataGridView3.RowCount - 1
+                            DataGridView3.FirstDisplayedScrollingRowIndex = DataGridView3.RowCount - 1
 
-                        DataGridView3.Rows(DataGridView3.RowCount - 1).Selected = True
+                            DataGridView3.Rows(DataGridView3.RowCount - 1).Selected = True
+                        End If
 
                         Array.Clear(_WGaugeArrayMessageData, 0, _WGaugeArrayMessageData.Length)   ' We must Clear the array!!!!!
 
-                        If i > 9 Then
+                        If i > 9 And (DataSeries_2 = "BAD READING" Or DataSeries_2 = String.Empty) Then
                             Exit Sub
+                        End If
+
+                    ElseIf i = 0 Then
+                        _WGaugeArrayMessageData = DataSeries_2.Split(",".ToCharArray, StringSplitOptions.RemoveEmptyEntries)
+
+                        If _WGaugeArrayMessageData.Length > 1 Then
+                            SG_Data_1 = _WGaugeArrayMessageData(0)
+                            SG_Data_2 = _WGaugeArrayMessageData(1)
+
+                            lblLiveReadings_TP_1.Text = SG_Data_1
+                            lblLiveReadings_TP_2.Text = SG_Data_2
+
+                            DataGridView3.Rows.Add(txtTimeStamp, SG_Data_1, SG_Data_2)
+
+                            DataGridView3.FirstDisplayedScrollingRowIndex = DataGridView3.RowCount - 1
+
+                            DataGridView3.Rows(DataGridView3.RowCount - 1).Selected = True
                         End If
 
                     End If
@@ -363,7 +382,7 @@ Partial Public Class FrmWGaugeEdit
 
                                 Case 4.3 To 5
 
-                                Case 3.9 To 4.2
+                                Case 3.9 To 4.3
                                     lblBatterStatusTPW.Text = "100%"
                                     PicTPBatteryLevel.Image = My.Resources.XU_Battery_Full
                                     lblGaugeEditScreenPageStatusText.Text = ""
@@ -380,7 +399,7 @@ Partial Public Class FrmWGaugeEdit
                                     lblGaugeEditScreenPageStatusText.Text = ""
 
                                 Case 2 To 3.2
-                                    lblBatterStatusTPW.Text = "25%"
+                                    lblBatterStatusTPW.Text = "0%"
                                     PicTPBatteryLevel.Image = My.Resources.XU_Battery_Empty
                                     lblGaugeEditScreenPageStatusText.Text = ""
 
@@ -415,14 +434,16 @@ Partial Public Class FrmWGaugeEdit
 
                 _WGaugeArrayMessageData = DataSeries_241.Split(",".ToCharArray, StringSplitOptions.RemoveEmptyEntries)
 
-                SG_Data_1 = _WGaugeArrayMessageData(0)
-                SG_Data_2 = _WGaugeArrayMessageData(1)
+                If _WGaugeArrayMessageData.Length > 1 Then
+                    SG_Data_1 = _WGaugeArrayMessageData(0)
+                    SG_Data_2 = _WGaugeArrayMessageData(1)
 
-                DataGridView2.Rows.Add(txtTimeStamp, SG_Data_1, SG_Data_2)
+                    DataGridView2.Rows.Add(txtTimeStamp, SG_Data_1, SG_Data_2)
 
-                DataGridView2.FirstDisplayedScrollingRowIndex = DataGridView2.RowCount - 1
+                    DataGridView2.FirstDisplayedScrollingRowIndex = DataGridView2.RowCount - 1
 
-                DataGridView2.Rows(DataGridView2.RowCount - 1).Selected = True
+                    DataGridView2.Rows(DataGridView2.RowCount - 1).Selected = True
+                End If
 
                 Array.Clear(_WGaugeArrayMessageData, 0, _WGaugeArrayMessageData.Length)   ' We must Clear the array!!!!!
 
@@ -436,11 +457,17 @@ Partial Public Class FrmWGaugeEdit
                         DataSeries_241 = serialCOMDiscover.ReadExisting
                         Threading.Thread.Sleep(140)
 
+                        _WGaugeArrayMessageData = DataSeries_241.Split(",".ToCharArray, StringSplitOptions.RemoveEmptyEntries)
+                        If _WGaugeArrayMessageData.Length > 1 Then
+                            SG_Data_1 = _WGaugeArrayMessageData(0)
+                            SG_Data_2 = _WGaugeArrayMessageData(1)
+                        End If
+
 
                         lblLiveReadings_241_1.Text = SG_Data_1
                         lblLiveReadings_241_2.Text = SG_Data_2
 
-                        If i > 9 Then
+                        If i > 9 And (DataSeries_241 = "BAD READING" Or DataSeries_241 = String.Empty) Then
 
                             Exit Sub
                         End If
@@ -493,7 +520,7 @@ Partial Public Class FrmWGaugeEdit
 
                                 Case 4.3 To 5
 
-                                Case 3.9 To 4.2
+                                Case 3.9 To 4.3
                                     lblBatterStatus241W.Text = "100%"
                                     Pic241BatteryLevel.Image = My.Resources.XU_Battery_Full
                                     lblGaugeEditScreenPageStatusText.Text = ""
@@ -510,7 +537,7 @@ Partial Public Class FrmWGaugeEdit
                                     lblGaugeEditScreenPageStatusText.Text = ""
 
                                 Case 2 To 3.2
-                                    lblBatterStatus241W.Text = "25%"
+                                    lblBatterStatus241W.Text = "0%"
                                     Pic241BatteryLevel.Image = My.Resources.XU_Battery_Empty
                                     lblGaugeEditScreenPageStatusText.Text = ""
 
