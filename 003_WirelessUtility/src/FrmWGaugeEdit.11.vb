@@ -59,8 +59,8 @@ Partial Public Class FrmWGaugeEdit
 
                     _WGaugeArrayMessageData = mystring.Split(New Char() {","c}, StringSplitOptions.RemoveEmptyEntries)
                     myThickness = _WGaugeArrayMessageData(0)
-                    ' If the message has only one field, this index throws, the Catch swallows it
-                    ' and no row is added for this tick.
+                    ' If the message has only one field, this index throws, the Catch shows the error
+                    ' in lblWGaugeInformation and no row is added for this tick.
                     myThickness_B = _WGaugeArrayMessageData(1)
                     DataGridView2.Rows.Add(New String() {dataTime, myThickness, myThickness_B})
                     DataGridView2.FirstDisplayedScrollingRowIndex = DataGridView2.RowCount - 1 ' bring last row into view
@@ -88,6 +88,8 @@ Partial Public Class FrmWGaugeEdit
             End If
 
         Catch ex As Exception
+            lblWGaugeInformation.Text = ex.Message
+            lblWGaugeInformation.Visible = True
         End Try
     End Sub
 
