@@ -13,9 +13,9 @@ Partial Public Class FrmWGaugeEdit
     ''' Validates the form and writes each setting to the gauge as its own line on
     ''' serialCOMDiscover, with pauses between writes. Each command is written as soon as its field
     ''' passes, so an Exit Sub on a later field leaves the earlier commands already applied on the
-    ''' gauge; nothing here sends anything to undo them. A DualSG gauge runs the first block. When
-    ''' its timeout box is empty that block does not exit, and because "DualSG" also contains "SG",
-    ''' the SG block runs as well.
+    ''' gauge; nothing here sends anything to undo them. A DualSG gauge runs the first block, which
+    ''' always ends the handler, so the SG block does not run for it although "DualSG" also
+    ''' contains "SG".
     ''' </summary>
     Private Sub btnUpdate_Click_1(sender As System.Object, e As System.EventArgs) Handles btnUpdate.Click
 
@@ -54,19 +54,19 @@ Partial Public Class FrmWGaugeEdit
                     If txtWGID.Text.Length = 6 Then
 
                         ID = txtWGID.Text
-                        ' The new ID is both the address and the value of this command; every
-                        ' later command addresses the gauge by GageID, which this method does not
-                        ' change. The 11 equals the character count of "<SN," plus six ID
+                        ' The command goes to the gauge's current GageID and carries the new ID;
+                        ' every later command also addresses the gauge by GageID, which this method
+                        ' does not change. The 11 equals the character count of "<SN," plus six ID
                         ' characters plus ">", and that match holds only while the ID is exactly
-                        ' six long. Example: ID 123456 gives "<@:L12345611<SN,123456>".
-                        WGIDCMD = "<@:L" + ID + "11<SN," + ID + ">"
+                        ' six long. Example: ID 123456 gives "<@:L" + GageID + "11<SN,123456>".
+                        WGIDCMD = "<@:L" + GageID + "11<SN," + ID + ">"
                         serialCOMDiscover.WriteLine(WGIDCMD)
                         wirelessArray(4) = txtWGID.Text
                         ' Clear removes the marks on every control this ErrorProvider covers, not
                         ' only this box.
                         ErrorProvider1.Clear()
                     Else
-                        ErrorProvider1.SetError(txtProbeWGID, "Value entered must be a valid GageID.")
+                        ErrorProvider1.SetError(txtWGID, "Value entered must be a valid GageID.")
                         Exit Sub
                     End If
                 End If
@@ -357,8 +357,8 @@ Partial Public Class FrmWGaugeEdit
                     offsetConversion = CInt(CDbl(Me.txtOffset.Text) * 25.4)
 
                     ' The range is tested on the inch value converted to millimetres and rounded
-                    ' to a whole number, but the digits sent are the typed inch digits. "0.25" is
-                    ' 6.35 mm, tests as 6, and gives "0" + "025" + "0" = "00250", cut to "0025".
+                    ' to a whole number, and the millimetre value is then sent in hundredths. "0.25"
+                    ' is 6.35 mm, tests as 6, and gives "0635".
                     ' Entries whose millimetre value rounds above 99 are rejected, e.g. 4 in =
                     ' 101.6 mm.
                     Select Case offsetConversion
@@ -403,6 +403,7 @@ Partial Public Class FrmWGaugeEdit
                             Exit Sub
 
                     End Select
+                    offsetfinalvalue = CInt(CDbl(Me.txtOffset.Text) * 2540).ToString("0000")
 
                 ElseIf Me.txtOffset.Text.Length = 5 Then
 
@@ -438,15 +439,16 @@ Partial Public Class FrmWGaugeEdit
                     End Select
                 End If
 
-                ' Written whenever this block runs, even with an empty txtOffset. offsetfinalvalue
-                ' is then Nothing and the value part is blank. In this block the offset goes out
+                ' Written only when txtOffset holds text. In this block the offset goes out
                 ' before the span is checked, unlike the SG block below.
-                offsetcmd = "<@:L" + GageID + "15<OFFSET,F," + offsetfinalvalue + ">"
-                ' wirelessArray(4) holds the ID, (8) the span, (9) the F offset and (14) the G
-                ' offset. The SG block also stores the timeout in (13).
-                wirelessArray(9) = offsetfinalvalue
-                serialCOMDiscover.WriteLine(offsetcmd)
-                ErrorProvider1.Clear()
+                If Me.txtOffset.Text <> String.Empty Then
+                    offsetcmd = "<@:L" + GageID + "15<OFFSET,F," + offsetfinalvalue + ">"
+                    ' wirelessArray(4) holds the ID, (8) the span, (9) the F offset and (14) the G
+                    ' offset. The SG block also stores the timeout in (13).
+                    wirelessArray(9) = offsetfinalvalue
+                    serialCOMDiscover.WriteLine(offsetcmd)
+                    ErrorProvider1.Clear()
+                End If
 
 
                 '#######################################################################################################################################
@@ -717,8 +719,8 @@ Partial Public Class FrmWGaugeEdit
 
                     Dim offsetConversion As Integer
 
-                    ' As with the F axis, the range is tested on rounded millimetres but the typed
-                    ' inch digits are sent.
+                    ' As with the F axis, the range is tested on rounded millimetres and the
+                    ' millimetre value is sent in hundredths.
                     offsetConversion = CInt(CDbl(Me.txtOffsetSGB.Text) * 25.4)
 
                     Select Case offsetConversion
@@ -767,12 +769,13 @@ Partial Public Class FrmWGaugeEdit
                             Exit Sub
 
                     End Select
+                    offsetfinalvalue = CInt(CDbl(Me.txtOffsetSGB.Text) * 2540).ToString("0000")
 
                 ElseIf Me.txtOffsetSGB.Text.Length = 5 Then
 
                     Dim offsettxtvalue As String
                     Dim converttoint_G As Double
-                    converttoint_G = CDbl(Me.txtOffset.Text)
+                    converttoint_G = CDbl(Me.txtOffsetSGB.Text)
 
                     Select Case converttoint_G
 
@@ -801,12 +804,14 @@ Partial Public Class FrmWGaugeEdit
                     End Select
 
                 End If
-                ' offsetfinalvalue is shared with the F axis. When no G branch above matched, for
-                ' example because txtOffsetSGB is empty, this sends the F-axis value for G.
-                OffsetCMD_G_Axis = "<@:L" + GageID + "15<OFFSET,G," + offsetfinalvalue + ">"
-                wirelessArray(14) = offsetfinalvalue
-                serialCOMDiscover.WriteLine(OffsetCMD_G_Axis)
-                ErrorProvider1.Clear()
+                ' offsetfinalvalue is shared with the F axis, so the G command is written only
+                ' when txtOffsetSGB holds text.
+                If Me.txtOffsetSGB.Text <> String.Empty Then
+                    OffsetCMD_G_Axis = "<@:L" + GageID + "15<OFFSET,G," + offsetfinalvalue + ">"
+                    wirelessArray(14) = offsetfinalvalue
+                    serialCOMDiscover.WriteLine(OffsetCMD_G_Axis)
+                    ErrorProvider1.Clear()
+                End If
 
                 ' The span tests MMSealGapSettings and InchesSealGapSettings, not the dual flags
                 ' used for the offsets. A span that fits neither branch is refused by the Else
@@ -872,10 +877,9 @@ Partial Public Class FrmWGaugeEdit
                     Dim Spantxtvalue As String
                     Dim offsetConversion As Integer
 
-                    ' The typed inches are converted to millimetres and rounded to a whole number.
-                    ' Without a dot, the converted value is sent: "2" is 50.8 mm, rounds to 51,
-                    ' and sends "5100". With a dot in 0 To 9, the typed digits are sent, as for
-                    ' the offset: "0.25" gives "0025".
+                    ' The typed inches are converted to millimetres; the figure rounded to a whole
+                    ' number chooses the case, and the millimetre value is sent in hundredths, as
+                    ' for the offset: "2" is 50.8 mm and sends "5080", "0.25" sends "0635".
                     offsetConversion = CInt(CDbl(Me.txtSpan.Text) * 25.4)
 
                     Select Case offsetConversion
@@ -903,8 +907,6 @@ Partial Public Class FrmWGaugeEdit
 
                             If Me.txtSpan.Text.Contains(".") Then
 
-                                ' Only the rounded millimetre figure is used here, so "1.5" (38.1
-                                ' mm) becomes "38" plus "0", giving "380".
                                 Spantxtvalue = CStr(offsetConversion)
                                 Spanfinalvalue = Spantxtvalue + "0"
 
@@ -918,6 +920,7 @@ Partial Public Class FrmWGaugeEdit
                             ErrorProvider1.SetError(txtSpan, "Value entered must be in a correct format, for the inches setting.")
                             Exit Sub
                     End Select
+                    Spanfinalvalue = CInt(CDbl(Me.txtSpan.Text) * 2540).ToString("0000")
                 Else
 
                     ErrorProvider1.SetError(txtSpan, "Value entered must be in a correct format.")
@@ -1022,23 +1025,22 @@ Partial Public Class FrmWGaugeEdit
 
                     Thread.Sleep(300)
 
-                    ' The DualSG block ends the handler here only when a timeout was entered. The
-                    ' message tells the operator that changes are committed only on leaving the
-                    ' screen.
-                    UpdatedGaugeComplete = True
-                    MessageBox.Show("Parameter Upload Complete. Please Exit Screen to Commit Changes.", "Upload to Mobile Device Successful")
-                    _GaugeUpdated = True
-                    rdoZeroPosition.Checked = False
-
-                    _Updated_Gauge = True
-                    Exit Sub
-
                 End If
+
+                ' The DualSG block ends the handler here. The message tells the operator that
+                ' changes are committed only on leaving the screen.
+                UpdatedGaugeComplete = True
+                MessageBox.Show("Parameter Upload Complete. Please Exit Screen to Commit Changes.", "Upload to Mobile Device Successful")
+                _GaugeUpdated = True
+                rdoZeroPosition.Checked = False
+
+                _Updated_Gauge = True
+                Exit Sub
 
             End If
 
-            ' This is also true for "DualSG". That gauge reaches this block only when its own
-            ' block above did not exit.
+            ' This is also true for "DualSG", but that gauge's own block above always exits
+            ' first.
             If wirelessArray(3).Contains("SG") Then
 
                 '#######################################################################################################################
@@ -1051,12 +1053,12 @@ Partial Public Class FrmWGaugeEdit
                     If txtWGID.Text.Length = 6 Then
 
                         ID = txtWGID.Text
-                        WGIDCMD = "<@:L" + ID + "11<SN," + ID + ">"
+                        WGIDCMD = "<@:L" + GageID + "11<SN," + ID + ">"
                         serialCOMDiscover.WriteLine(WGIDCMD)
                         wirelessArray(4) = txtWGID.Text
                         ErrorProvider1.Clear()
                     Else
-                        ErrorProvider1.SetError(txtProbeWGID, "Value entered must be a valid GageID.")
+                        ErrorProvider1.SetError(txtWGID, "Value entered must be a valid GageID.")
                         Exit Sub
 
                     End If
@@ -1106,17 +1108,17 @@ Partial Public Class FrmWGaugeEdit
                     Dim dec As Decimal
                     Dim isParsed As Boolean
 
-                    ' Attempt to parse using the current culture
-                    ' Attempt to parse using the current culture
-                    isParsed = Decimal.TryParse(txtOffset.Text, NumberStyles.Number, CultureInfo.CurrentCulture, dec)
+                    ' Attempt to parse using invariant culture (for decimal input using ".")
+                    ' Attempt to parse using invariant culture (for decimal input using ".")
+                    isParsed = Decimal.TryParse(txtOffset.Text, NumberStyles.Number And Not NumberStyles.AllowThousands, CultureInfo.InvariantCulture, dec)
 
-                    ' If that fails, attempt using invariant culture (for decimal input using ".")
-                    ' If that fails, attempt using invariant culture (for decimal input using ".")
+                    ' If that fails, attempt using the current culture
+                    ' If that fails, attempt using the current culture
                     If Not isParsed Then
-                        ' Tried only when the current culture cannot parse the text.
+                        ' Tried only when the invariant culture cannot parse the text.
                         ' NumberStyles.Number allows a leading sign, so negative numbers parse
-                        ' here and are refused by the ranges below.
-                        isParsed = Decimal.TryParse(txtOffset.Text, NumberStyles.Number, CultureInfo.InvariantCulture, dec)
+                        ' and are refused by the ranges below.
+                        isParsed = Decimal.TryParse(txtOffset.Text, NumberStyles.Number, CultureInfo.CurrentCulture, dec)
                     End If
 
                     ' If the value is still not parsed, show an error
@@ -1137,17 +1139,16 @@ Partial Public Class FrmWGaugeEdit
                         Select Case dec
                             ' F2 keeps two decimals and rounds anything beyond, then the dot is
                             ' dropped. 1.5 gives "150", padded to "0150"; 1.234 gives "0123". 12.5
-                            ' gives "1250" plus "0", which is "12500".
+                            ' gives "1250".
                             Case 0 To 9.99D
                                 offsetValue = fixedPointString.PadLeft(4, "0"c) ' Pads to 4 digits
-                                ' A leading dot puts "00" in front and "0" behind the fixed-point
-                                ' digits. ".5" gives "050", then "000500", which is cut to "00050"
-                                ' below.
+                                ' A leading dot puts "0" in front of the fixed-point digits. ".5"
+                                ' gives "050", then "0050".
                                 If txtOffset.Text.StartsWith(".") Then
-                                    offsetValue = "00" + fixedPointString + "0"
+                                    offsetValue = "0" + fixedPointString
                                 End If
                             Case 10 To 99.99D
-                                offsetValue = fixedPointString + "0"
+                                offsetValue = fixedPointString
                             Case Else
                                 ErrorProvider1.SetError(txtOffset, "Value entered must be in a correct format. " & "MAX value is 5 characters.")
                                 Exit Sub
@@ -1168,9 +1169,8 @@ Partial Public Class FrmWGaugeEdit
                         ' Convert to millimeters if required
                         Dim offsetInDecimal As Decimal = Math.Round(dec * 25.4D, 2)
                         ' Inches become millimetres rounded to two places before formatting. 0.25
-                        ' in = 6.35 mm gives "635", then "06350"; 1 in = 25.40 mm gives "2540"
-                        ' plus "0", which is "25400". Values above 99.99 mm are refused, e.g. 3.94
-                        ' in = 100.08 mm.
+                        ' in = 6.35 mm gives "635", then "0635"; 1 in = 25.40 mm gives "2540".
+                        ' Values above 99.99 mm are refused, e.g. 3.94 in = 100.08 mm.
                         Dim fixedPointString As String = offsetInDecimal.ToString("F2", CultureInfo.InvariantCulture).Replace(".", "")
 
                         ' Handle ranges and padding
@@ -1178,9 +1178,9 @@ Partial Public Class FrmWGaugeEdit
                         Dim offsetValue As String = ""
                         Select Case offsetInDecimal
                             Case 0 To 9.99D
-                                offsetValue = "0" + fixedPointString + "0" ' Adds leading zero and sets to 5 digits
+                                offsetValue = "0" + fixedPointString ' Adds leading zero and sets to 4 digits
                             Case 10 To 99.99D
-                                offsetValue = fixedPointString + "0" ' Adds trailing zero
+                                offsetValue = fixedPointString
                             Case Else
                                 ErrorProvider1.SetError(txtOffset, "Value entered must be in a correct format. " & "MAX value is 5 characters.")
                                 Exit Sub
@@ -1207,7 +1207,7 @@ Partial Public Class FrmWGaugeEdit
 
                     ' Validate if the value is a valid numeric format
                     ' Validate if the value is a valid numeric format
-                    If Not Decimal.TryParse(txtSpan.Text, NumberStyles.Number, CultureInfo.CurrentCulture, spanDecimal) Then
+                    If Not Decimal.TryParse(txtSpan.Text, NumberStyles.Number And Not NumberStyles.AllowThousands, CultureInfo.InvariantCulture, spanDecimal) AndAlso Not Decimal.TryParse(txtSpan.Text, NumberStyles.Number, CultureInfo.CurrentCulture, spanDecimal) Then
                         ErrorProvider1.SetError(txtSpan, "Invalid number format.")
                         Exit Sub
                     End If
@@ -1217,7 +1217,7 @@ Partial Public Class FrmWGaugeEdit
                     Dim fixedPointString As String = spanDecimal.ToString("0.00", CultureInfo.InvariantCulture)
                     fixedPointString = fixedPointString.Replace(".", "") ' Remove decimal point
 
-                    ' Unlike the offset, the span is parsed with the current culture only. Both
+                    ' Like the offset, the span is parsed with "." as the decimal mark first. Both
                     ' ranges end at four characters. 2.5 gives "250", then "02500", trimmed to
                     ' "0250". 12.5 gives "1250", then "12500", trimmed to "1250". 0 gives "0000".
                     Select Case spanDecimal
@@ -1247,7 +1247,7 @@ Partial Public Class FrmWGaugeEdit
 
                     ' Validate if the value is a valid numeric format
                     ' Validate if the value is a valid numeric format
-                    If Not Decimal.TryParse(txtSpan.Text, NumberStyles.Number, CultureInfo.CurrentCulture, spanDecimal) Then
+                    If Not Decimal.TryParse(txtSpan.Text, NumberStyles.Number And Not NumberStyles.AllowThousands, CultureInfo.InvariantCulture, spanDecimal) AndAlso Not Decimal.TryParse(txtSpan.Text, NumberStyles.Number, CultureInfo.CurrentCulture, spanDecimal) Then
                         ErrorProvider1.SetError(txtSpan, "Invalid number format.")
                         Exit Sub
                     End If
@@ -1293,15 +1293,14 @@ Partial Public Class FrmWGaugeEdit
                 End If
 
                 ' In this block the offset is validated above but written only here, after the
-                ' span has passed. A rejected span therefore sends neither offset nor span, while
-                ' the ID and label are already out. When no offset branch assigned
-                ' offsetfinalvalue, it keeps whatever it last held: Nothing, or the DualSG value
-                ' if that block ran first. A Nothing string concatenates as empty, giving
-                ' "<OFFSET,F,>".
-                offsetcmd = "<@:L" + GageID + "15<OFFSET,F," + offsetfinalvalue + ">"
-                wirelessArray(9) = offsetfinalvalue
-                serialCOMDiscover.WriteLine(offsetcmd)
-                ErrorProvider1.Clear()
+                ' span has passed, and only when txtOffset holds text. A rejected span therefore
+                ' sends neither offset nor span, while the ID and label are already out.
+                If Me.txtOffset.Text <> String.Empty Then
+                    offsetcmd = "<@:L" + GageID + "15<OFFSET,F," + offsetfinalvalue + ">"
+                    wirelessArray(9) = offsetfinalvalue
+                    serialCOMDiscover.WriteLine(offsetcmd)
+                    ErrorProvider1.Clear()
+                End If
 
                 ' span and the Span declared at the top are the same local, because Visual Basic
                 ' names are case-insensitive.
