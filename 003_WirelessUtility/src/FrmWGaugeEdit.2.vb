@@ -9,12 +9,12 @@ Partial Public Class FrmWGaugeEdit
             Case Keys.F11
                 OverrideBatteryCheck = True
         End Select
+        Return MyBase.ProcessCmdKey(msg, keydata)
     End Function
 
 
     Public Sub SerialPortCOMControl()
-        ' Any failure to open the port is swallowed here, so the calling code carries on with the
-        ' port not open.
+        ' Any failure to open the port is passed back to the calling code, which handles it.
         Try
             ' The existing port object is reused across calls, and a new one is made only when
             ' none exists yet.
@@ -40,7 +40,9 @@ Partial Public Class FrmWGaugeEdit
                 serialCOMDiscover.Open()
             End If
 
-        Catch ex As Exception : End Try
+        Catch ex As Exception
+            Throw
+        End Try
     End Sub
 
     Private Sub EditGages_FormClosed(sender As Object, e As System.Windows.Forms.FormClosedEventArgs) Handles MyBase.FormClosed
@@ -282,6 +284,10 @@ Partial Public Class FrmWGaugeEdit
 
 
         Catch ex As Exception
+            If serialCOMDiscover IsNot Nothing Then
+                serialCOMDiscover.Close()
+            End If
+            FrmWSetup.Show()
         End Try
     End Sub
     Private Sub LoadGWHIZGaugeInformation()
