@@ -9,8 +9,8 @@ Partial Public Class FrmWGaugeEdit
     ''' </summary>
     Private Sub btnProbeUpdate_Click(sender As Object, e As EventArgs) Handles btnProbeUpdate.Click
 
-        ' The timer is re-enabled at the end and in the Catch. Any Exit Sub before those points
-        ' returns with the timer still disabled.
+        ' The timer is re-enabled at the end, in the Catch and in the Finally, so any Exit Sub
+        ' also turns it back on.
         trmReadingW.Enabled = False
 
         ' This runs on the UI thread, so this sleep and every later pause freeze the form for the
@@ -273,23 +273,27 @@ Partial Public Class FrmWGaugeEdit
                 ' The two digits after the gauge ID equal the length of the bracketed part that
                 ' follows: <OFFSET,F,1234> is 15 characters and <SPAN,F,1234> is 13, so the offset
                 ' and span strings must be exactly four digits for these headers to hold.
-                command = "<@:L" & GageID & "15<OFFSET,F," & AdjustedTPOffsetA & ">"
-                ' The cached value is stored before the write, so if the write throws,
-                ' wirelessArray still holds the new value.
-                wirelessArray(9) = AdjustedTPOffsetA
-                serialCOMDiscover.WriteLine(command)
+                If Not String.IsNullOrEmpty(AdjustedTPOffsetA) Then
+                    command = "<@:L" & GageID & "15<OFFSET,F," & AdjustedTPOffsetA & ">"
+                    ' The cached value is stored before the write, so if the write throws,
+                    ' wirelessArray still holds the new value.
+                    wirelessArray(9) = AdjustedTPOffsetA
+                    serialCOMDiscover.WriteLine(command)
+                End If
 
                 System.Threading.Thread.Sleep(500)
 
-                command = "<@:L" & GageID & "13<SPAN,F," & AdjustedTPASpan & ">"
-                wirelessArray(8) = AdjustedTPASpan
-                serialCOMDiscover.WriteLine(command)
+                If Not String.IsNullOrEmpty(AdjustedTPASpan) Then
+                    command = "<@:L" & GageID & "13<SPAN,F," & AdjustedTPASpan & ">"
+                    wirelessArray(8) = AdjustedTPASpan
+                    serialCOMDiscover.WriteLine(command)
+                End If
 
 
                 If Me.txtProbeTimeout.Text <> String.Empty Then
                     System.Threading.Thread.Sleep(500)
 
-                    If Me.txtProbeTimeout.Text.Length >= 1 Or Me.txtProbeTimeout.Text.StartsWith("0") Then
+                    If Me.txtProbeTimeout.Text.Length = 1 Or Me.txtProbeTimeout.Text.StartsWith("0") Then
 
                         Timeout = txtProbeTimeout.Text
                         command = "<@:L" & GageID & "11<TIMEOUT," & Timeout & ">"
@@ -338,20 +342,20 @@ Partial Public Class FrmWGaugeEdit
                 End If
 
 
-                If Me.Inches200Settings = True Then
+                If Me.Inches200Settings = True Or MM200Settings = True Then
 
                     If txtProbeOffset.Text.Trim.Length > 0 Then
                         ' Parse the input as a decimal to handle both integers and decimals.
                         Dim inputStr As String = Me.txtProbeOffset.Text.Trim()
-                        ' The input is parsed with the user's own culture, but the result below is
+                        ' The input is parsed with "." as the decimal mark first, else with the user's own culture; the result below is
                         ' formatted with InvariantCulture, so the separator removed by Replace is
                         ' always "." whatever the culture.
                         Dim culture As System.Globalization.CultureInfo = System.Globalization.CultureInfo.CurrentCulture  ' You can specify a specific culture if needed
                         Dim outputOffset As Decimal
 
-                        If Decimal.TryParse(inputStr, Globalization.NumberStyles.Any, culture, outputOffset) Then
-                            ' Scale the offset by 25.4
-                            Dim scaledOffset As Decimal = Math.Round(outputOffset * 25.4D, 2)
+                        If Decimal.TryParse(inputStr, Globalization.NumberStyles.Number And Not Globalization.NumberStyles.AllowThousands, Globalization.CultureInfo.InvariantCulture, outputOffset) OrElse Decimal.TryParse(inputStr, Globalization.NumberStyles.Any, culture, outputOffset) Then
+                            ' Scale an inch offset by 25.4
+                            Dim scaledOffset As Decimal = If(MM200Settings, Math.Round(outputOffset, 2), Math.Round(outputOffset * 25.4D, 2))
 
                             ' Format the scaled offset with two decimal places and remove the decimal point.
                             Dim scaledOffsetStr As String = scaledOffset.ToString("0.00", System.Globalization.CultureInfo.InvariantCulture).Replace(".", "")
@@ -394,7 +398,7 @@ Partial Public Class FrmWGaugeEdit
 
                     Dim culture As System.Globalization.CultureInfo = System.Globalization.CultureInfo.CurrentCulture
                     ' Parse the input value
-                    If Decimal.TryParse(inputStr, Globalization.NumberStyles.Any, culture, parsedValue) Then
+                    If Decimal.TryParse(inputStr, Globalization.NumberStyles.Number And Not Globalization.NumberStyles.AllowThousands, Globalization.CultureInfo.InvariantCulture, parsedValue) OrElse Decimal.TryParse(inputStr, Globalization.NumberStyles.Any, culture, parsedValue) Then
                         ' Perform the scaling
                         Dim minimumSpanValue As Decimal
                         ' Millimetre entries are used as typed; inch entries are scaled by 25.4
@@ -417,10 +421,6 @@ Partial Public Class FrmWGaugeEdit
                         minimumSpanValueString = minimumSpanValueString.Replace(".", "")
 
                         If minimumSpanValueString.Length = 3 Then
-                            minimumSpanValueString = "00" & minimumSpanValueString
-
-                        ElseIf minimumSpanValueString.Length = 4 Then
-
                             minimumSpanValueString = "0" & minimumSpanValueString
                         End If
 
@@ -436,15 +436,19 @@ Partial Public Class FrmWGaugeEdit
 
                 ' The cached value is stored before the write, so if the write throws,
                 ' wirelessArray still holds the new value.
-                command = "<@:L" & GageID & "15<OFFSET,F," & AdjustedTPOffsetA & ">"
-                wirelessArray(9) = AdjustedTPOffsetA
-                serialCOMDiscover.WriteLine(command)
+                If Not String.IsNullOrEmpty(AdjustedTPOffsetA) Then
+                    command = "<@:L" & GageID & "15<OFFSET,F," & AdjustedTPOffsetA & ">"
+                    wirelessArray(9) = AdjustedTPOffsetA
+                    serialCOMDiscover.WriteLine(command)
+                End If
 
                 System.Threading.Thread.Sleep(300)
 
-                command = "<@:L" & GageID & "13<SPAN,F," & AdjustedTPASpan & ">"
-                wirelessArray(8) = AdjustedTPASpan
-                serialCOMDiscover.WriteLine(command)
+                If Not String.IsNullOrEmpty(AdjustedTPASpan) Then
+                    command = "<@:L" & GageID & "13<SPAN,F," & AdjustedTPASpan & ">"
+                    wirelessArray(8) = AdjustedTPASpan
+                    serialCOMDiscover.WriteLine(command)
+                End If
 
 
                 System.Threading.Thread.Sleep(300)
@@ -527,6 +531,8 @@ Partial Public Class FrmWGaugeEdit
             MessageBox.Show("Parameter Upload Failed. Please re-send changes.", "Upload to Mobile Device Failed.")
             trmReadingW.Enabled = True
 
+        Finally
+            trmReadingW.Enabled = True
         End Try
     End Sub
 
@@ -583,7 +589,7 @@ Partial Public Class FrmWGaugeEdit
 
                     ' NumberStyles.Number accepts a sign, so a negative entry parses but then
                     ' falls to Case Else and exits.
-                    If Not Decimal.TryParse(input, numberFormat, cultureInfo, output) Then
+                    If Not Decimal.TryParse(input, Globalization.NumberStyles.Number And Not Globalization.NumberStyles.AllowThousands, Globalization.CultureInfo.InvariantCulture, output) AndAlso Not Decimal.TryParse(input, numberFormat, cultureInfo, output) Then
                         Exit Sub
                     End If
 
@@ -624,7 +630,7 @@ Partial Public Class FrmWGaugeEdit
                     Dim input As String = Me.txtTPOffsetA.Text
                     Dim output As Decimal
 
-                    If Not Decimal.TryParse(input, numberFormat, cultureInfo, output) Then
+                    If Not Decimal.TryParse(input, Globalization.NumberStyles.Number And Not Globalization.NumberStyles.AllowThousands, Globalization.CultureInfo.InvariantCulture, output) AndAlso Not Decimal.TryParse(input, numberFormat, cultureInfo, output) Then
                         Exit Sub
                     End If
 
@@ -656,9 +662,11 @@ Partial Public Class FrmWGaugeEdit
 
                     End Select
                 End If
-                command = "<@:L" & GageID & "15<OFFSET,x," & AdjustedTPOffsetA & ">"
-                wirelessArray(9) = AdjustedTPOffsetA
-                serialCOMDiscover.WriteLine(command)
+                If Not String.IsNullOrEmpty(AdjustedTPOffsetA) Then
+                    command = "<@:L" & GageID & "15<OFFSET,x," & AdjustedTPOffsetA & ">"
+                    wirelessArray(9) = AdjustedTPOffsetA
+                    serialCOMDiscover.WriteLine(command)
+                End If
 
                 If Me.txtTPASpan.Text.Length > 0 Then
                     Dim numberFormat As System.Globalization.NumberStyles = Globalization.NumberStyles.Number
@@ -668,7 +676,7 @@ Partial Public Class FrmWGaugeEdit
                     Dim output As Decimal
 
                     ' Try to parse as a Decimal to handle negative numbers as well
-                    If Not Decimal.TryParse(input, numberFormat, cultureInfo, output) Then
+                    If Not Decimal.TryParse(input, Globalization.NumberStyles.Number And Not Globalization.NumberStyles.AllowThousands, Globalization.CultureInfo.InvariantCulture, output) AndAlso Not Decimal.TryParse(input, numberFormat, cultureInfo, output) Then
                         Exit Sub
                     End If
 
@@ -728,11 +736,14 @@ Partial Public Class FrmWGaugeEdit
                 End If
 
 
-                command = "<@:L" & GageID & "13<SPAN,X," & AdjustedTPASpan & ">"
-                wirelessArray(8) = AdjustedTPASpan
-                serialCOMDiscover.WriteLine(command)
+                If Not String.IsNullOrEmpty(AdjustedTPASpan) Then
+                    command = "<@:L" & GageID & "13<SPAN,X," & AdjustedTPASpan & ">"
+                    wirelessArray(8) = AdjustedTPASpan
+                    serialCOMDiscover.WriteLine(command)
+                End If
 
 
+                AdjustedTPOffsetA = Nothing
                 If Me.txtTPOffsetB.Text.Length > 0 Then
                     Dim numberFormat As System.Globalization.NumberStyles = Globalization.NumberStyles.Number
                     Dim cultureInfo As System.Globalization.CultureInfo = System.Globalization.CultureInfo.CurrentCulture
@@ -741,7 +752,7 @@ Partial Public Class FrmWGaugeEdit
                     Dim output As Decimal
 
                     ' Try to parse as a Decimal to handle negative numbers as well
-                    If Not Decimal.TryParse(input, numberFormat, cultureInfo, output) Then
+                    If Not Decimal.TryParse(input, Globalization.NumberStyles.Number And Not Globalization.NumberStyles.AllowThousands, Globalization.CultureInfo.InvariantCulture, output) AndAlso Not Decimal.TryParse(input, numberFormat, cultureInfo, output) Then
                         Exit Sub
                     End If
 
@@ -803,10 +814,12 @@ Partial Public Class FrmWGaugeEdit
                     End If
                 End If
 
-                command = "<@:L" & GageID & "15<OFFSET,y," & AdjustedTPOffsetA & ">"
-                ' The B-axis offset is cached at index 14, separate from the A-axis index 9.
-                wirelessArray(14) = AdjustedTPOffsetA
-                serialCOMDiscover.WriteLine(command)
+                If Not String.IsNullOrEmpty(AdjustedTPOffsetA) Then
+                    command = "<@:L" & GageID & "15<OFFSET,y," & AdjustedTPOffsetA & ">"
+                    ' The B-axis offset is cached at index 14, separate from the A-axis index 9.
+                    wirelessArray(14) = AdjustedTPOffsetA
+                    serialCOMDiscover.WriteLine(command)
+                End If
 
                 If Me.txtTPBSpan.Text.Length > 0 And Me.txtTPBSpan.Text.Length <= 5 And MMTPSettings = True Then
 
@@ -864,10 +877,10 @@ Partial Public Class FrmWGaugeEdit
                         Case Else
                             Exit Sub
                     End Select
-                Else
+                ElseIf Me.txtTPBSpan.Text.Length > 0 Then
 
-                    ' An empty B span, or one too long for the active unit, exits here, so no B
-                    ' span, switch, timeout or zero command is sent.
+                    ' A B span too long for the active unit exits here, so no B span, switch,
+                    ' timeout or zero command is sent.
                     Exit Sub
                 End If
 
@@ -881,7 +894,7 @@ Partial Public Class FrmWGaugeEdit
                     Dim output As Decimal
 
                     ' Try to parse as a Decimal to handle negative numbers as well
-                    If Not Decimal.TryParse(input, numberFormat, cultureInfo, output) Then
+                    If Not Decimal.TryParse(input, Globalization.NumberStyles.Number And Not Globalization.NumberStyles.AllowThousands, Globalization.CultureInfo.InvariantCulture, output) AndAlso Not Decimal.TryParse(input, numberFormat, cultureInfo, output) Then
                         Exit Sub
                     End If
 
@@ -941,10 +954,12 @@ Partial Public Class FrmWGaugeEdit
                     End If
                 End If
 
-                command = "<@:L" & GageID & "13<SPAN,y," & AdjustedTPBSpan & ">"
-                ' The B-axis span is cached at index 13, separate from the A-axis index 8.
-                wirelessArray(13) = AdjustedTPBSpan
-                serialCOMDiscover.WriteLine(command)
+                If Not String.IsNullOrEmpty(AdjustedTPBSpan) Then
+                    command = "<@:L" & GageID & "13<SPAN,y," & AdjustedTPBSpan & ">"
+                    ' The B-axis span is cached at index 13, separate from the A-axis index 8.
+                    wirelessArray(13) = AdjustedTPBSpan
+                    serialCOMDiscover.WriteLine(command)
+                End If
 
 
             End If
@@ -1046,6 +1061,8 @@ Partial Public Class FrmWGaugeEdit
             MessageBox.Show("Parameter Upload Failed. Please re-send changes.", "Upload to Mobile Device Failed.")
             trmReadingW.Enabled = True
 
+        Finally
+            trmReadingW.Enabled = True
         End Try
     End Sub
 
