@@ -59,7 +59,7 @@ Partial Public Class FrmWGaugeEdit
                     ' The ID must be exactly 6 characters. Any other length stops the update here
                     ' with no error mark and no message.
                     If txtFGWGID.Text.Length = 6 Then
-                        Dim commandFGWGID As String = "<@:L" & GaugeFGWGIDValue & "11<SN," & GaugeFGWGIDValue & ">"
+                        Dim commandFGWGID As String = "<@:L" & GageID & "11<SN," & GaugeFGWGIDValue & ">"
                         serialCOMDiscover.WriteLine(commandFGWGID)
                         ' wirelessArray(4) takes the ID exactly as typed.
                         wirelessArray(4) = txtFGWGID.Text
@@ -301,7 +301,7 @@ Partial Public Class FrmWGaugeEdit
                     Dim value As Double = CDbl(txtOffsetFlush.Text)   'the value in the edit box as a number
 
                     Select Case value
-                        Case 0 To 9
+                        Case 0 To 9.99
                             If txtOffsetFlush.Text.Contains("0.") Then
                                 'value is completely reversed in Navigator
                                 OFFSETValue = CStr(txtOffsetFlush.Text.Replace("0.", ""))
@@ -322,7 +322,7 @@ Partial Public Class FrmWGaugeEdit
                                 End If
                             End If
                         Case 10 To 99
-                            OFFSETValue = CStr(value) & "00"
+                            OFFSETValue = CStr(CInt(value * 100))
 
                         Case Else
                             Exit Sub
@@ -364,20 +364,22 @@ Partial Public Class FrmWGaugeEdit
 
 
                 'Send Flush Offset Parameters
-                Dim commandFGOFFSET As String = "<@:L" & GageID & "15<OFFSET,F," & OFFSETValue & ">"
-                ' wirelessArray keeps the exact string sent: index 9 is the flush offset, 8 the
-                ' flush span, 14 the gap offset and 13 the gap span.
-                wirelessArray(9) = OFFSETValue
-                serialCOMDiscover.WriteLine(commandFGOFFSET)
+                If Not String.IsNullOrEmpty(OFFSETValue) Then
+                    Dim commandFGOFFSET As String = "<@:L" & GageID & "15<OFFSET,F," & OFFSETValue & ">"
+                    ' wirelessArray keeps the exact string sent: index 9 is the flush offset, 8 the
+                    ' flush span, 14 the gap offset and 13 the gap span.
+                    wirelessArray(9) = OFFSETValue
+                    serialCOMDiscover.WriteLine(commandFGOFFSET)
+                End If
 
                 Dim SPANValue As String
 
                 'Update Flush Span
                 If txtFlushSpan.Text.Length >= 1 And txtFlushSpan.Text.Length <= 5 And MM241Settings = True Then
-                    ' CInt rounds half to even ("2.5" gives 2) and only chooses the Case.
+                    ' The whole part of the entry only chooses the Case.
                     ' Examples: "2.5" becomes "0250", "0.25" becomes "0025", "12" becomes "1200",
                     ' "12.5" becomes "1250" and "12.34" becomes "1234".
-                    Dim strValue As Integer = CInt(txtFlushSpan.Text)
+                    Dim strValue As Integer = CInt(Fix(CDbl(txtFlushSpan.Text)))
                     Select Case strValue
                         Case 0 To 9
                             If txtFlushSpan.Text.Contains(".") Then
@@ -435,18 +437,21 @@ Partial Public Class FrmWGaugeEdit
                         Case Else
                             Exit Sub
                     End Select
-                Else
-                    ' A flush span that matches no branch ends the update here. The gap settings,
-                    ' toggles, timeout and zero are then not sent.
+                ElseIf txtFlushSpan.Text.Length > 0 Then
+                    ' A flush span entered that matches no branch ends the update here. The gap
+                    ' settings, toggles, timeout and zero are then not sent.
                     Exit Sub
                 End If
 
                 'Send Flush Span to Gauge
-                Dim commandFGSPAN As String = "<@:L" & GageID & "13<SPAN,F," & SPANValue & ">"
-                wirelessArray(8) = SPANValue
-                serialCOMDiscover.WriteLine(commandFGSPAN)
+                If Not String.IsNullOrEmpty(SPANValue) Then
+                    Dim commandFGSPAN As String = "<@:L" & GageID & "13<SPAN,F," & SPANValue & ">"
+                    wirelessArray(8) = SPANValue
+                    serialCOMDiscover.WriteLine(commandFGSPAN)
+                End If
 
                 'Update Gap Offset
+                OFFSETValue = Nothing
                 If txtOffsetGap.Text.Length >= 1 And txtOffsetGap.Text.Length = 2 And MM241Settings = True Then
                     ' The gap offset follows the same rules as the flush offset above: ".5"
                     ' becomes "0050", "05" becomes "0500" and "12" becomes "1200".
@@ -660,7 +665,7 @@ Partial Public Class FrmWGaugeEdit
                             End If
 
                         Case 10 To 99
-                            OFFSETValue = strValue & "00"
+                            OFFSETValue = CStr(CInt(CDbl(txtOffsetGap.Text) * 100)).PadLeft(4, "0"c)
 
                         Case Else
                             Exit Sub
@@ -684,14 +689,17 @@ Partial Public Class FrmWGaugeEdit
                 End If
 
                 'Send Gap Offset Setting to Gauge
-                Dim commandFGOFFSET2 As String = "<@:L" & GageID & "15<OFFSET,G," & OFFSETValue & ">"
-                wirelessArray(14) = OFFSETValue
-                serialCOMDiscover.WriteLine(commandFGOFFSET2)
+                If Not String.IsNullOrEmpty(OFFSETValue) Then
+                    Dim commandFGOFFSET2 As String = "<@:L" & GageID & "15<OFFSET,G," & OFFSETValue & ">"
+                    wirelessArray(14) = OFFSETValue
+                    serialCOMDiscover.WriteLine(commandFGOFFSET2)
+                End If
 
 
                 'Update Gap Span
+                SPANValue = Nothing
                 If txtGapSpan.Text.Length >= 1 And txtGapSpan.Text.Length <= 5 And MM241Settings = True Then
-                    Dim strValue As Integer = CInt(txtGapSpan.Text)
+                    Dim strValue As Integer = CInt(Fix(CDbl(txtGapSpan.Text)))
                     Select Case strValue
                         Case 0 To 9
                             If txtGapSpan.Text.Contains(".") Then
@@ -752,16 +760,18 @@ Partial Public Class FrmWGaugeEdit
                             Exit Sub
                     End Select
 
-                Else
-                    ' A gap span that matches no branch stops the update before the toggles,
-                    ' timeout and zero.
+                ElseIf txtGapSpan.Text.Length > 0 Then
+                    ' A gap span entered that matches no branch stops the update before the
+                    ' toggles, timeout and zero.
                     Exit Sub
                 End If
 
                 ' Send Gap Span to gauge
-                Dim commandFGSPAN2 As String = "<@:L" & GageID & "13<SPAN,G," & SPANValue & ">"
-                wirelessArray(13) = SPANValue
-                serialCOMDiscover.WriteLine(commandFGSPAN2)
+                If Not String.IsNullOrEmpty(SPANValue) Then
+                    Dim commandFGSPAN2 As String = "<@:L" & GageID & "13<SPAN,G," & SPANValue & ">"
+                    wirelessArray(13) = SPANValue
+                    serialCOMDiscover.WriteLine(commandFGSPAN2)
+                End If
             End If
 
             Thread.Sleep(300)
@@ -894,7 +904,7 @@ Partial Public Class FrmWGaugeEdit
 
             End If
         Catch ex As Exception
-
+            MessageBox.Show("Calibration could not be started. Please check the gauge connection and try again.", "Calibration Not Started")
         End Try
     End Sub
     '****************************************************************************************************************
@@ -922,7 +932,7 @@ Partial Public Class FrmWGaugeEdit
 
             End If
         Catch ex As Exception
-
+            MessageBox.Show("Calibration could not be started. Please check the gauge connection and try again.", "Calibration Not Started")
         End Try
     End Sub
 
@@ -933,22 +943,22 @@ Partial Public Class FrmWGaugeEdit
         Try
             'set the master calibration menu to the probe button
             If wirelessArray(3).Contains("G-200") Then
-                ControlBox = False 'Disable X button
                 Dim commandCALMaster As String = "<@:L" & GageID & "05<CAL>"
                 serialCOMDiscover.WriteLine(commandCALMaster)
+                ControlBox = False 'Disable X button
                 trmReadingW.Enabled = False 'Disable trm
                 btnProbeUpdate.Enabled = False
                 rdoProbeCALLO.Checked = True
             ElseIf wirelessArray(3).Contains("200") Then
-                ControlBox = False 'Disable X button
                 Dim commandCALMaster As String = "<@:L" & GageID & "05<CAL>"
                 serialCOMDiscover.WriteLine(commandCALMaster)
+                ControlBox = False 'Disable X button
                 trmReadingW.Enabled = False 'Disable trm
                 btnProbeUpdate.Enabled = False
                 rdoProbeCALLO.Checked = True
             End If
         Catch ex As Exception
-
+            MessageBox.Show("Calibration could not be started. Please check the gauge connection and try again.", "Calibration Not Started")
         End Try
 
     End Sub
@@ -962,10 +972,10 @@ Partial Public Class FrmWGaugeEdit
         Try
             'set the master calibration menu to the flush button
             If wirelessArray(3).Contains("TP") Then
-                ControlBox = False 'Disable X button
-                trmReadingW.Enabled = False 'Disable trm
                 Dim commandCALMaster As String = "<@:L" & GageID & "07<CAL,X>"
                 serialCOMDiscover.WriteLine(commandCALMaster)
+                ControlBox = False 'Disable X button
+                trmReadingW.Enabled = False 'Disable trm
                 rdoTPACALLO.Enabled = False
                 rdoTPACALLO.Checked = True
                 rdoTPACALLO.Enabled = True
@@ -981,7 +991,7 @@ Partial Public Class FrmWGaugeEdit
 
             End If
         Catch ex As Exception
-
+            MessageBox.Show("Calibration could not be started. Please check the gauge connection and try again.", "Calibration Not Started")
         End Try
     End Sub
 
@@ -993,10 +1003,10 @@ Partial Public Class FrmWGaugeEdit
         Try
             'set the master calibration menu to the flush button
             If wirelessArray(3).Contains("TP") Then
-                ControlBox = False 'Disable X button
-                trmReadingW.Enabled = False 'Disable trm
                 Dim commandCALMaster As String = "<@:L" & GageID & "07<CAL,Y>"
                 serialCOMDiscover.WriteLine(commandCALMaster)
+                ControlBox = False 'Disable X button
+                trmReadingW.Enabled = False 'Disable trm
                 btnTPUpdate.Enabled = False
                 rdoTPACALLO.Checked = False
                 rdoTPACALLO.Checked = False
@@ -1011,7 +1021,7 @@ Partial Public Class FrmWGaugeEdit
 
             End If
         Catch ex As Exception
-
+            MessageBox.Show("Calibration could not be started. Please check the gauge connection and try again.", "Calibration Not Started")
         End Try
     End Sub
 
@@ -1048,9 +1058,9 @@ Partial Public Class FrmWGaugeEdit
 
             'set the master calibration menu to the flush button
             If wirelessArray(3).Contains("241") Then
-                ControlBox = False 'Disable X button
                 Dim commandCALMaster As String = "<@:L" & GageID & "05<CAL>"
                 serialCOMDiscover.WriteLine(commandCALMaster)
+                ControlBox = False 'Disable X button
                 trmReadingW.Enabled = False 'Disable trm
                 btnFGUpdate.Enabled = False
                 rdoFlushCALLO.Checked = True
@@ -1059,7 +1069,7 @@ Partial Public Class FrmWGaugeEdit
 
             End If
         Catch ex As Exception
-
+            MessageBox.Show("Calibration could not be started. Please check the gauge connection and try again.", "Calibration Not Started")
         End Try
 
     End Sub
