@@ -16,12 +16,12 @@ Partial Public Class FrmWGaugeEdit
     Private Sub grpGAPMaster_Enter(sender As Object, e As EventArgs) Handles GrpGapCAL.Enter
         Try
             If WirelessArray(3).Contains("241") Then
-                ControlBox = False
                 ' For a 241 gauge, <CAL> is sent every time focus enters this group. The close box
                 ' stays hidden until a master or zero step sets ControlBox back, and both the
                 ' flush and gap selectors start at the low step.
                 Dim zero As String = "<@:L" & GageID & "05<CAL>"
                 serialCOMDiscover.WriteLine(zero)
+                ControlBox = False
                 ' trmReadingW stays off for the whole sequence. It is turned back on only after
                 ' the zero or master step.
                 trmReadingW.Enabled = False
@@ -30,7 +30,7 @@ Partial Public Class FrmWGaugeEdit
                 rdoGapCALLO.Checked = True
             End If
         Catch ex As Exception
-
+            MessageBox.Show("Calibration could not be started. Please check the gauge connection and try again.", "Calibration Not Started")
         End Try
 
     End Sub
@@ -73,7 +73,7 @@ Partial Public Class FrmWGaugeEdit
                     rdoAxis_B_CALHI.Checked = True
                     Exit Sub
 
-                ElseIf rdoFlushCALHI.Checked Or rdoAxis_B_CALHI.Checked Then
+                ElseIf rdoCALHI.Checked Or rdoAxis_B_CALHI.Checked Then
                     Dim CalX As String = "<@:L" & GageID & "06<HIGH>"
                     serialCOMDiscover.WriteLine(CalX)
                     Sleep(300)
@@ -196,10 +196,13 @@ Partial Public Class FrmWGaugeEdit
                 btnUpdate.Enabled = True
                 rdoZeroPosition.Checked = False
             End If
-        Catch
-            ' Any exception during the sequence sends <BREAK> to the gauge. Write adds no line
-            ' terminator, unlike the WriteLine calls.
-            serialCOMDiscover.Write("<@:L" & GageID & "07<BREAK>")
+        Catch ex As Exception
+            trmReadingW.Enabled = True
+            lblGaugeEditScreenPageStatusText.Visible = True
+            lblGaugeEditScreenPageStatusText.Text = ex.Message
+            ' Any exception during the sequence sends <BREAK> to a gauge whose port is open. Write
+            ' adds no line terminator, unlike the WriteLine calls.
+            If serialCOMDiscover.IsOpen Then serialCOMDiscover.Write("<@:L" & GageID & "07<BREAK>")
             Exit Sub
         End Try
 
@@ -326,6 +329,9 @@ Partial Public Class FrmWGaugeEdit
                         _ConfirmZero200 = True
                         rdoNormal.Checked = True
 
+                    Else
+                        trmReadingW.Enabled = True
+                        Exit Sub
                     End If
 
                 End If
@@ -336,7 +342,7 @@ Partial Public Class FrmWGaugeEdit
                 _ConfirmCalibrated200 = True
                 rdoProbeCALMASTER.Checked = False
                 ControlBox = True
-                rdoProbeCALMASTER.CheckAlign = CType(0, System.Drawing.ContentAlignment)
+                rdoProbeCALMASTER.CheckAlign = System.Drawing.ContentAlignment.MiddleLeft
 
                 lblGaugeEditScreenPageStatusText.Visible = True
                 Sleep(300)
@@ -344,7 +350,9 @@ Partial Public Class FrmWGaugeEdit
 
             End If
         Catch ex As Exception
-
+            trmReadingW.Enabled = True
+            lblGaugeEditScreenPageStatusText.Visible = True
+            lblGaugeEditScreenPageStatusText.Text = ex.Message
         End Try
 
     End Sub
@@ -435,7 +443,7 @@ Partial Public Class FrmWGaugeEdit
 
                                 ALL_Gage_Calibration_Steps_Good = True
                                 trmReadingW.Enabled = True
-                                btnProbeUpdate.Enabled = True
+                                btnTPUpdate.Enabled = True
                                 rdoTPACALLO.Checked = False
                                 rdoTPACALLO.Enabled = False
                                 rdoTPACALLO.Enabled = True
@@ -474,8 +482,11 @@ Partial Public Class FrmWGaugeEdit
             End If
 
 
-        Catch
-            serialCOMDiscover.Write("<@:L" & GageID & "07<BREAK>")
+        Catch ex As Exception
+            trmReadingW.Enabled = True
+            lblGaugeEditScreenPageStatusText.Visible = True
+            lblGaugeEditScreenPageStatusText.Text = ex.Message
+            If serialCOMDiscover.IsOpen Then serialCOMDiscover.Write("<@:L" & GageID & "07<BREAK>")
             Exit Sub
         End Try
     End Sub
@@ -554,7 +565,11 @@ Partial Public Class FrmWGaugeEdit
                 rdoFlushCALMASTER.Checked = False
                 rdoGapCALMASTER.Checked = False
             End If
-        Catch
+        Catch ex As Exception
+            trmReadingW.Enabled = True
+            lblGaugeEditScreenPageStatusText.Visible = True
+            lblGaugeEditScreenPageStatusText.Text = ex.Message
+            If serialCOMDiscover.IsOpen Then serialCOMDiscover.Write("<@:L" & GageID & "07<BREAK>")
         End Try
     End Sub
 #End Region
@@ -681,13 +696,12 @@ Partial Public Class FrmWGaugeEdit
     End Sub
 
     ''' <summary>
-    ''' Handles rdoProbeUnitInches, whatever the method name says. It converts only when that box
-    ''' becomes checked after load, which is the same condition each inch-to-mm routine checks
-    ''' again.
+    ''' Converts only when rdoProbeUnitMM becomes checked after load, which is the same condition
+    ''' each inch-to-mm routine checks again.
     ''' </summary>
-    Private Sub rdoProbeUnitMM_CheckedChanged(sender As Object, e As EventArgs) Handles rdoProbeUnitInches.CheckedChanged
+    Private Sub rdoProbeUnitMM_CheckedChanged(sender As Object, e As EventArgs) Handles rdoProbeUnitMM.CheckedChanged
 
-        If _WGaugeEditLoad = False AndAlso rdoProbeUnitInches.Checked = True Then
+        If _WGaugeEditLoad = False AndAlso rdoProbeUnitMM.Checked = True Then
 
             txtProbeOffset.MaxLength = 6
             txtProbeSpan.MaxLength = 6
@@ -713,11 +727,11 @@ Partial Public Class FrmWGaugeEdit
         End If
     End Sub
     ''' <summary>
-    ''' Handles rdoProbeUnitMM. The mm-to-inch routines check rdoProbeUnitMM again.
+    ''' The mm-to-inch routines check rdoProbeUnitInches again.
     ''' </summary>
-    Private Sub rdoProbeUnitInches_CheckedChanged(sender As Object, e As EventArgs) Handles rdoProbeUnitMM.CheckedChanged
+    Private Sub rdoProbeUnitInches_CheckedChanged(sender As Object, e As EventArgs) Handles rdoProbeUnitInches.CheckedChanged
 
-        If _WGaugeEditLoad = False AndAlso rdoProbeUnitMM.Checked = True Then
+        If _WGaugeEditLoad = False AndAlso rdoProbeUnitInches.Checked = True Then
 
             If txtProbeOffset.Text.Contains(".") Then
                 ConvertMMtoInches_Double()
@@ -741,7 +755,7 @@ Partial Public Class FrmWGaugeEdit
 
     Private Sub ConvertInchestoMM_Interger()
         'Skipped while the form is loading
-        If _WGaugeEditLoad = False AndAlso rdoProbeUnitInches.Checked = True Then
+        If _WGaugeEditLoad = False AndAlso rdoProbeUnitMM.Checked = True Then
             Inches200Settings = False
             MM200Settings = True
 
@@ -764,7 +778,7 @@ Partial Public Class FrmWGaugeEdit
 
     End Sub
     Private Sub ConvertInchestoMM_Double()
-        If _WGaugeEditLoad = False AndAlso rdoProbeUnitInches.Checked = True Then
+        If _WGaugeEditLoad = False AndAlso rdoProbeUnitMM.Checked = True Then
             Inches200Settings = False
             MM200Settings = True
 
@@ -781,14 +795,14 @@ Partial Public Class FrmWGaugeEdit
 
     End Sub
     Private Sub ConvertMMtoInches_Interger()
-        If _WGaugeEditLoad = False AndAlso rdoProbeUnitMM.Checked = True Then
+        If _WGaugeEditLoad = False AndAlso rdoProbeUnitInches.Checked = True Then
             Inches200Settings = True
             MM200Settings = False
 
 
             If txtProbeOffset.TextLength = 0 Then Exit Sub
             Dim OffsetInt As Integer = CType(txtProbeOffset.Text, Integer)
-            txtProbeOffset.Text = CType(OffsetInt * CDbl(25.4), String)
+            txtProbeOffset.Text = CType(OffsetInt / CDbl(25.4), String)
 
             If txtProbeOffset.Text = "0" Then
                 txtProbeOffset.Text = txtProbeOffset.Text
@@ -799,7 +813,7 @@ Partial Public Class FrmWGaugeEdit
 
     End Sub
     Private Sub ConvertMMtoInches_Double()
-        If _WGaugeEditLoad = False AndAlso rdoProbeUnitMM.Checked = True Then
+        If _WGaugeEditLoad = False AndAlso rdoProbeUnitInches.Checked = True Then
             Inches200Settings = True
             MM200Settings = False
 
@@ -823,7 +837,7 @@ Partial Public Class FrmWGaugeEdit
 #Region "Probe Span MM/inches Checkbox "
 
     Private Sub ConvertInchestoMM_Double_Span()
-        If _WGaugeEditLoad = False AndAlso rdoProbeUnitInches.Checked = True Then
+        If _WGaugeEditLoad = False AndAlso rdoProbeUnitMM.Checked = True Then
 
             If txtProbeSpan.TextLength = 0 Then Exit Sub
             Dim OffSetNumber As Double = CType(txtProbeSpan.Text, Double)
@@ -838,21 +852,19 @@ Partial Public Class FrmWGaugeEdit
         Try
 
 
-            If _WGaugeEditLoad = False AndAlso rdoProbeUnitInches.Checked = True Then
+            If _WGaugeEditLoad = False AndAlso rdoProbeUnitMM.Checked = True Then
 
                 If txtProbeSpan.TextLength = 0 Then Exit Sub
                 Dim SpanNumber As Integer = CType(txtProbeSpan.Text, Integer)
 
-                txtProbeSpan.Text = CType(SpanNumber / CDbl(25.4), String)
+                txtProbeSpan.Text = CType(SpanNumber * CDbl(25.4), String)
 
                 If txtProbeSpan.Text = "0" Then
                     txtProbeSpan.Text = txtProbeSpan.Text
 
                 Else
 
-                    ' With no Math.Min, Substring(0, 5) throws when the text is shorter than 5
-                    ' characters. The Catch below then leaves the shorter text in the box.
-                    txtProbeSpan.Text = txtProbeSpan.Text.Substring(0, 5)
+                    txtProbeSpan.Text = txtProbeSpan.Text.Substring(0, Math.Min(5, txtProbeSpan.Text.Length))
                 End If
             End If
         Catch ex As Exception
@@ -864,11 +876,11 @@ Partial Public Class FrmWGaugeEdit
 
         ' This routine has no _WGaugeEditLoad test of its own; only the caller's guard keeps it
         ' from running during load.
-        If rdoProbeUnitMM.Checked = True AndAlso txtProbeSpan.TextLength <> 0 Then
+        If rdoProbeUnitInches.Checked = True AndAlso txtProbeSpan.TextLength <> 0 Then
 
             If txtProbeSpan.TextLength = 0 Then Exit Sub
             Dim ProbeSpanNumber As Double = CType(txtProbeSpan.Text, Double)
-            Dim ProbeSpanMMConvert1 As Double = CType(ProbeSpanNumber * CDbl(25.4), Double)
+            Dim ProbeSpanMMConvert1 As Double = CType(ProbeSpanNumber / CDbl(25.4), Double)
             txtProbeSpan.Text = CType(ProbeSpanMMConvert1, String)
 
             If txtProbeSpan.Text = "0" Then
