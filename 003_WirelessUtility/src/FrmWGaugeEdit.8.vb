@@ -5,14 +5,14 @@ Imports Wireless_Utility.Classes
 Partial Public Class FrmWGaugeEdit
 
     ''' <summary>
-    ''' Runs only while rdoProbeUnitMM is checked and divides by 25.4. It does nothing while
+    ''' Runs only while rdoProbeUnitInches is checked and divides by 25.4. It does nothing while
     ''' _WGaugeEditLoad is set, so values put into the form during load are not rescaled.
     ''' </summary>
     Private Sub ConvertMMtoInches_Interger_Span()
         Try
             If _WGaugeEditLoad Then Exit Sub
 
-            If rdoProbeUnitMM.Checked Then
+            If rdoProbeUnitInches.Checked Then
                 ' A non-zero TextLength reads as True, so an empty box is skipped and never
                 ' reaches the CType parse.
                 If txtProbeSpan.TextLength Then
@@ -54,8 +54,8 @@ Partial Public Class FrmWGaugeEdit
                 ' This method has no Try, so text that does not parse as a number throws to the
                 ' caller.
                 Value = CType(txtOffset.Text, Integer)
-                ' 2 inches gives "50.8" and 4 inches gives 101.6, which the four-character cut
-                ' below turns into "101.".
+                ' 2 inches gives "50.8" and 4 inches gives 101.6, which the six-character cut
+                ' below keeps whole.
                 txtOffset.Text = Value * 25.4
                 ' Cleared on each converted box. A caller that needs it True must set it after
                 ' this returns.
@@ -66,7 +66,7 @@ Partial Public Class FrmWGaugeEdit
                 Else
                     ' This truncates and does not round. Math.Min keeps short results whole, so 10
                     ' inches stays "254".
-                    txtOffset.Text = txtOffset.Text.Substring(0, Math.Min(4, txtOffset.TextLength))
+                    txtOffset.Text = txtOffset.Text.Substring(0, Math.Min(6, txtOffset.TextLength))
                 End If
             End If
 
@@ -78,14 +78,14 @@ Partial Public Class FrmWGaugeEdit
                 If txtOffsetSGB.Text = "0" Then
                     txtOffsetSGB.Text = txtOffsetSGB.Text
                 Else
-                    txtOffsetSGB.Text = txtOffsetSGB.Text.Substring(0, Math.Min(4, txtOffsetSGB.TextLength))
+                    txtOffsetSGB.Text = txtOffsetSGB.Text.Substring(0, Math.Min(6, txtOffsetSGB.TextLength))
                 End If
             End If
         End If
     End Sub
 
     ''' <summary>
-    ''' Decimal parse path using the factor 25.4055. The four unit flags are set before either box
+    ''' Decimal parse path using the factor 25.4. The four unit flags are set before either box
     ''' is read.
     ''' </summary>
     Private Sub ConvertInchestoMM_Double_SG()
@@ -100,9 +100,8 @@ Partial Public Class FrmWGaugeEdit
             If txtOffset.TextLength Then
                 Dim Value As Decimal
                 Value = CType(txtOffset.Text, Decimal)
-                ' Decimal times Double yields a Double in Visual Basic. 0.5 gives 12.70275, cut to
-                ' "12.7".
-                txtOffset.Text = Value * 25.4055
+                ' Decimal times Double yields a Double in Visual Basic. 0.5 gives 12.7.
+                txtOffset.Text = Value * 25.4
                 Unit_State_Switch = False
                 If txtOffset.Text = "0" Then
                     txtOffset.Text = txtOffset.Text
@@ -114,13 +113,12 @@ Partial Public Class FrmWGaugeEdit
             If txtOffsetSGB.TextLength Then
                 Dim Value As Decimal
                 Value = CType(txtOffsetSGB.Text, Decimal)
-                txtOffsetSGB.Text = Value * 25.4055
+                txtOffsetSGB.Text = Value * 25.4
                 Unit_State_Switch = False
                 If txtOffsetSGB.Text = "0" Then
                     txtOffsetSGB.Text = txtOffsetSGB.Text
                 Else
-                    ' The B offset keeps five characters, so 0.5 shows as "12.70" here while the A
-                    ' offset shows "12.7".
+                    ' The B offset keeps five characters while the A offset keeps four.
                     txtOffsetSGB.Text = txtOffsetSGB.Text.Substring(0, Math.Min(5, txtOffsetSGB.TextLength))
                 End If
             End If
@@ -207,7 +205,7 @@ Partial Public Class FrmWGaugeEdit
             If txtSpan.TextLength Then
                 Dim Value As Decimal
                 Value = CType(txtSpan.Text, Decimal)
-                txtSpan.Text = Value * 25.4055
+                txtSpan.Text = Value * 25.4
                 If txtSpan.Text = "0" Then
                     txtSpan.Text = txtSpan.Text
                 Else
@@ -218,12 +216,12 @@ Partial Public Class FrmWGaugeEdit
     End Sub
 
     ''' <summary>
-    ''' Runs only while rdoUnitInches is checked, and it multiplies by 25.4.
+    ''' Runs only while rdoUnitMM is checked, and it multiplies by 25.4.
     ''' </summary>
     Private Sub ConvertInchestoMM_Interger_Span_SG()
         If _WGaugeEditLoad = True Then Exit Sub
         Try
-            If rdoUnitInches.Checked Then
+            If rdoUnitMM.Checked Then
                 If txtSpan.TextLength Then
                     Dim Value As Integer
                     Value = CType(txtSpan.Text, Integer)
@@ -369,25 +367,25 @@ Partial Public Class FrmWGaugeEdit
             If txtTPOffsetA.TextLength Then
                 Dim Value As Integer
                 Value = CType(txtTPOffsetA.Text, Integer)
-                ' 4 inches gives 101.6, which the cut below turns into "101.".
+                ' 4 inches gives 101.6, which the cut below keeps whole.
                 txtTPOffsetA.Text = Value * 25.4
                 Unit_State_Switch = False
                 If txtTPOffsetA.Text = "0" Then
                     txtTPOffsetA.Text = txtTPOffsetA.Text
                 Else
-                    txtTPOffsetA.Text = txtTPOffsetA.Text.Substring(0, Math.Min(4, txtTPOffsetA.TextLength))
+                    txtTPOffsetA.Text = txtTPOffsetA.Text.Substring(0, Math.Min(6, txtTPOffsetA.TextLength))
                 End If
             End If
 
             If txtTPOffsetB.TextLength Then
-                Dim Value As Integer
-                Value = CType(txtTPOffsetB.Text, Integer)
+                Dim Value As Double
+                Value = CType(txtTPOffsetB.Text, Double)
                 txtTPOffsetB.Text = Value * 25.4
                 Unit_State_Switch = False
                 If txtTPOffsetB.Text = "0" Then
                     txtTPOffsetB.Text = txtTPOffsetB.Text
                 Else
-                    txtTPOffsetB.Text = txtTPOffsetB.Text.Substring(0, Math.Min(4, txtTPOffsetB.TextLength))
+                    txtTPOffsetB.Text = txtTPOffsetB.Text.Substring(0, Math.Min(6, txtTPOffsetB.TextLength))
                 End If
             End If
 
@@ -396,7 +394,7 @@ Partial Public Class FrmWGaugeEdit
     End Sub
 
     ''' <summary>
-    ''' The two-point Double path multiplies by 25.42: 0.5 gives 12.71, shown as "12.7".
+    ''' The two-point Double path multiplies by 25.4: 0.5 gives 12.7.
     ''' </summary>
     Private Sub ConvertInchestoMM_Double_TP()
         If _WGaugeEditLoad = False Then
@@ -406,7 +404,7 @@ Partial Public Class FrmWGaugeEdit
                 If txtTPOffsetA.TextLength Then
                     Dim Value As Double
                     Value = CType(txtTPOffsetA.Text, Double)
-                    txtTPOffsetA.Text = Value * 25.42
+                    txtTPOffsetA.Text = Value * 25.4
                     Unit_State_Switch = False
                     If txtTPOffsetA.Text = "0" Then
                         txtTPOffsetA.Text = txtTPOffsetA.Text
@@ -418,7 +416,7 @@ Partial Public Class FrmWGaugeEdit
                 If txtTPOffsetB.TextLength Then
                     Dim Value As Double
                     Value = CType(txtTPOffsetB.Text, Double)
-                    txtTPOffsetB.Text = Value * 25.42
+                    txtTPOffsetB.Text = Value * 25.4
                     Unit_State_Switch = False
                     If txtTPOffsetB.Text = "0" Then
                         txtTPOffsetB.Text = txtTPOffsetB.Text
@@ -450,8 +448,8 @@ Partial Public Class FrmWGaugeEdit
             End If
 
             If txtTPOffsetB.TextLength Then
-                Dim Value As Integer
-                Value = CType(txtTPOffsetB.Text, Integer)
+                Dim Value As Double
+                Value = CType(txtTPOffsetB.Text, Double)
                 txtTPOffsetB.Text = Value / 25.4
                 If txtTPOffsetB.Text = "0" Then
                     txtTPOffsetB.Text = txtTPOffsetB.Text
@@ -492,7 +490,7 @@ Partial Public Class FrmWGaugeEdit
     End Sub
 
     ''' <summary>
-    ''' Both spans use 25.42 and a four-character cut, so 0.5 becomes "12.7".
+    ''' Both spans use 25.4 and a four-character cut, so 0.5 becomes "12.7".
     ''' </summary>
     Private Sub ConvertInchestoMM_Double_Span_TP()
         If _WGaugeEditLoad = False Then
@@ -500,7 +498,7 @@ Partial Public Class FrmWGaugeEdit
                 If txtTPASpan.TextLength Then
                     Dim Value As Double
                     Value = CType(txtTPASpan.Text, Double)
-                    txtTPASpan.Text = Value * 25.42
+                    txtTPASpan.Text = Value * 25.4
                     If txtTPASpan.Text = "0" Then
                         txtTPASpan.Text = txtTPASpan.Text
                     Else
@@ -511,7 +509,7 @@ Partial Public Class FrmWGaugeEdit
                 If txtTPBSpan.TextLength Then
                     Dim Value As Double
                     Value = CType(txtTPBSpan.Text, Double)
-                    txtTPBSpan.Text = Value * 25.42
+                    txtTPBSpan.Text = Value * 25.4
                     If txtTPBSpan.Text = "0" Then
                         txtTPBSpan.Text = txtTPBSpan.Text
                     Else
@@ -568,9 +566,9 @@ Partial Public Class FrmWGaugeEdit
                     If txtTPASpan.Text = "0" Then
                         txtTPASpan.Text = txtTPASpan.Text
                     Else
-                        ' The fixed six-character cut throws on short results, such as 254 mm
-                        ' giving "10". The Catch leaves "10" shown.
-                        txtTPASpan.Text = txtTPASpan.Text.Substring(0, 6)
+                        ' The six-character cut keeps short results whole, such as 254 mm
+                        ' giving "10".
+                        txtTPASpan.Text = txtTPASpan.Text.Substring(0, Math.Min(6, txtTPASpan.TextLength))
                     End If
                 End If
 
@@ -581,7 +579,7 @@ Partial Public Class FrmWGaugeEdit
                     If txtTPBSpan.Text = "0" Then
                         txtTPBSpan.Text = txtTPBSpan.Text
                     Else
-                        txtTPBSpan.Text = txtTPBSpan.Text.Substring(0, 6)
+                        txtTPBSpan.Text = txtTPBSpan.Text.Substring(0, Math.Min(6, txtTPBSpan.TextLength))
                     End If
                 End If
             End If
@@ -683,8 +681,8 @@ Partial Public Class FrmWGaugeEdit
                 If txtOffsetFlush.Text = "0" Then
                     txtOffsetFlush.Text = txtOffsetFlush.Text
                 Else
-                    ' 4 inches gives "101." after the four-character cut.
-                    txtOffsetFlush.Text = txtOffsetFlush.Text.Substring(0, Math.Min(4, txtOffsetFlush.TextLength))
+                    ' 4 inches gives "101.6" after the six-character cut.
+                    txtOffsetFlush.Text = txtOffsetFlush.Text.Substring(0, Math.Min(6, txtOffsetFlush.TextLength))
                 End If
             End If
 
@@ -696,7 +694,7 @@ Partial Public Class FrmWGaugeEdit
                 If txtOffsetGap.Text = "0" Then
                     txtOffsetGap.Text = txtOffsetGap.Text
                 Else
-                    txtOffsetGap.Text = txtOffsetGap.Text.Substring(0, Math.Min(4, txtOffsetGap.TextLength))
+                    txtOffsetGap.Text = txtOffsetGap.Text.Substring(0, Math.Min(6, txtOffsetGap.TextLength))
                 End If
             End If
         End If
