@@ -20,23 +20,23 @@ Partial Public Class FrmWGaugeEdit
             ' Assigning the text to a Double parses it with the current culture. Non-numeric text
             ' throws InvalidCastException.
             InchWork = txtFlushSpan.Text
-            ' For example, 0.5 in gives 12.70275, which is cut to five characters as "12.70".
-            txtFlushSpan.Text = InchWork * 25.4055
+            ' For example, 0.5 in gives 12.7, which is kept whole; longer results are cut to five characters.
+            txtFlushSpan.Text = InchWork * 25.4
             ' A zero result stays "0" and is not cut to a fixed width.
             If txtFlushSpan.Text = "0" Then
                 txtFlushSpan.Text = txtFlushSpan.Text
             Else
-                txtFlushSpan.Text = txtFlushSpan.Text.Substring(0, 5)
+                txtFlushSpan.Text = txtFlushSpan.Text.Substring(0, Math.Min(5, txtFlushSpan.TextLength))
             End If
         End If
 
         If txtGapSpan.TextLength <> 0 Then
             InchWork = txtGapSpan.Text
-            txtGapSpan.Text = InchWork * 25.4055
+            txtGapSpan.Text = InchWork * 25.4
             If txtGapSpan.Text = "0" Then
                 txtGapSpan.Text = txtGapSpan.Text
             Else
-                txtGapSpan.Text = txtGapSpan.Text.Substring(0, 5)
+                txtGapSpan.Text = txtGapSpan.Text.Substring(0, Math.Min(5, txtGapSpan.TextLength))
             End If
         End If
 
@@ -63,7 +63,7 @@ Partial Public Class FrmWGaugeEdit
             If txtFlushSpan.Text = "0" Then
                 txtFlushSpan.Text = txtFlushSpan.Text
             Else
-                txtFlushSpan.Text = txtFlushSpan.Text.Substring(0, 5)
+                txtFlushSpan.Text = txtFlushSpan.Text.Substring(0, Math.Min(5, txtFlushSpan.TextLength))
             End If
         End If
 
@@ -73,7 +73,7 @@ Partial Public Class FrmWGaugeEdit
             If txtGapSpan.Text = "0" Then
                 txtGapSpan.Text = txtGapSpan.Text
             Else
-                txtGapSpan.Text = txtGapSpan.Text.Substring(0, 5)
+                txtGapSpan.Text = txtGapSpan.Text.Substring(0, Math.Min(5, txtGapSpan.TextLength))
             End If
         End If
 
@@ -101,7 +101,7 @@ Partial Public Class FrmWGaugeEdit
             If txtFlushSpan.Text = "0" Then
                 txtFlushSpan.Text = txtFlushSpan.Text
             Else
-                txtFlushSpan.Text = txtFlushSpan.Text.Substring(0, 6)
+                txtFlushSpan.Text = txtFlushSpan.Text.Substring(0, Math.Min(6, txtFlushSpan.TextLength))
             End If
         End If
 
@@ -111,7 +111,7 @@ Partial Public Class FrmWGaugeEdit
             If txtGapSpan.Text = "0" Then
                 txtGapSpan.Text = txtGapSpan.Text
             Else
-                txtGapSpan.Text = txtGapSpan.Text.Substring(0, 6)
+                txtGapSpan.Text = txtGapSpan.Text.Substring(0, Math.Min(6, txtGapSpan.TextLength))
             End If
         End If
 
@@ -137,7 +137,7 @@ Partial Public Class FrmWGaugeEdit
             If txtFlushSpan.Text = "0" Then
                 txtFlushSpan.Text = txtFlushSpan.Text
             Else
-                txtFlushSpan.Text = txtFlushSpan.Text.Substring(0, 6)
+                txtFlushSpan.Text = txtFlushSpan.Text.Substring(0, Math.Min(6, txtFlushSpan.TextLength))
             End If
         End If
 
@@ -147,7 +147,7 @@ Partial Public Class FrmWGaugeEdit
             If txtGapSpan.Text = "0" Then
                 txtGapSpan.Text = txtGapSpan.Text
             Else
-                txtGapSpan.Text = txtGapSpan.Text.Substring(0, 6)
+                txtGapSpan.Text = txtGapSpan.Text.Substring(0, Math.Min(6, txtGapSpan.TextLength))
             End If
         End If
 
