@@ -118,6 +118,7 @@ Partial Public Class FrmWSetup
             ' This loop variable hides the Integer field value, so the progress counter is not
             ' touched here.
             For Each value As String In wirelessArray
+                Try
 
                 ' Select Case True takes only the first Contains match, so the order of the cases
                 ' matters. "Base Network S/N" is tested before "Network S/N", which keeps a base
@@ -183,8 +184,8 @@ Partial Public Class FrmWSetup
                         MM_PanID = MobilePanID
                         ' CByte accepts a string in "&H" hex-literal form, so a PAN ID such as
                         ' "1A2B" becomes the two bytes &H1A (26) and &H2B (43). Fewer than 4
-                        ' characters makes Substring throw, and the outer Try then drops every
-                        ' line still left in wirelessArray.
+                        ' characters makes Substring throw, and the Try around each line then
+                        ' skips only this line.
                         MM_PAN_ID_HEX_Value1 = "&H" + MM_PanID.Substring(0, 2)
                         MM_PAN_ID_HEX_Value2 = "&H" + MM_PanID.Substring(2, 2)
 
@@ -197,6 +198,8 @@ Partial Public Class FrmWSetup
                         lblMobileRFChannel.Text = MobileRFChannel
                         Send_Old_channel = MobileRFChannel
                 End Select
+                Catch
+                End Try
 
             Next
 
@@ -208,7 +211,9 @@ Partial Public Class FrmWSetup
 
     Private Sub btnAddWireless_Click(sender As Object, e As EventArgs) Handles btnAddWireless.Click
         Dim RF_Changed = False
+        Dim AddWasEnabled As Boolean = btnAddWireless.Enabled
         value = 0
+        btnAddWireless.Enabled = False
         Try
 
             If BLEGageDiscovered Then
@@ -379,14 +384,19 @@ Partial Public Class FrmWSetup
 
         Catch ex As Exception
             ' These writes run after any failure. If the port itself is the cause, they throw
-            ' again and the exception leaves the handler.
-            serialCOMDiscover.Write(Remove_Pass_Thru, 0, 5)
-            Thread.Sleep(400)
+            ' again and that second failure is ignored.
+            Try
+                serialCOMDiscover.Write(Remove_Pass_Thru, 0, 5)
+                Thread.Sleep(400)
 
-            serialCOMDiscover.Write(Send_Enter_Setup_Mode)
+                serialCOMDiscover.Write(Send_Enter_Setup_Mode)
+            Catch
+            End Try
             MC_USB_Configuration_Data_Array.Clear()
             value = 0
             HexValues.Clear()
+        Finally
+            btnAddWireless.Enabled = AddWasEnabled
         End Try
 
     End Sub
@@ -443,6 +453,7 @@ Partial Public Class FrmWSetup
                 ' does not mind.
                 FindBaseStationArrayInformation = strDataCOM1.Split(New Char() {CChar(vbCr)}, StringSplitOptions.RemoveEmptyEntries)
                 For Each value As String In FindBaseStationArrayInformation
+                    Try
 
                     Select Case True
                         Case value.Contains("Serial number") 'Readed Completed
@@ -520,8 +531,8 @@ Partial Public Class FrmWSetup
                                 _NotCleanWirelessBaseResponse = True
                             End If
                             ' The empty check above does not stop this line. An empty or short PAN
-                            ' ID throws here, the rest of the reply goes unparsed, the flag reset
-                            ' at the end is skipped, and Wireless_Base_Updated stays False.
+                            ' ID throws here, the reply is marked not clean, the rest of it is
+                            ' still parsed, and Wireless_Base_Updated stays False.
                             Base_PAN_ID_HEX_Value1 = "&H" + BasePanID.Substring(0, 2)
                             Base_PAN_ID_HEX_Value2 = "&H" + BasePanID.Substring(2, 2)
 
@@ -551,6 +562,9 @@ Partial Public Class FrmWSetup
                             End If
 
                     End Select
+                    Catch
+                        _NotCleanWirelessBaseResponse = True
+                    End Try
 
 
                     ' This value is the loop string, not the Integer progress field.
