@@ -77,9 +77,10 @@ Partial Public Class FrmWSetup
                     MessageBox.Show("The Global Output has Changed" & vbNewLine & vbNewLine & "The new Wireless Output will be the following: Measurement Reading, Gauge Wireless ID.", "Updated Global Output", MessageBoxButtons.OK, MessageBoxIcon.Information)
                 Else
                     MessageBox.Show("No Option was selected and no change will be sent to the Wireless Base.", "Global Output Change", MessageBoxButtons.OK, MessageBoxIcon.Information)
+                    Return
                 End If
-                ' This sequence runs even when no option was chosen, so "<W", "<RS" and "<#C14"
-                ' are always sent after the message box closes.
+                ' This sequence runs only when an option was chosen, and "<W", "<RS" and "<#C14"
+                ' are sent after the message box closes.
                 Thread.Sleep(1500)
                 serialCOMDiscover.Write("<W")
                 Thread.Sleep(2500)
@@ -178,9 +179,9 @@ Partial Public Class FrmWSetup
                         Dim strValue As String = _WirelessBaseResponse
                         strValue = strValue.Substring(strValue.LastIndexOf("..") + 2).Trim()
                         lblBaseFirmwareVersion.Text = strValue  'THIS IS THE FIRMWARE VERSION
-                    ' And binds before Or, so flagPanID only guards the "Base ID" test; a line
-                    ' containing "Station ID" matches every time.
-                    Case _WirelessBaseResponse.Contains("Station ID") Or _WirelessBaseResponse.Contains("Base ID") And flagPanID = False
+                    ' flagPanID guards both the "Station ID" and "Base ID" tests, so only the
+                    ' first matching line is used.
+                    Case (_WirelessBaseResponse.Contains("Station ID") Or _WirelessBaseResponse.Contains("Base ID")) And flagPanID = False
                         Dim strValue As String = _WirelessBaseResponse
                         strValue = strValue.Substring(strValue.LastIndexOf("..") + 2).Trim()
                         lblBaseStationID.Text = strValue      'THIS IS THE STATION ID
@@ -193,8 +194,8 @@ Partial Public Class FrmWSetup
                         lblBaseRFChannel.Text = _WirelessBaseRFChannel.ToString()  'THIS IS THE RF CHANNEL THE BASE IS LOOKING FOR.
                         BaseRFChannel = strValue.ToString()
                     Case _WirelessBaseResponse.Contains("Network S/N")
-                        _WirelessBaseRFChannel = _WirelessBaseResponse.Substring(_WirelessBaseResponse.LastIndexOf("..") + 2).Trim()
-                        BaseNetworkID = _WirelessBaseRFChannel
+                        Dim strValue = _WirelessBaseResponse.Substring(_WirelessBaseResponse.LastIndexOf("..") + 2).Trim()
+                        BaseNetworkID = strValue
                     Case _WirelessBaseResponse.Contains("PAN ID")
                         _WirelessBasePANID = _WirelessBaseResponse.Substring(_WirelessBaseResponse.LastIndexOf("..") + 2).Trim()
                         BasePanID = _WirelessBasePANID
