@@ -275,7 +275,7 @@ Partial Public Class FrmXGaugeEdit
                     GridViewXGaugeData.Rows.Add({DateTimeX, SerialPortDataDistance})
                     Array.Clear(_WGaugeArrayMessageData, 0, _WGaugeArrayMessageData.Length)
                 ElseIf wirelessArray(3).Equals("241X") Then
-                    Dim SerialPortDatax As String = serialCOMDiscover.ReadExisting()
+                    Dim SerialPortDatax As String = SerialPortData
                     Thread.Sleep(150)
                     _WGaugeArrayMessageData = SerialPortDatax.Split({","c}, StringSplitOptions.RemoveEmptyEntries)
                     SerialPortDataDistance = _WGaugeArrayMessageData(0)
@@ -283,7 +283,7 @@ Partial Public Class FrmXGaugeEdit
                     GridViewXGaugeData.Rows.Add({DateTimeX, SerialPortDataDistance, SerialPortDataTemperature})
                     Array.Clear(_WGaugeArrayMessageData, 0, _WGaugeArrayMessageData.Length)
                 ElseIf wirelessArray(3).Equals("241X-B") Then
-                    Dim SerialPortDatax As String = serialCOMDiscover.ReadExisting()
+                    Dim SerialPortDatax As String = SerialPortData
                     Thread.Sleep(150)
                     _WGaugeArrayMessageData = SerialPortDatax.Split({","c}, StringSplitOptions.RemoveEmptyEntries)
                     SerialPortDataDistance = _WGaugeArrayMessageData(0)
@@ -291,7 +291,7 @@ Partial Public Class FrmXGaugeEdit
                     GridViewXGaugeData.Rows.Add({DateTimeX, SerialPortDataDistance, SerialPortDataTemperature})
                     Array.Clear(_WGaugeArrayMessageData, 0, _WGaugeArrayMessageData.Length)
                 ElseIf wirelessArray(3).Equals("TPX") Then
-                    Dim SerialPortDatax As String = serialCOMDiscover.ReadExisting()
+                    Dim SerialPortDatax As String = SerialPortData
                     Thread.Sleep(150)
                     _WGaugeArrayMessageData = SerialPortDatax.Split({","c}, StringSplitOptions.RemoveEmptyEntries)
                     SerialPortDataDistance = _WGaugeArrayMessageData(0)
@@ -337,6 +337,7 @@ Partial Public Class FrmXGaugeEdit
             TmrReadings.Enabled = True
             Thread.Sleep(1000)
         Catch ex As Exception
+            TmrReadings.Enabled = True
         End Try
     End Sub
 
@@ -650,6 +651,7 @@ Partial Public Class FrmXGaugeEdit
                     txtDwellTime.Enabled = False
                     txtLevelSensitivity.Enabled = False
                     txtStartOffset.Enabled = False
+                    PnlTimeAtLevelOptions.Enabled = False
                     My.Settings.EnableTimeLevel = False
                     Thread.Sleep(100)
                     serialCOMDiscover.Write("<time_at_level,n>")
