@@ -3,6 +3,7 @@ Partial Public Class PnlToolbarForm
     Inherits System.Windows.Forms.Form
 
     Dim ShowVelocityDistanceAnnotation As Boolean
+    Private ReadOnly CalloutFont As New Font("Tahoma", 8, FontStyle.Bold)
 
     Private Sub Chart1_MouseMove(sender As Object, e As MouseEventArgs) Handles ExpandedChartView.MouseMove
         Dim ht As HitTestResult = ExpandedChartView.HitTest(e.X, e.Y)
@@ -24,7 +25,7 @@ Partial Public Class PnlToolbarForm
                     annotation.Text = "Vel:  " & CSng(ExpandedChartView.Series(0).Points(ht.PointIndex).YValues(0))
                     annotation.CalloutStyle = CalloutStyle.SimpleLine
                     annotation.ForeColor() = Color.Red
-                    annotation.Font = New Font("Tahoma", 8, FontStyle.Bold)
+                    annotation.Font = CalloutFont
                     annotation.CalloutAnchorCap = LineAnchorCapStyle.None
                     annotation.CalloutStyle = CalloutStyle.RoundedRectangle
                     annotation.Alignment = ContentAlignment.MiddleRight
