@@ -20,9 +20,10 @@ Partial Public Class PnlToolbarForm
             ' added for slot i.
             ExpandedChartView.Series(0).Points.Clear()
             ExpandedChartView.Visible = False
-            ' Expects the title left by the previous draw. With no title this throws, and the
-            ' empty Catch ends the handler with the chart still hidden.
-            ExpandedChartView.Titles.RemoveAt(0)
+            ' Removes the title left by the previous draw, if there is one.
+            If ExpandedChartView.Titles.Count > 0 Then
+                ExpandedChartView.Titles.RemoveAt(0)
+            End If
             Veldata.Clear()
             ' Matches the BorderWidth of 2 that every redraw gives the series.
             CurrentLineThickness = 2
@@ -32,8 +33,7 @@ Partial Public Class PnlToolbarForm
             lblGaugeIDSeperator.Visible = True
             lblGaugeIDStatus.Visible = True
 
-            ' Any exception after this point leaves the wait cursor showing, because the Catch
-            ' does not restore it.
+            ' The Catch restores the default cursor if an exception occurs after this point.
             Me.Cursor = Cursors.WaitCursor
 
             ' If this flag is set but neither x-axis flag is, the code falls through to the force
@@ -50,8 +50,8 @@ Partial Public Class PnlToolbarForm
                     tempArray = _BLEAppArrayMessageCHARTDataV
                     Dim y1Size As Integer = 0
                     ' With an empty array nothing is plotted and no title is added, so the next
-                    ' click's RemoveAt(0) finds no title to remove. A Nothing array throws on
-                    ' Length and lands in the empty Catch.
+                    ' click finds no title to remove. A Nothing array throws on
+                    ' Length and lands in the Catch.
                     If tempArray.Length > 0 Then
                         For i = 0 To tempArray.Length - 3
                             y1Size = y1Size + 1
@@ -344,8 +344,13 @@ Partial Public Class PnlToolbarForm
 
                 End If
             End If
+            ExpandedChartView.Visible = True
+            Me.Cursor = Cursors.Default
 
         Catch ex As Exception
+            Me.Cursor = Cursors.Default
+            ExpandedChartView.Visible = True
+            MessageBox.Show("Unable to display the expanded chart: " & ex.Message)
 
 
         End Try
