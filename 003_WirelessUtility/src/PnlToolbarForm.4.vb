@@ -21,9 +21,9 @@ Partial Public Class PnlToolbarForm
                 ' The chart is hidden while it is rebuilt. Each branch shows it again even when
                 ' the array is empty.
                 ExpandedChartView.Visible = False
-                ' This expects a title at index 0. Each drawn branch adds exactly one title back,
+                ' Removes the title at index 0 when there is one. Each drawn branch adds exactly one title back,
                 ' so the count stays at one after a successful redraw.
-                ExpandedChartView.Titles.RemoveAt(0)
+                If ExpandedChartView.Titles.Count > 0 Then ExpandedChartView.Titles.RemoveAt(0)
                 ' Veldata is refilled in the same order as the plotted points, so index i in both
                 ' refers to the same reading.
                 Veldata.Clear()
@@ -395,12 +395,16 @@ Partial Public Class PnlToolbarForm
 
                     End If
                 End If
+                ExpandedChartView.Visible = True
+                Me.Cursor = Cursors.Default
 
             End If
 
         Catch ex As Exception
-
-
+            CurrentLineThickness -= 1
+            Me.Cursor = Cursors.Default
+            ExpandedChartView.Visible = True
+            MessageBox.Show(ex.Message)
         End Try
     End Sub
 
