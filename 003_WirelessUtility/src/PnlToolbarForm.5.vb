@@ -23,7 +23,7 @@ Partial Public Class PnlToolbarForm
             ExpandedChartView.Visible = False
             ' Each branch adds one chart title after plotting, so the previous one is removed here
             ' to keep a single title.
-            ExpandedChartView.Titles.RemoveAt(0)
+            If ExpandedChartView.Titles.Count > 0 Then ExpandedChartView.Titles.RemoveAt(0)
             ' Veldata is refilled from the stored array on every redraw, so it is emptied first to
             ' avoid holding the values twice.
             Veldata.Clear()
@@ -334,9 +334,14 @@ Partial Public Class PnlToolbarForm
                 End If
 
             End If
+            ExpandedChartView.Visible = True
+            Me.Cursor = Cursors.Default
 
         Catch ex As Exception
-
+            CurrentLineThickness += 1
+            ExpandedChartView.Visible = True
+            Me.Cursor = Cursors.Default
+            MessageBox.Show(ex.Message)
 
         End Try
     End Sub
