@@ -20,9 +20,9 @@ Partial Public Class PnlToolbarForm
         ' The chart stays hidden while the points are rebuilt and is shown again by each branch
         ' that plots.
         ExpandedChartView.Visible = False
-        ' Expects the chart to hold at least one title. Each plotting branch adds one title back,
+        ' Removes the first title when the chart holds one. Each plotting branch adds one title back,
         ' so a reset followed by a plot keeps exactly one.
-        ExpandedChartView.Titles.RemoveAt(0)
+        If ExpandedChartView.Titles.Count > 0 Then ExpandedChartView.Titles.RemoveAt(0)
         Veldata.Clear()
 
         ' Matches the BorderWidth of 2 that each branch gives the series.
@@ -306,6 +306,8 @@ Partial Public Class PnlToolbarForm
                 ExpandedChartView.Visible = True
             End If
         End If
+        ExpandedChartView.Visible = True
+        Me.Cursor = Cursors.Default
 
     End Sub
 
