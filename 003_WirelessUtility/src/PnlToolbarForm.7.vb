@@ -1,11 +1,16 @@
 Imports System.Windows.Forms.DataVisualization.Charting
 Partial Public Class PnlToolbarForm
 
+    Private _chartChoiceRedrawBusy As Boolean
+
     Private Sub cboChartChoices_SelectedIndexChanged(sender As Object, e As EventArgs) Handles cboChartChoices.SelectedIndexChanged
 
         ' Nothing is redrawn until HasFormLoaded is True. SelectedIndexChanged also fires when the
         ' combo box is filled or set in code during form setup.
         If HasFormLoaded = True Then
+            If _chartChoiceRedrawBusy Then Exit Sub
+            _chartChoiceRedrawBusy = True
+            Try
 
             ' The colour is matched on the exact displayed text. Any other text matches no branch
             ' and leaves the current chart, title and labels as they are.
@@ -16,11 +21,11 @@ Partial Public Class PnlToolbarForm
                 ' starts empty.
                 ExpandedChartView.Series(0).Points.Clear()
                 ExpandedChartView.Visible = False
-                ' RemoveAt(0) assumes the chart already holds a title at index 0, because
+                ' RemoveAt(0) runs only when the chart holds a title at index 0, because
                 ' Titles.RemoveAt throws when the collection is empty. Each branch below that
                 ' finds data adds exactly one title back, which keeps the count at one between
                 ' redraws.
-                ExpandedChartView.Titles.RemoveAt(0)
+                If ExpandedChartView.Titles.Count > 0 Then ExpandedChartView.Titles.RemoveAt(0)
                 ' Veldata is emptied here so that it holds only the samples of the series drawn by
                 ' this call. The force and distance branches fill it too, despite the name.
                 Veldata.Clear()
@@ -48,8 +53,8 @@ Partial Public Class PnlToolbarForm
                     If XAxisSlots = True Then
                         ' DoEvents lets the wait cursor and the hidden chart take effect before
                         ' the loop holds the UI thread. It also runs any pending messages, so
-                        ' other handlers, this one included, can run before the data array is read
-                        ' on the next line.
+                        ' other handlers can run before the data array is read on the next line.
+                        ' A nested call of this handler returns at once while a redraw is running.
                         Application.DoEvents()
                         tempArray = _BLEAppArrayMessageCHARTDataV
                         ' With an empty array no points, axis titles or chart title are added. The
@@ -389,6 +394,8 @@ Partial Public Class PnlToolbarForm
                 End If
 
 
+                ExpandedChartView.Visible = True
+                Me.Cursor = Cursors.Default
             End If
 
             ' The orange branch repeats the blue steps with a different point colour. A change to
@@ -399,9 +406,8 @@ Partial Public Class PnlToolbarForm
                 ' just added when it is coloured.
                 ExpandedChartView.Series(0).Points.Clear()
                 ExpandedChartView.Visible = False
-                ' The same precondition holds: a title must already be at index 0 when Orange is
-                ' picked.
-                ExpandedChartView.Titles.RemoveAt(0)
+                ' The title at index 0 is removed only when one exists, as in the blue branch.
+                If ExpandedChartView.Titles.Count > 0 Then ExpandedChartView.Titles.RemoveAt(0)
                 Veldata.Clear()
 
                 CurrentLineThickness = 2
@@ -621,7 +627,7 @@ Partial Public Class PnlToolbarForm
                 End If
 
                 ' Distance in orange is the last chart checked. If its flag is also off, the
-                ' branch ends without showing the chart again.
+                ' chart is shown again, empty, at the end of the branch.
                 If _DistanceChartExpandedView Then
                     x = 0
                     If XAxisSlots = True Then
@@ -720,6 +726,8 @@ Partial Public Class PnlToolbarForm
                 End If
 
 
+                ExpandedChartView.Visible = True
+                Me.Cursor = Cursors.Default
             End If
 
             ' The green branch follows the same order: clear, hide, reset the title, then draw the
@@ -730,9 +738,9 @@ Partial Public Class PnlToolbarForm
                 ' up from 0.
                 ExpandedChartView.Series(0).Points.Clear()
                 ExpandedChartView.Visible = False
-                ' A title must exist at index 0 before Green is picked, as in the other colour
+                ' The title at index 0 is removed only when one exists, as in the other colour
                 ' branches.
-                ExpandedChartView.Titles.RemoveAt(0)
+                If ExpandedChartView.Titles.Count > 0 Then ExpandedChartView.Titles.RemoveAt(0)
                 Veldata.Clear()
 
                 CurrentLineThickness = 2
@@ -1049,6 +1057,8 @@ Partial Public Class PnlToolbarForm
                 End If
 
 
+                ExpandedChartView.Visible = True
+                Me.Cursor = Cursors.Default
             End If
 
             ' The red branch is the last colour checked. Like the others, it does nothing unless
@@ -1059,9 +1069,9 @@ Partial Public Class PnlToolbarForm
                 ' rather than the one just added.
                 ExpandedChartView.Series(0).Points.Clear()
                 ExpandedChartView.Visible = False
-                ' A title has to exist at index 0 when Red is picked, or RemoveAt throws before
-                ' anything is drawn.
-                ExpandedChartView.Titles.RemoveAt(0)
+                ' The title at index 0 is removed only when one exists, since RemoveAt throws on
+                ' an empty collection.
+                If ExpandedChartView.Titles.Count > 0 Then ExpandedChartView.Titles.RemoveAt(0)
                 ' Veldata is reset so it ends up holding only the red series drawn here.
                 Veldata.Clear()
 
@@ -1278,8 +1288,8 @@ Partial Public Class PnlToolbarForm
                     End If
                 End If
 
-                ' Distance is the final red chart checked. With its flag off, the handler ends
-                ' with the chart still hidden.
+                ' Distance is the final red chart checked. With its flag off, the chart is shown
+                ' again, empty, at the end of the branch.
                 If _DistanceChartExpandedView Then
                     x = 0
                     If XAxisSlots = True Then
@@ -1378,9 +1388,13 @@ Partial Public Class PnlToolbarForm
                 End If
 
 
+                ExpandedChartView.Visible = True
+                Me.Cursor = Cursors.Default
             End If
 
-
+            Finally
+                _chartChoiceRedrawBusy = False
+            End Try
         End If
     End Sub
 
