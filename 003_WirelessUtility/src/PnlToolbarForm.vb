@@ -404,6 +404,7 @@ Partial Public Class PnlToolbarForm
                     ExpandedChartView.Visible = True
                 End If
             End If
+            Me.Cursor = System.Windows.Forms.Cursors.Default
         Catch ex As Exception
             ' Any exception in any branch ends here. The cursor is restored and the cancel icon,
             ' message and red panel are shown; points already added stay in the series.
