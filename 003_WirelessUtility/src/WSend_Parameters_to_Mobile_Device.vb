@@ -744,7 +744,7 @@ Public Class WSend_Parameters_to_Mobile_Device
             MC_EVDARIA_Wireless_Header = CInt(MC_EVDARIA_Wireless_Header)
             MC_USB_Configuration_Data_Array.Add(MC_EVDARIA_Wireless_Header)
 
-            MC_EVDARIA_Wireless_Header = CInt(MC_EVDARIA_Zigbee3_header)
+            MC_EVDARIA_Zigbee3_header = CInt(MC_EVDARIA_Zigbee3_header)
             MC_USB_Configuration_Data_Array.Add(MC_EVDARIA_Zigbee3_header)
 
             MC_USB_WirelessArray_Parse()
@@ -836,9 +836,8 @@ Public Class WSend_Parameters_to_Mobile_Device
     End Sub
 
     Private Sub MC_USB_WirelessArray_Parse()
-        ' Any exception in here ends in the empty Catch below. The caller's Catch, which shows the
-        ' message, sets MessagePacketDetailsError and clears the array, does not run for these
-        ' failures. The array keeps whatever was added before the failure.
+        ' Any exception in here is passed on by the Catch below to the caller's Catch, which shows
+        ' the message, sets MessagePacketDetailsError and clears the array.
         Try
             If _GaugeRemoved Then
 
@@ -987,7 +986,7 @@ Public Class WSend_Parameters_to_Mobile_Device
 
             End If
         Catch ex As Exception
-
+            Throw
         End Try
 
     End Sub
