@@ -118,8 +118,12 @@ Partial Public Class FrmEditGauges
             End If
 
         Catch ex As Exception
-
-
+            Me.Cursor = Cursors.Default
+            UserControl13.Visible = False
+            PicOK.Visible = True
+            pnlEditBottom.BackColor = Color.Tomato
+            PicOK.Image = My.Resources.icons8_cancel_40
+            lblGaugeEditScreenPageStatusText.Text = "The Acceleration Chart download had an issue...... Please try again."
         End Try
     End Sub
 
