@@ -32,10 +32,9 @@ Partial Public Class FrmWSetup
 
             End If
 
-            ' The model and designation always come from the first grid row, whichever row was
-            ' clicked.
-            strGaugeModel = DGWirelessInfo.Rows(0).Cells(0).Value
-            ModelDesignation = DGWirelessInfo.Rows(0).Cells(1).Value
+            ' The model and designation come from the grid row that was clicked.
+            strGaugeModel = Rowcombo.Cells(0).Value
+            ModelDesignation = Rowcombo.Cells(1).Value
             Edit_Mode_Active = True
             Grid_Selected = True
 
@@ -89,11 +88,13 @@ Partial Public Class FrmWSetup
                             ' This is a fixed 30-second wait, matching the dialog text. DoEvents
                             ' keeps the form repainting during the Thread.Sleep calls. The value
                             ' counter goes from 10 to 40.
+                            Me.Enabled = False
                             For iCntr = 0 To 29
                                 Thread.Sleep(1000)
                                 Application.DoEvents()
                                 value += 1
                             Next
+                            Me.Enabled = True
                             ' Send Command to Active Selected Gage 
                             Me.Cursor = Cursors.Arrow
                             ' Both buffers are emptied so that ReadExisting returns only the reply
@@ -138,6 +139,9 @@ Partial Public Class FrmWSetup
                                     MessageBox.Show("Wireless signal was not received.... " & vbNewLine & vbNewLine &
                            "Check to make sure the G-200 is still in setup mode or the Gauge has not timed out. Check the LCD screen of the device.", "Wireless G-WHIZ Wireless Signal", MessageBoxButtons.OK)
                                     Me.Cursor = Cursors.Arrow
+                                    Edit_Mode_Active = False
+                                    Grid_Selected = False
+                                    Select_GageInGrid = False
                                     Exit Sub
                                 End If
                             End If
@@ -169,6 +173,9 @@ Partial Public Class FrmWSetup
                                 If fcntr = 5 Then
                                     _GWHIZMessageSent = True
                                     value = 0
+                                    Edit_Mode_Active = False
+                                    Grid_Selected = False
+                                    Select_GageInGrid = False
                                     Exit Sub
                                 End If
                             End While
@@ -199,6 +206,8 @@ Partial Public Class FrmWSetup
                             ' Grid_Selected is cleared at the same time.
                             serialCOMDiscover.Write(Send_UpdateDetection_channel) 'Put the Base back in detection Mode
                             Grid_Selected = False
+                            Edit_Mode_Active = False
+                            Select_GageInGrid = False
                             Exit Sub
                         End If
 
@@ -262,6 +271,9 @@ Partial Public Class FrmWSetup
                     ' if no command was received then
                     ' Inform the Operator to place Wireless Gage in Setup of Push the Setup Button on Wireless Gauge
                     If (strDataCOM1 = String.Empty) Or (strDataCOM1.Length < 5) Then 'No Response, display Dialog Box and Return to Screen
+                        Edit_Mode_Active = False
+                        Grid_Selected = False
+                        Select_GageInGrid = False
                         MessageBox.Show("Please place the EVDARIA Wireless Gauge in Setup Mode: Hold Button untill LED light flashes",
                                 "EVDARIA Wireless -Setup Mode Notice")
                     Else
@@ -338,8 +350,8 @@ Partial Public Class FrmWSetup
                             Select_GageInGrid = False
                         Else
                             ' Up to 11 more queries are made, 0.5 seconds apart. If none returns
-                            ' more than 15 fields, the loop ends with no message and the port is
-                            ' left open.
+                            ' more than 15 fields, the operator is asked to place the gauge in
+                            ' setup mode.
                             For intSearch = 0 To 10
                                 'Send Comand to Gage to get Information
                                 INFOCommandSent = False
@@ -364,6 +376,13 @@ Partial Public Class FrmWSetup
                                     Exit For
                                 End If
                             Next
+                            If wirelessArray.Length <= 15 Then
+                                Edit_Mode_Active = False
+                                Grid_Selected = False
+                                Select_GageInGrid = False
+                                MessageBox.Show("Please place the EVDARIA Wireless Gauge in Setup Mode: Hold Button untill LED light flashes",
+                                "EVDARIA Wireless -Setup Mode Notice")
+                            End If
 
                         End If
                     End If
@@ -418,11 +437,13 @@ Partial Public Class FrmWSetup
                                 ' The 30-second wait is skipped when
                                 ' WirelessGaugeAlreadyInSetupMode is set.
                                 If WirelessGaugeAlreadyInSetupMode = False Then
+                                    Me.Enabled = False
                                     For iCntr = 0 To 29
                                         Thread.Sleep(1000)
                                         Application.DoEvents()
                                         value += 1
                                     Next
+                                    Me.Enabled = True
                                 End If
                                 ' Send Command to Active Selected Gage 
                                 Me.Cursor = Cursors.Arrow
@@ -457,6 +478,9 @@ Partial Public Class FrmWSetup
                                         MessageBox.Show("Wireless signal was not received.... " & vbNewLine & vbNewLine &
                                "Check to make sure the G-WHIZ is still in setup mode or the Gauge has not timed out. Check the LCD screen of the device.", "Wireless G-WHIZ Wireless Signal", MessageBoxButtons.OK)
                                         Me.Cursor = Cursors.Arrow
+                                        Edit_Mode_Active = False
+                                        Grid_Selected = False
+                                        Select_GageInGrid = False
                                         Exit Sub
                                     End If
                                 End If
@@ -470,6 +494,9 @@ Partial Public Class FrmWSetup
                                 If WirelessArrayGWHIZ.Length <> 26 Then
                                     ' If string length is wrong then send messeage and wait for next loop
                                     _GWHIZMessageSent = True
+                                    Edit_Mode_Active = False
+                                    Grid_Selected = False
+                                    Select_GageInGrid = False
                                     Exit Sub
                                 End If
 
@@ -493,6 +520,8 @@ Partial Public Class FrmWSetup
                                 Me.Cursor = Cursors.Arrow
                                 serialCOMDiscover.Write(Send_UpdateDetection_channel) 'Put the Base back in detection Mode
                                 Grid_Selected = False
+                                Edit_Mode_Active = False
+                                Select_GageInGrid = False
                                 Exit Sub
                             End If
 
