@@ -123,8 +123,7 @@ Partial Public Class FrmWGaugeEdit
                 ' Field values arrive in hundredths, so "1250" shows as 12.5. In inches mode CInt
                 ' first rounds the shown value to a whole number, which is then divided by 25.4
                 ' and cut to six characters: 12.5 becomes 12 (banker's rounding), and 12 / 25.4
-                ' shows as "0.4724". A result of exactly "0" is kept whole; any other result
-                ' shorter than six characters throws in Substring and ends in the Catch. The same
+                ' shows as "0.4724". A result shorter than six characters is kept whole. The same
                 ' steps repeat for every offset and span below.
                 txtOffset.Text = (Convert.ToDouble(wirelessArray(9)) / 100).ToString
                 ' InchesSealGapSettings is set from bit 0 above, so the bit decoding must run
@@ -135,7 +134,7 @@ Partial Public Class FrmWGaugeEdit
                     If txtOffset.Text = "0" Then
                         txtOffset.Text = txtOffset.Text
                     Else
-                        txtOffset.Text = txtOffset.Text.Substring(0, 6)
+                        txtOffset.Text = txtOffset.Text.Substring(0, Math.Min(6, txtOffset.TextLength))
                     End If
                 End If
                 ' The B axis offset comes from field 14, while the A offset above uses field 9.
@@ -147,7 +146,7 @@ Partial Public Class FrmWGaugeEdit
                     If txtOffsetSGB.Text = "0" Then
                         txtOffsetSGB.Text = txtOffsetSGB.Text
                     Else
-                        txtOffsetSGB.Text = txtOffsetSGB.Text.Substring(0, 6)
+                        txtOffsetSGB.Text = txtOffsetSGB.Text.Substring(0, Math.Min(6, txtOffsetSGB.TextLength))
                     End If
                 End If
                 txtSpan.Text = CStr(wirelessArray(8))
@@ -158,7 +157,7 @@ Partial Public Class FrmWGaugeEdit
                     If txtSpan.Text = "0" Then
                         txtSpan.Text = txtSpan.Text
                     Else
-                        txtSpan.Text = txtSpan.Text.Substring(0, 6)
+                        txtSpan.Text = txtSpan.Text.Substring(0, Math.Min(6, txtSpan.TextLength))
                     End If
                 End If
                 ' The DualSG layout carries its timeout in field 18.
@@ -199,7 +198,7 @@ Partial Public Class FrmWGaugeEdit
                     If txtProbeOffset.Text = "0" Then
                         txtProbeOffset.Text = txtProbeOffset.Text
                     Else
-                        txtProbeOffset.Text = txtProbeOffset.Text.Substring(0, 6)
+                        txtProbeOffset.Text = txtProbeOffset.Text.Substring(0, Math.Min(6, txtProbeOffset.TextLength))
                     End If
                 End If
                 ' This model takes its span from field 10 and its timeout from field 11. The other
@@ -211,7 +210,7 @@ Partial Public Class FrmWGaugeEdit
                     If txtProbeSpan.Text = "0" Then
                         txtProbeSpan.Text = txtProbeSpan.Text
                     Else
-                        txtProbeSpan.Text = txtProbeSpan.Text.Substring(0, 6)
+                        txtProbeSpan.Text = txtProbeSpan.Text.Substring(0, Math.Min(6, txtProbeSpan.TextLength))
                     End If
                 End If
                 txtProbeTimeout.Text = CStr(wirelessArray(11))
@@ -292,7 +291,7 @@ Partial Public Class FrmWGaugeEdit
                     If txtOffset.Text = "0" Then
                         txtOffset.Text = txtOffset.Text
                     Else
-                        txtOffset.Text = txtOffset.Text.Substring(0, 6)
+                        txtOffset.Text = txtOffset.Text.Substring(0, Math.Min(6, txtOffset.TextLength))
                     End If
                 End If
                 txtSpan.Text = (Convert.ToDouble(wirelessArray(8)) / 100).ToString
@@ -302,7 +301,7 @@ Partial Public Class FrmWGaugeEdit
                     If txtSpan.Text = "0" Then
                         txtSpan.Text = txtSpan.Text
                     Else
-                        txtSpan.Text = txtSpan.Text.Substring(0, 6)
+                        txtSpan.Text = txtSpan.Text.Substring(0, Math.Min(6, txtSpan.TextLength))
                     End If
                 End If
                 ' In the SG layout the timeout is field 13.
@@ -382,7 +381,7 @@ Partial Public Class FrmWGaugeEdit
                     If txtProbeOffset.Text = "0" Then
                         txtProbeOffset.Text = txtProbeOffset.Text
                     Else
-                        txtProbeOffset.Text = txtProbeOffset.Text.Substring(0, 6)
+                        txtProbeOffset.Text = txtProbeOffset.Text.Substring(0, Math.Min(6, txtProbeOffset.TextLength))
                     End If
                 End If
                 txtProbeSpan.Text = (Convert.ToDouble(wirelessArray(8)) / 100).ToString
@@ -392,7 +391,7 @@ Partial Public Class FrmWGaugeEdit
                     If txtProbeSpan.Text = "0" Then
                         txtProbeSpan.Text = txtProbeSpan.Text
                     Else
-                        txtProbeSpan.Text = txtProbeSpan.Text.Substring(0, 6)
+                        txtProbeSpan.Text = txtProbeSpan.Text.Substring(0, Math.Min(6, txtProbeSpan.TextLength))
                     End If
                 End If
                 txtProbeTimeout.Text = CStr(wirelessArray(13))
@@ -486,7 +485,7 @@ Partial Public Class FrmWGaugeEdit
                     If txtTPOffsetA.Text = "0" Then
                         txtTPOffsetA.Text = txtTPOffsetA.Text
                     Else
-                        txtTPOffsetA.Text = txtTPOffsetA.Text.Substring(0, 6)
+                        txtTPOffsetA.Text = txtTPOffsetA.Text.Substring(0, Math.Min(6, txtTPOffsetA.TextLength))
                     End If
                 End If
                 ' The B axis reads its offset from field 14 and, below, its span from field 13.
@@ -498,7 +497,7 @@ Partial Public Class FrmWGaugeEdit
                     If txtTPOffsetB.Text = "0" Then
                         txtTPOffsetB.Text = txtTPOffsetB.Text
                     Else
-                        txtTPOffsetB.Text = txtTPOffsetB.Text.Substring(0, 6)
+                        txtTPOffsetB.Text = txtTPOffsetB.Text.Substring(0, Math.Min(6, txtTPOffsetB.TextLength))
                     End If
                 End If
                 txtTPASpan.Text = (Convert.ToDouble(wirelessArray(8)) / 100).ToString
@@ -508,7 +507,7 @@ Partial Public Class FrmWGaugeEdit
                     If txtTPASpan.Text = "0" Then
                         txtTPASpan.Text = txtTPASpan.Text
                     Else
-                        txtTPASpan.Text = txtTPASpan.Text.Substring(0, 6)
+                        txtTPASpan.Text = txtTPASpan.Text.Substring(0, Math.Min(6, txtTPASpan.TextLength))
                     End If
                 End If
                 txtTPBSpan.Text = (Convert.ToDouble(wirelessArray(13)) / 100).ToString
@@ -518,7 +517,7 @@ Partial Public Class FrmWGaugeEdit
                     If txtTPBSpan.Text = "0" Then
                         txtTPBSpan.Text = txtTPBSpan.Text
                     Else
-                        txtTPBSpan.Text = txtTPBSpan.Text.Substring(0, 6)
+                        txtTPBSpan.Text = txtTPBSpan.Text.Substring(0, Math.Min(6, txtTPBSpan.TextLength))
                     End If
                 End If
                 txtTPTimeout.Text = CStr(wirelessArray(18))
@@ -602,7 +601,7 @@ Partial Public Class FrmWGaugeEdit
                     If txtOffsetFlush.Text = "0" Then
                         txtOffsetFlush.Text = txtOffsetFlush.Text
                     Else
-                        txtOffsetFlush.Text = txtOffsetFlush.Text.Substring(0, 6)
+                        txtOffsetFlush.Text = txtOffsetFlush.Text.Substring(0, Math.Min(6, txtOffsetFlush.TextLength))
                     End If
                 End If
                 ' The gap values read offset from field 14 and span from field 13. The flush
@@ -614,7 +613,7 @@ Partial Public Class FrmWGaugeEdit
                     If txtOffsetGap.Text = "0" Then
                         txtOffsetGap.Text = txtOffsetGap.Text
                     Else
-                        txtOffsetGap.Text = txtOffsetGap.Text.Substring(0, 6)
+                        txtOffsetGap.Text = txtOffsetGap.Text.Substring(0, Math.Min(6, txtOffsetGap.TextLength))
                     End If
                 End If
                 txtFlushSpan.Text = (Convert.ToDouble(wirelessArray(8)) / 100).ToString
@@ -624,7 +623,7 @@ Partial Public Class FrmWGaugeEdit
                     If txtFlushSpan.Text = "0" Then
                         txtFlushSpan.Text = txtFlushSpan.Text
                     Else
-                        txtFlushSpan.Text = txtFlushSpan.Text.Substring(0, 6)
+                        txtFlushSpan.Text = txtFlushSpan.Text.Substring(0, Math.Min(6, txtFlushSpan.TextLength))
                     End If
                 End If
                 txtGapSpan.Text = (Convert.ToDouble(wirelessArray(13)) / 100).ToString
@@ -634,7 +633,7 @@ Partial Public Class FrmWGaugeEdit
                     If txtGapSpan.Text = "0" Then
                         txtGapSpan.Text = txtGapSpan.Text
                     Else
-                        txtGapSpan.Text = txtGapSpan.Text.Substring(0, 6)
+                        txtGapSpan.Text = txtGapSpan.Text.Substring(0, Math.Min(6, txtGapSpan.TextLength))
                     End If
                 End If
                 txtFGTimeOut.Text = CStr(wirelessArray(18))
