@@ -68,6 +68,8 @@ Namespace Wireless_Utility.Tests
             Handler(f, "btnUploadSettings_Click")
             f.ToolstripbtnGaugeReset.PerformClick()
             Assert.Equal("7", f.lblTimeOut.Text)
+            ' Velocity in m/sec gives the work label n.
+            Assert.Equal("n", _BLEAppArrayMessageINFO(26))
             Handler(f, "BtnParameterDefaults_Click")
             f.ToolstripbtnGaugeReset.PerformClick()
             Assert.NotEqual("7", f.lblTimeOut.Text)

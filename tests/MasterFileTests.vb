@@ -89,6 +89,14 @@ Namespace Wireless_Utility.Tests
             Assert.True(Settings.ShowCOMWindow)
             Assert.Equal("CR", Settings.ExportDelimeter)
             Assert.True(Master.IsDisposed)
+
+            ' Reset writes the defaults, and the close that follows keeps them.
+            Open()
+            GetType(FrmMasterFile).GetMethod("btnReset_Click", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(Master, {Master, EventArgs.Empty})
+            Master.btnClose.PerformClick()
+            Settings.Reload()
+            Assert.False(Settings.ShowCOMWindow)
+            Assert.Equal("CR+LF", Settings.ExportDelimeter)
         End Sub
 
         <Fact>

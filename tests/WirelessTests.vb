@@ -198,11 +198,15 @@ Namespace Wireless_Utility.Tests
             Dim Gauge = Edit("SG")
             Gauge.txtGaugeLabel.Text = "SGNEW01"
             Gauge.txtGageTimeOut.Text = "9"
+            ' An offset of ten millimetres or more still goes out in the command's four digits.
+            Gauge.txtOffset.Text = "12.5"
             Dismissing(Sub() Run(Gauge, "btnUpdate_Click_1"))
             RemoveHandler serialCOMDiscover.DataReceived, AddressOf Setup.DataReceivedHandler
             Dim Info = Reply("<@:L" & GageID & "06<INFO>").Split(ChrW(13))
             Assert.Equal("SGNEW01", Info(5))
             Assert.Equal("9", Info(13))
+            Assert.Equal("1250", Info(9))
+            Reply("<@:L" & GageID & "15<OFFSET,F,0000>")
         End Sub
 
         <Fact>
@@ -228,6 +232,16 @@ Namespace Wireless_Utility.Tests
             Gauge.rdoUnitInches.Checked = True
             Assert.Equal("0.9842", Gauge.txtOffset.Text)
             Assert.Equal("5", Gauge.txtSpan.Text)
+        End Sub
+
+        <Fact>
+        Public Sub E5_ProbeInchesConvertTheFields()
+            Dim Gauge = Edit("200")
+            Gauge.txtProbeOffset.Text = "25.4"
+            Gauge.rdoProbeUnitInches.Checked = True
+            Assert.Equal("1", Gauge.txtProbeOffset.Text)
+            Gauge.rdoProbeUnitMM.Checked = True
+            Assert.Equal("25.4", Gauge.txtProbeOffset.Text)
         End Sub
 
         <Fact>
