@@ -272,8 +272,8 @@ Partial Public Class FrmEditGauges
                     PicOK.Visible = True
                     Application.DoEvents()
 
-                    'Make sure we get all the data back correctly. if not the length will be 20 or less
-                    If _BLEAppArrayMessageINFO.Length > 20 Then
+                    'Make sure we get all the data back correctly.
+                    If _BLEAppArrayMessageINFO.Length > 31 OrElse (_BLEAppArrayMessageINFO.Length > 24 AndAlso _BLEAppArrayMessageINFO(1) = "4.9") Then
 
                         For Each s In _BLEAppArrayMessageINFO
                             ' The labels use fixed indexes, not s. Every matching line writes the
@@ -513,8 +513,8 @@ Partial Public Class FrmEditGauges
                     PicOK.Visible = True
                     Application.DoEvents()
 
-                    'Make sure we get all the data back correctly. if not the length will be 20 or less
-                    If _BLEAppArrayMessageINFO.Length > 20 Then
+                    'Make sure we get all the data back correctly.
+                    If _BLEAppArrayMessageINFO.Length > 31 OrElse (_BLEAppArrayMessageINFO.Length > 24 AndAlso _BLEAppArrayMessageINFO(1) = "4.9") Then
 
                         For Each s In _BLEAppArrayMessageINFO
                             If serialCOM1isAlive = s.Contains("G-FORCE") Then
@@ -710,7 +710,7 @@ Partial Public Class FrmEditGauges
 
         Catch ex As Exception
             ' Any failure from the port or from the field indexing above lands here, including a
-            ' short field 12 or a reply with 21 to 25 lines. Controls set before the failure keep
+            ' short field 12. Controls set before the failure keep
             ' their new values.
             Me.Cursor = Cursors.Default
             pnlEditBottom.BackColor = Color.Tomato
