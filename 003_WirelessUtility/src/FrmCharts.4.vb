@@ -57,8 +57,7 @@ Partial Public Class FrmCharts
                 ' back the download button.
                 If _BLEAppArrayMessageCHARTDataD.Count = 352 Then
                     ' Veldata holds only the latest curve, and the force download clears it too.
-                    ' It must be assigned before this runs, or Clear throws into the empty
-                    ' handler.
+                    ' It must be assigned before this runs, or Clear throws into the handler.
                     Veldata.Clear()
                     Cursor = Cursors.WaitCursor
 
@@ -71,6 +70,7 @@ Partial Public Class FrmCharts
                             xx = xx + 1
                         Next
 
+                        Chart2.Series(0).Points.Clear()
                         ' populate the array and plot the datapoints
                         For b = 0 To tempArray.Length - 3
                             ' The index b is the X value, so the 350 readings sit at X 0 to 349.
@@ -78,11 +78,9 @@ Partial Public Class FrmCharts
 
                             x = b
                             ' Each reading is converted from text to Double here. A non-numeric
-                            ' line throws, and the empty handler ends the method with the chart
-                            ' partly filled.
+                            ' line throws, and the handler clears the chart and shows the error.
                             y = tempArray(b)
 
-                            ' Points are appended; the series is not cleared in this method.
                             Chart2.Series(0).Points.AddXY(x, y)
 
                         Next
@@ -163,6 +161,7 @@ Partial Public Class FrmCharts
                             xx = xx + 1
                         Next
 
+                        Chart2.Series(0).Points.Clear()
                         ' populate the array and plot the datapoints
                         For b = 0 To tempArray.Length - 3
                             Veldata.Add(tempArray(b))
@@ -209,7 +208,10 @@ Partial Public Class FrmCharts
 
             End If
         Catch ex As Exception
-
+            Chart2.Series(0).Points.Clear()
+            UserControl12.Visible = False
+            Cursor = Cursors.Default
+            MsgBox(ex.Message)
         End Try
 
     End Sub
@@ -263,6 +265,7 @@ Partial Public Class FrmCharts
                             xx = xx + 1
                         Next
 
+                        Chart3.Series(0).Points.Clear()
                         ' populate the array and plot the datapoints
                         For b = 0 To tempArray.Length - 3
                             Veldata.Add(tempArray(b))
@@ -342,6 +345,7 @@ Partial Public Class FrmCharts
                             xx = xx + 1
                         Next
 
+                        Chart3.Series(0).Points.Clear()
                         ' populate the array and plot the datapoints
                         For b = 0 To tempArray.Length - 3
                             Veldata.Add(tempArray(b))
@@ -385,7 +389,10 @@ Partial Public Class FrmCharts
                 End If
             End If
         Catch ex As Exception
-
+            Chart3.Series(0).Points.Clear()
+            UserControl13.Visible = False
+            Cursor = Cursors.Default
+            MsgBox(ex.Message)
         End Try
 
     End Sub
