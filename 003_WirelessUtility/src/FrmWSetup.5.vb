@@ -87,12 +87,14 @@ Partial Public Class FrmWSetup
                             ' 30 passes of 1 second give the roughly 30 seconds promised in the
                             ' prompt. DoEvents keeps the form repainting while the UI thread
                             ' sleeps.
+                            Me.Enabled = False
                             Do
                                 System.Threading.Thread.Sleep(1000)
                                 Application.DoEvents()
                                 value += 1
                                 count += 1
                             Loop Until count = 30
+                            Me.Enabled = True
                             Me.Cursor = Cursors.Arrow
 
                             'Clear all COM Port Data
@@ -346,7 +348,8 @@ Partial Public Class FrmWSetup
                             Me.Select_GageInGrid = False
                         Else
                             ' Up to 11 more attempts, at least 500 ms each. If none gives more
-                            ' than 15 lines, no edit screen opens and the port stays open.
+                            ' than 15 lines, no edit screen opens and the operator is asked to place
+                            ' the gauge in setup mode.
                             Dim cntr As Integer = 0
                             Do
                                 Me.INFOCommandSent = False
@@ -372,6 +375,13 @@ Partial Public Class FrmWSetup
                                 cntr += 1
                                 'Just exit after a few attempts
                             Loop Until cntr > 10
+                            If wirelessArray.Length <= 15 Then
+                                Edit_Mode_Active = False
+                                Grid_Selected = False
+                                Select_GageInGrid = False
+                                MessageBox.Show("Please place the EVDARIA Wireless Gauge in Setup Mode: Hold Button untill LED light flashes",
+                                "EVDARIA Wireless -Setup Mode Notice")
+                            End If
 
                         End If
                     End If
@@ -420,12 +430,14 @@ Partial Public Class FrmWSetup
                             value += 10
                             ' A gauge already in setup mode skips the 30 second wait.
                             If WirelessGaugeAlreadyInSetupMode = False Then
+                                Me.Enabled = False
                                 Do
                                     System.Threading.Thread.Sleep(1000)
                                     Application.DoEvents()
                                     value += 1
                                     count += 1
                                 Loop Until count = 30
+                                Me.Enabled = True
                             End If
                             Me.Cursor = Cursors.Arrow
 
