@@ -16,7 +16,7 @@ namespace Infragistics.Win.AppStyling.RunTime
 
         #region AssemblyPrefix
 
-        private const string AssemblyPrefix = "Fensarix";
+        private const string AssemblyPrefix = "Infragistics4";
 
         #endregion AssemblyPrefix
 
