@@ -175,9 +175,9 @@ Partial Public Class FrmEditGauges
                 serialCOMDiscover.Write("<user," & userindex & "," & intindex & "," & Dittoindex & ">")
                     Threading.Thread.Sleep(1000)
                     strDataCOM1 = serialCOMDiscover.ReadExisting
-                    ' Chr(6) is the ASCII ACK character. A reply holding it anywhere counts as
+                    ' vbAck is the ASCII ACK character. A reply holding it anywhere counts as
                     ' success.
-                    If strDataCOM1.Contains(Chr(6)) Then
+                    If strDataCOM1.Contains(vbAck) Then
                         lblGaugeEditScreenPageStatusText.Text = "G-Force Username Defaults Updated.............."
                     pnlEditBottom.BackColor = Color.LightGreen
                     PicOK.Image = My.Resources.icons8_ok_40
@@ -271,7 +271,7 @@ Partial Public Class FrmEditGauges
                     Threading.Thread.Sleep(1000)
                     strDataCOM1 = serialCOMDiscover.ReadExisting
                     ' A reply without ACK ends the upload, and later rows are not sent.
-                    If strDataCOM1.Contains(Chr(6)) Then
+                    If strDataCOM1.Contains(vbAck) Then
                         lblGaugeEditScreenPageStatusText.Text = "G-Force Username Defaults Updated.............."
                         pnlEditBottom.BackColor = Color.LightGreen
                         PicOK.Image = My.Resources.icons8_ok_40

@@ -3,7 +3,7 @@ Partial Public Class FrmEditGauges
 
     ''' <summary>
     ''' Sends "&lt;shift,name&gt;" for each row that has a name and a ticked box, then waits 1 s and
-    ''' reads the reply. Only one row may be ticked. Chr(6), the ASCII acknowledge, anywhere in the
+    ''' reads the reply. Only one row may be ticked. vbAck, the ASCII acknowledge, anywhere in the
     ''' reply counts as success. An empty reply is neither success nor failure, and the loop goes
     ''' on. The wait runs for every row, ticked or not, so a 3-row grid takes about 3 s.
     ''' </summary>
@@ -34,7 +34,7 @@ Partial Public Class FrmEditGauges
                 System.Threading.Thread.Sleep(1000)
                 strDataCOM1 = serialCOMDiscover.ReadExisting
                 If Not strDataCOM1 = "" Then
-                    If strDataCOM1.Contains(Chr(6)) Then
+                    If strDataCOM1.Contains(vbAck) Then
                         lblGaugeEditScreenPageStatusText.Text = "G-Force Active Shift was Updated.............."
                         pnlEditBottom.BackColor = Color.LightGreen
                         PicOK.Image = My.Resources.icons8_ok_40
@@ -89,7 +89,7 @@ Partial Public Class FrmEditGauges
                 System.Threading.Thread.Sleep(1000)
                 strDataCOM1 = serialCOMDiscover.ReadExisting
                 If Not strDataCOM1 = "" Then
-                    If strDataCOM1.Contains(Chr(6)) Then
+                    If strDataCOM1.Contains(vbAck) Then
                         lblGaugeEditScreenPageStatusText.Text = "G-Force Active Line was Updated.............."
                         pnlEditBottom.BackColor = Color.LightGreen
                         PicOK.Image = My.Resources.icons8_ok_40
@@ -675,7 +675,7 @@ Partial Public Class FrmEditGauges
 
                 ' Success is the ASCII acknowledge character anywhere in the reply. An empty reply
                 ' counts as failure here, unlike in the shift and line uploads.
-                If strDataCOM1.Contains(Chr(6)) Then
+                If strDataCOM1.Contains(vbAck) Then
                     LstStatusWindow.Items.Add("End Of Line Command..- OK")
                     lblGaugeEditScreenPageStatusText.Text = "G-Force End Of Line Parameter were uploaded correctly.............."
                     pnlEditBottom.BackColor = Color.LightGreen
@@ -697,7 +697,7 @@ Partial Public Class FrmEditGauges
                 System.Threading.Thread.Sleep(4000)
                 strDataCOM1 = serialCOMDiscover.ReadExisting()
 
-                If strDataCOM1.Contains(Chr(6)) Then
+                If strDataCOM1.Contains(vbAck) Then
                     LstStatusWindow.Items.Add("End Of Line Command..- OK")
                     lblGaugeEditScreenPageStatusText.Text = "G-Force End Of Line Parameter were uploaded correctly.............."
                     pnlEditBottom.BackColor = Color.LightGreen

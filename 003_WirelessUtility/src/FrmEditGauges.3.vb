@@ -58,9 +58,9 @@ Partial Public Class FrmEditGauges
                 ' ReadExisting returns only the bytes that have already arrived. It does not wait
                 ' for more, so the Sleep above sets the whole reply window.
                 strDataCOM1 = serialCOMDiscover.ReadExisting()
-                ' Chr(6) is the ASCII ACK byte. Any reply that contains it counts as success,
+                ' vbAck is the ASCII ACK byte. Any reply that contains it counts as success,
                 ' wherever it appears and whatever other bytes come with it.
-                If strDataCOM1.Contains(Chr(6)) = True Then
+                If strDataCOM1.Contains(vbAck) = True Then
                     lblGaugeEditScreenPageStatusText.Text = "G-Force Time Out Parameter were uploaded correctly.............."
                     pnlEditBottom.BackColor = Color.LightGreen
                     PicOK.Image = My.Resources.icons8_ok_40
@@ -99,7 +99,7 @@ Partial Public Class FrmEditGauges
                 serialCOMDiscover.Write("<f_units," & text2 & ">")
                 Threading.Thread.Sleep(4000)
                 strDataCOM1 = serialCOMDiscover.ReadExisting()
-                If strDataCOM1.Contains(Chr(6)) = True Then
+                If strDataCOM1.Contains(vbAck) = True Then
                     lblGaugeEditScreenPageStatusText.Text = "G-Force Force Parameters were uploaded correctly.............."
                     pnlEditBottom.BackColor = Color.LightGreen
                     PicOK.Image = My.Resources.icons8_ok_40
@@ -130,7 +130,7 @@ Partial Public Class FrmEditGauges
                 serialCOMDiscover.Write("<v_units," & text & ">")
                 Threading.Thread.Sleep(4000)
                 strDataCOM1 = serialCOMDiscover.ReadExisting()
-                If strDataCOM1.Contains(Chr(6)) = True Then
+                If strDataCOM1.Contains(vbAck) = True Then
                     lblGaugeEditScreenPageStatusText.Text = "G-Force Velocity Parameters were uploaded correctly.............."
                     pnlEditBottom.BackColor = Color.LightGreen
                     PicOK.Image = My.Resources.icons8_ok_40
@@ -163,7 +163,7 @@ Partial Public Class FrmEditGauges
                 serialCOMDiscover.Write("<parameter," & ParameterText & ">")
                 Threading.Thread.Sleep(4000)
                 strDataCOM1 = serialCOMDiscover.ReadExisting()
-                If strDataCOM1.Contains(Chr(6)) = True Then
+                If strDataCOM1.Contains(vbAck) = True Then
                     lblGaugeEditScreenPageStatusText.Text = "G-Force parameters were uploaded correctly.............."
                     pnlEditBottom.BackColor = Color.LightGreen
                     PicOK.Image = My.Resources.icons8_ok_40
@@ -194,7 +194,7 @@ Partial Public Class FrmEditGauges
                 serialCOMDiscover.Write("<display," & VelocityFlag & ">")
                 Threading.Thread.Sleep(4000)
                 strDataCOM1 = serialCOMDiscover.ReadExisting()
-                If strDataCOM1.Contains(Chr(6)) = True Then
+                If strDataCOM1.Contains(vbAck) = True Then
                     lblGaugeEditScreenPageStatusText.Text = "G-Force Velocity Display parameters were uploaded correctly."
                     pnlEditBottom.BackColor = Color.LightGreen
                     PicOK.Image = My.Resources.icons8_ok_40
@@ -222,7 +222,7 @@ Partial Public Class FrmEditGauges
                 serialCOMDiscover.Write("<send," + otherflag + ">")
                 Threading.Thread.Sleep(4000)
                 strDataCOM1 = serialCOMDiscover.ReadExisting()
-                If strDataCOM1.Contains(Chr(6)) = True Then
+                If strDataCOM1.Contains(vbAck) = True Then
                     lblGaugeEditScreenPageStatusText.Text = "G-Force Velocity Send parameters were uploaded correctly."
                     pnlEditBottom.BackColor = Color.LightGreen
                     PicOK.Image = My.Resources.icons8_ok_40
@@ -250,7 +250,7 @@ Partial Public Class FrmEditGauges
                 serialCOMDiscover.Write("<display," + ForceFlag + ">")
                 Threading.Thread.Sleep(4000)
                 strDataCOM1 = serialCOMDiscover.ReadExisting()
-                If strDataCOM1.Contains(Chr(6)) = True Then
+                If strDataCOM1.Contains(vbAck) = True Then
                     lblGaugeEditScreenPageStatusText.Text = "G-Force Force Display parameters were uploaded correctly."
                     pnlEditBottom.BackColor = Color.LightGreen
                     PicOK.Image = My.Resources.icons8_ok_40
@@ -275,7 +275,7 @@ Partial Public Class FrmEditGauges
                 serialCOMDiscover.Write("<send," + otherflag2 + ">")
                 Threading.Thread.Sleep(4000)
                 strDataCOM1 = serialCOMDiscover.ReadExisting()
-                If strDataCOM1.Contains(Chr(6)) = True Then
+                If strDataCOM1.Contains(vbAck) = True Then
                     lblGaugeEditScreenPageStatusText.Text = "G-Force Force Send parameters were uploaded correctly."
                     pnlEditBottom.BackColor = Color.LightGreen
                     PicOK.Image = My.Resources.icons8_ok_40
@@ -301,7 +301,7 @@ Partial Public Class FrmEditGauges
                 serialCOMDiscover.Write("<display," + WorkFlag + ">")
                 Threading.Thread.Sleep(4000)
                 strDataCOM1 = serialCOMDiscover.ReadExisting()
-                If strDataCOM1.Contains(Chr(6)) = True Then
+                If strDataCOM1.Contains(vbAck) = True Then
                     lblGaugeEditScreenPageStatusText.Text = "G-Force Work Display parameters were uploaded correctly."
                     pnlEditBottom.BackColor = Color.LightGreen
                     PicOK.Image = My.Resources.icons8_ok_40
@@ -326,7 +326,7 @@ Partial Public Class FrmEditGauges
                 serialCOMDiscover.Write("<send," + WorkSendFlag + ">")
                 Threading.Thread.Sleep(4000)
                 strDataCOM1 = serialCOMDiscover.ReadExisting()
-                If strDataCOM1.Contains(Chr(6)) = True Then
+                If strDataCOM1.Contains(vbAck) = True Then
                     lblGaugeEditScreenPageStatusText.Text = "G-Force Work Send parameters were uploaded correctly."
                     pnlEditBottom.BackColor = Color.LightGreen
                     PicOK.Image = My.Resources.icons8_ok_40
@@ -360,7 +360,7 @@ Partial Public Class FrmEditGauges
                 serialCOMDiscover.Write("<desc," & DescriptionONOFF & ">")
                 Threading.Thread.Sleep(4000)
                 strDataCOM1 = serialCOMDiscover.ReadExisting()
-                If strDataCOM1.Contains(Chr(6)) = True Then
+                If strDataCOM1.Contains(vbAck) = True Then
                     lblGaugeEditScreenPageStatusText.Text = "G-Force Description parameter were uploaded correctly.............."
                     pnlEditBottom.BackColor = Color.LightGreen
                     PicOK.Image = My.Resources.icons8_ok_40
@@ -392,7 +392,7 @@ Partial Public Class FrmEditGauges
                 serialCOMDiscover.Write("<work_label," & WorkLabel & ">")
                 Threading.Thread.Sleep(4000)
                 strDataCOM1 = serialCOMDiscover.ReadExisting()
-                If strDataCOM1.Contains(Chr(6)) = True Then
+                If strDataCOM1.Contains(vbAck) = True Then
                     lblGaugeEditScreenPageStatusText.Text = "G-Force Work Label were uploaded correctly.............."
                     pnlEditBottom.BackColor = Color.LightGreen
                     PicOK.Image = My.Resources.icons8_ok_40
@@ -435,7 +435,7 @@ Partial Public Class FrmEditGauges
             ' reply from the gauge will fail this step.
             Threading.Thread.Sleep(2000)
             strDataCOM1 = serialCOMDiscover.ReadExisting()
-            If strDataCOM1.Contains(Chr(6)) = True Then
+            If strDataCOM1.Contains(vbAck) = True Then
                 lblGaugeEditScreenPageStatusText.Text = "G-Force Time Out Parameter were uploaded correctly.............."
                 pnlEditBottom.BackColor = Color.LightGreen
                 PicOK.Image = My.Resources.icons8_ok_40
@@ -466,7 +466,7 @@ Partial Public Class FrmEditGauges
             serialCOMDiscover.Write("<f_units," & text2 & ">")
             Threading.Thread.Sleep(2000)
             strDataCOM1 = serialCOMDiscover.ReadExisting()
-            If strDataCOM1.Contains(Chr(6)) = True Then
+            If strDataCOM1.Contains(vbAck) = True Then
                 lblGaugeEditScreenPageStatusText.Text = "G-Force Force Parameters were uploaded correctly.............."
                 pnlEditBottom.BackColor = Color.LightGreen
                 PicOK.Image = My.Resources.icons8_ok_40
@@ -496,7 +496,7 @@ Partial Public Class FrmEditGauges
             serialCOMDiscover.Write("<v_units," & text & ">")
             Threading.Thread.Sleep(2000)
             strDataCOM1 = serialCOMDiscover.ReadExisting()
-            If strDataCOM1.Contains(Chr(6)) = True Then
+            If strDataCOM1.Contains(vbAck) = True Then
                 lblGaugeEditScreenPageStatusText.Text = "G-Force Velocity Parameters were uploaded correctly.............."
                 pnlEditBottom.BackColor = Color.LightGreen
                 PicOK.Image = My.Resources.icons8_ok_40
@@ -529,7 +529,7 @@ Partial Public Class FrmEditGauges
             serialCOMDiscover.Write("<parameter," & ParameterText & ">")
             Threading.Thread.Sleep(2000)
             strDataCOM1 = serialCOMDiscover.ReadExisting()
-            If strDataCOM1.Contains(Chr(6)) = True Then
+            If strDataCOM1.Contains(vbAck) = True Then
                 lblGaugeEditScreenPageStatusText.Text = "G-Force parameters were uploaded correctly.............."
                 pnlEditBottom.BackColor = Color.LightGreen
                 PicOK.Image = My.Resources.icons8_ok_40
@@ -560,7 +560,7 @@ Partial Public Class FrmEditGauges
             ' force display and send frames allow 2000 ms.
             Threading.Thread.Sleep(1000)
             strDataCOM1 = serialCOMDiscover.ReadExisting()
-            If strDataCOM1.Contains(Chr(6)) = True Then
+            If strDataCOM1.Contains(vbAck) = True Then
                 lblGaugeEditScreenPageStatusText.Text = "G-Force Velocity Display parameters were uploaded correctly."
                 pnlEditBottom.BackColor = Color.LightGreen
                 PicOK.Image = My.Resources.icons8_ok_40
@@ -585,7 +585,7 @@ Partial Public Class FrmEditGauges
             serialCOMDiscover.Write("<send," + otherflag + ">")
             Threading.Thread.Sleep(1000)
             strDataCOM1 = serialCOMDiscover.ReadExisting()
-            If strDataCOM1.Contains(Chr(6)) = True Then
+            If strDataCOM1.Contains(vbAck) = True Then
                 lblGaugeEditScreenPageStatusText.Text = "G-Force Velocity Send parameters were uploaded correctly."
                 pnlEditBottom.BackColor = Color.LightGreen
                 PicOK.Image = My.Resources.icons8_ok_40
@@ -611,7 +611,7 @@ Partial Public Class FrmEditGauges
             serialCOMDiscover.Write("<display," + ForceFlag + ">")
             Threading.Thread.Sleep(2000)
             strDataCOM1 = serialCOMDiscover.ReadExisting()
-            If strDataCOM1.Contains(Chr(6)) = True Then
+            If strDataCOM1.Contains(vbAck) = True Then
                 lblGaugeEditScreenPageStatusText.Text = "G-Force Force Display parameters were uploaded correctly."
                 pnlEditBottom.BackColor = Color.LightGreen
                 PicOK.Image = My.Resources.icons8_ok_40
@@ -636,7 +636,7 @@ Partial Public Class FrmEditGauges
             serialCOMDiscover.Write("<send," + otherflag2 + ">")
             Threading.Thread.Sleep(2000)
             strDataCOM1 = serialCOMDiscover.ReadExisting()
-            If strDataCOM1.Contains(Chr(6)) = True Then
+            If strDataCOM1.Contains(vbAck) = True Then
                 lblGaugeEditScreenPageStatusText.Text = "G-Force Force Send parameters were uploaded correctly."
                 pnlEditBottom.BackColor = Color.LightGreen
                 PicOK.Image = My.Resources.icons8_ok_40
@@ -662,7 +662,7 @@ Partial Public Class FrmEditGauges
             serialCOMDiscover.Write("<display," + WorkFlag + ">")
             Threading.Thread.Sleep(1000)
             strDataCOM1 = serialCOMDiscover.ReadExisting()
-            If strDataCOM1.Contains(Chr(6)) = True Then
+            If strDataCOM1.Contains(vbAck) = True Then
                 lblGaugeEditScreenPageStatusText.Text = "G-Force Work Display parameters were uploaded correctly."
                 pnlEditBottom.BackColor = Color.LightGreen
                 PicOK.Image = My.Resources.icons8_ok_40
@@ -687,7 +687,7 @@ Partial Public Class FrmEditGauges
             serialCOMDiscover.Write("<send," + WorkSendFlag + ">")
             Threading.Thread.Sleep(1000)
             strDataCOM1 = serialCOMDiscover.ReadExisting()
-            If strDataCOM1.Contains(Chr(6)) = True Then
+            If strDataCOM1.Contains(vbAck) = True Then
                 lblGaugeEditScreenPageStatusText.Text = "G-Force Work Send parameters were uploaded correctly."
                 pnlEditBottom.BackColor = Color.LightGreen
                 PicOK.Image = My.Resources.icons8_ok_40
@@ -717,7 +717,7 @@ Partial Public Class FrmEditGauges
             serialCOMDiscover.Write("<desc," & DescriptionONOFF & ">")
             Threading.Thread.Sleep(2000)
             strDataCOM1 = serialCOMDiscover.ReadExisting()
-            If strDataCOM1.Contains(Chr(6)) = True Then
+            If strDataCOM1.Contains(vbAck) = True Then
                 lblGaugeEditScreenPageStatusText.Text = "G-Force Description parameter were uploaded correctly.............."
                 pnlEditBottom.BackColor = Color.LightGreen
                 PicOK.Image = My.Resources.icons8_ok_40
@@ -749,7 +749,7 @@ Partial Public Class FrmEditGauges
             ' the connected path.
             Threading.Thread.Sleep(4000)
             strDataCOM1 = serialCOMDiscover.ReadExisting()
-            If strDataCOM1.Contains(Chr(6)) = True Then
+            If strDataCOM1.Contains(vbAck) = True Then
                 lblGaugeEditScreenPageStatusText.Text = "G-Force Work Label were uploaded correctly.............."
                 pnlEditBottom.BackColor = Color.LightGreen
                 PicOK.Image = My.Resources.icons8_ok_40

@@ -50,9 +50,9 @@ Partial Public Class FrmEditGauges
                 Thread.Sleep(4000)
                 strDataCOM1 = serialCOMDiscover.ReadExisting()
 
-                ' Chr(6) is the ASCII ACK byte. Its presence anywhere in what was read counts as
+                ' vbAck is the ASCII ACK byte. Its presence anywhere in what was read counts as
                 ' acceptance, and the rest of the reply is not checked.
-                If strDataCOM1.Contains(Chr(6)) Then
+                If strDataCOM1.Contains(vbAck) Then
                     lblGaugeEditScreenPageStatusText.Text = "G-Force Default Parameters uploaded correctly."
                     pnlEditBottom.BackColor = Color.LightGreen
                     PicOK.Image = My.Resources.icons8_ok_40
@@ -366,7 +366,7 @@ Partial Public Class FrmEditGauges
                         Thread.Sleep(4000)
 
                         strDataCOM1 = serialCOMDiscover.ReadExisting()
-                        If strDataCOM1.Contains(Chr(6)) Then
+                        If strDataCOM1.Contains(vbAck) Then
 
                             lblGaugeEditScreenPageStatusText.Text = "G-Force Force Angle Parameter were uploaded correctly.............."
                             pnlEditBottom.BackColor = Color.LightGreen
@@ -402,7 +402,7 @@ Partial Public Class FrmEditGauges
                         Thread.Sleep(4000)
 
                         strDataCOM1 = serialCOMDiscover.ReadExisting()
-                        If strDataCOM1.Contains(Chr(6)) Then
+                        If strDataCOM1.Contains(vbAck) Then
 
                             lblGaugeEditScreenPageStatusText.Text = "G-Force Force Angle Parameter were uploaded correctly.............."
                             pnlEditBottom.BackColor = Color.LightGreen
@@ -493,7 +493,7 @@ Partial Public Class FrmEditGauges
                 Thread.Sleep(1000)
                 strDataCOM1 = serialCOMDiscover.ReadExisting()
 
-                If strDataCOM1.Contains(Chr(6)) Then
+                If strDataCOM1.Contains(vbAck) Then
                     lblGaugeEditScreenPageStatusText.Text = "G-Force Default Parameters where uploaded correctly."
                     pnlEditBottom.BackColor = Color.LightGreen
                     PicOK.Image = My.Resources.icons8_ok_40
@@ -815,7 +815,7 @@ Partial Public Class FrmEditGauges
                         Thread.Sleep(4000)
 
                         strDataCOM1 = serialCOMDiscover.ReadExisting()
-                        If strDataCOM1.Contains(Chr(6)) Then
+                        If strDataCOM1.Contains(vbAck) Then
                             lblGaugeEditScreenPageStatusText.Text = "G-Force Force Angle Parameter were uploaded correctly.............."
                             pnlEditBottom.BackColor = Color.LightGreen
                             PicOK.Image = My.Resources.icons8_ok_40

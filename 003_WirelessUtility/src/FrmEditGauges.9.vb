@@ -112,10 +112,10 @@ Partial Public Class FrmEditGauges
                 System.Threading.Thread.Sleep(4000)
                 strDataCOM1 = serialCOMDiscover.ReadExisting
 
-                ' Chr(6) is the ASCII ACK control character. The test passes if an ACK appears
+                ' vbAck is the ASCII ACK control character. The test passes if an ACK appears
                 ' anywhere in what was read. No other byte of the reply is checked, so any reply
                 ' that contains an ACK counts as success for this command.
-                If strDataCOM1.Contains("" + Chr(6) + "") Then
+                If strDataCOM1.Contains(vbAck) Then
                     LstStatusWindow.Items.Add("TimeOut Command.. - OK")
                     lblGaugeEditScreenPageStatusText.Text = "G-Force Time Out Parameter were uploaded correctly.............."
                     pnlEditBottom.BackColor = Color.LightGreen
@@ -131,7 +131,7 @@ Partial Public Class FrmEditGauges
                     serialCOMDiscover.Write("<timeout," + cboTimeout.Text + ">")
                     System.Threading.Thread.Sleep(4000)
                     strDataCOM1 = serialCOMDiscover.ReadExisting
-                    If strDataCOM1.Contains("" + Chr(6) + "") Then
+                    If strDataCOM1.Contains(vbAck) Then
                         lblGaugeEditScreenPageStatusText.Text = "G-Force Time Out Parameter were uploaded correctly.............."
                         pnlEditBottom.BackColor = Color.LightGreen
                         PicOK.Image = My.Resources.icons8_ok_40
@@ -177,7 +177,7 @@ Partial Public Class FrmEditGauges
 
                 strDataCOM1 = serialCOMDiscover.ReadExisting
 
-                If strDataCOM1.Contains("" + Chr(6) + "") Then
+                If strDataCOM1.Contains(vbAck) Then
                     lblGaugeEditScreenPageStatusText.Text = "G-Force Force Parameters were uploaded correctly.............."
                     pnlEditBottom.BackColor = Color.LightGreen
                     PicOK.Image = My.Resources.icons8_ok_40
@@ -190,7 +190,7 @@ Partial Public Class FrmEditGauges
                     serialCOMDiscover.Write("<f_units," + ForceUnit + ">")
                     System.Threading.Thread.Sleep(4000)
                     strDataCOM1 = serialCOMDiscover.ReadExisting
-                    If strDataCOM1.Contains("" + Chr(6) + "") Then
+                    If strDataCOM1.Contains(vbAck) Then
                         lblGaugeEditScreenPageStatusText.Text = "G-Force Force Parameters were uploaded correctly.............."
                         pnlEditBottom.BackColor = Color.LightGreen
                         PicOK.Image = My.Resources.icons8_ok_40
@@ -226,7 +226,7 @@ Partial Public Class FrmEditGauges
                 serialCOMDiscover.Write("<v_units," + VelocityUNit + ">")
                 System.Threading.Thread.Sleep(4000)
                 strDataCOM1 = serialCOMDiscover.ReadExisting
-                If strDataCOM1.Contains("" + Chr(6) + "") Then
+                If strDataCOM1.Contains(vbAck) Then
                     lblGaugeEditScreenPageStatusText.Text = "G-Force Velocity Parameters were uploaded correctly.............."
                     pnlEditBottom.BackColor = Color.LightGreen
                     PicOK.Image = My.Resources.icons8_ok_40
@@ -239,7 +239,7 @@ Partial Public Class FrmEditGauges
                     serialCOMDiscover.Write("<v_units," + VelocityUNit + ">")
                     System.Threading.Thread.Sleep(4000)
                     strDataCOM1 = serialCOMDiscover.ReadExisting
-                    If strDataCOM1.Contains("" + Chr(6) + "") Then
+                    If strDataCOM1.Contains(vbAck) Then
                         lblGaugeEditScreenPageStatusText.Text = "G-Force Velocity Parameters were uploaded correctly.............."
                         pnlEditBottom.BackColor = Color.LightGreen
                         PicOK.Image = My.Resources.icons8_ok_40
@@ -281,7 +281,7 @@ Partial Public Class FrmEditGauges
                 serialCOMDiscover.Write("<parameter," + Parameters + ">")
                 System.Threading.Thread.Sleep(4000)
                 strDataCOM1 = serialCOMDiscover.ReadExisting
-                If strDataCOM1.Contains("" + Chr(6) + "") Then
+                If strDataCOM1.Contains(vbAck) Then
 
                     lblGaugeEditScreenPageStatusText.Text = "G-Force parameters were uploaded correctly.............."
                     pnlEditBottom.BackColor = Color.LightGreen
@@ -295,7 +295,7 @@ Partial Public Class FrmEditGauges
                     serialCOMDiscover.Write("<parameter," + Parameters + ">")
                     System.Threading.Thread.Sleep(4000)
                     strDataCOM1 = serialCOMDiscover.ReadExisting
-                    If strDataCOM1.Contains("" + Chr(6) + "") Then
+                    If strDataCOM1.Contains(vbAck) Then
 
                         lblGaugeEditScreenPageStatusText.Text = "G-Force parameters were uploaded correctly.............."
                         pnlEditBottom.BackColor = Color.LightGreen
@@ -329,7 +329,7 @@ Partial Public Class FrmEditGauges
                 serialCOMDiscover.Write("<desc," + DescriptionONOFF + ">")
                 System.Threading.Thread.Sleep(4000)
                 strDataCOM1 = serialCOMDiscover.ReadExisting
-                If strDataCOM1.Contains("" + Chr(6) + "") Then
+                If strDataCOM1.Contains(vbAck) Then
                     lblGaugeEditScreenPageStatusText.Text = "G-Force Description parameter were uploaded correctly.............."
                     pnlEditBottom.BackColor = Color.LightGreen
                     PicOK.Image = My.Resources.icons8_ok_40
@@ -341,7 +341,7 @@ Partial Public Class FrmEditGauges
                     serialCOMDiscover.Write("<desc," + DescriptionONOFF + ">")
                     System.Threading.Thread.Sleep(4000)
                     strDataCOM1 = serialCOMDiscover.ReadExisting
-                    If strDataCOM1.Contains("" + Chr(6) + "") Then
+                    If strDataCOM1.Contains(vbAck) Then
                         lblGaugeEditScreenPageStatusText.Text = "G-Force Description parameter were uploaded correctly.............."
                         pnlEditBottom.BackColor = Color.LightGreen
                         PicOK.Image = My.Resources.icons8_ok_40
@@ -384,7 +384,7 @@ Partial Public Class FrmEditGauges
                 If chkDescriptionONOFF.Checked = False Then lblGaugeEditScreenPageStatusText.Text = "G-Force Gauge description is not active.............."
                 System.Threading.Thread.Sleep(4000)
                 strDataCOM1 = serialCOMDiscover.ReadExisting
-                If strDataCOM1.Contains("" + Chr(6) + "") Then
+                If strDataCOM1.Contains(vbAck) Then
                     pnlEditBottom.BackColor = Color.LightGreen
                     PicOK.Image = My.Resources.icons8_ok_40
                     PicOK.Visible = True
@@ -396,7 +396,7 @@ Partial Public Class FrmEditGauges
                     If chkDescriptionONOFF.Checked = False Then lblGaugeEditScreenPageStatusText.Text = "G-Force Gauge description is not active.............."
                     System.Threading.Thread.Sleep(4000)
                     strDataCOM1 = serialCOMDiscover.ReadExisting
-                    If strDataCOM1.Contains("" + Chr(6) + "") Then
+                    If strDataCOM1.Contains(vbAck) Then
                         pnlEditBottom.BackColor = Color.LightGreen
                         PicOK.Image = My.Resources.icons8_ok_40
                         PicOK.Visible = True
@@ -445,7 +445,7 @@ Partial Public Class FrmEditGauges
                     System.Threading.Thread.Sleep(4000)
                     strDataCOM1 = serialCOMDiscover.ReadExisting
 
-                    If strDataCOM1.Contains("" + Chr(6) + "") Then
+                    If strDataCOM1.Contains(vbAck) Then
                         lblGaugeEditScreenPageStatusText.Text = "G-Force Gauge Mode were uploaded correctly.............."
                         pnlEditBottom.BackColor = Color.LightGreen
                         PicOK.Image = My.Resources.icons8_ok_40
@@ -456,7 +456,7 @@ Partial Public Class FrmEditGauges
                         serialCOMDiscover.Write("<mode," + Mode + ">")
                         System.Threading.Thread.Sleep(4000)
                         strDataCOM1 = serialCOMDiscover.ReadExisting
-                        If strDataCOM1.Contains("" + Chr(6) + "") Then
+                        If strDataCOM1.Contains(vbAck) Then
                             lblGaugeEditScreenPageStatusText.Text = "G-Force Gauge Mode were uploaded correctly.............."
                             pnlEditBottom.BackColor = Color.LightGreen
                             PicOK.Image = My.Resources.icons8_ok_40
@@ -496,7 +496,7 @@ Partial Public Class FrmEditGauges
                     serialCOMDiscover.Write("<work_label," + WorkLabel + ">")
                     System.Threading.Thread.Sleep(4000)
                     strDataCOM1 = serialCOMDiscover.ReadExisting
-                    If strDataCOM1.Contains("" + Chr(6) + "") Then
+                    If strDataCOM1.Contains(vbAck) Then
                         lblGaugeEditScreenPageStatusText.Text = "G-Force Work Label were uploaded correctly.............."
                         pnlEditBottom.BackColor = Color.LightGreen
                         PicOK.Image = My.Resources.icons8_ok_40
@@ -508,7 +508,7 @@ Partial Public Class FrmEditGauges
                         serialCOMDiscover.Write("<work_label," + WorkLabel + ">")
                         System.Threading.Thread.Sleep(4000)
                         strDataCOM1 = serialCOMDiscover.ReadExisting
-                        If strDataCOM1.Contains("" + Chr(6) + "") Then
+                        If strDataCOM1.Contains(vbAck) Then
                             lblGaugeEditScreenPageStatusText.Text = "G-Force Work Label were uploaded correctly.............."
                             pnlEditBottom.BackColor = Color.LightGreen
                             PicOK.Image = My.Resources.icons8_ok_40
@@ -548,7 +548,7 @@ Partial Public Class FrmEditGauges
                     serialCOMDiscover.Write("<ack_req," + GaugeCOMsONOFF + ">")
                     System.Threading.Thread.Sleep(4000)
                     strDataCOM1 = serialCOMDiscover.ReadExisting
-                    If strDataCOM1.Contains("" + Chr(6) + "") Then
+                    If strDataCOM1.Contains(vbAck) Then
                         lblGaugeEditScreenPageStatusText.Text = "G-Force Gauge COMs were uploaded correctly.............."
                         pnlEditBottom.BackColor = Color.LightGreen
                         PicOK.Image = My.Resources.icons8_ok_40
@@ -559,7 +559,7 @@ Partial Public Class FrmEditGauges
                         serialCOMDiscover.Write("<ack_req," + GaugeCOMsONOFF + ">")
                         System.Threading.Thread.Sleep(4000)
                         strDataCOM1 = serialCOMDiscover.ReadExisting
-                        If strDataCOM1.Contains("" + Chr(6) + "") Then
+                        If strDataCOM1.Contains(vbAck) Then
                             lblGaugeEditScreenPageStatusText.Text = "G-Force Gauge COMs were uploaded correctly.............."
                             pnlEditBottom.BackColor = Color.LightGreen
                             PicOK.Image = My.Resources.icons8_ok_40
@@ -601,7 +601,7 @@ Partial Public Class FrmEditGauges
                     serialCOMDiscover.Write("<gid," + GaugeIDONOFF + ">")
                     System.Threading.Thread.Sleep(4000)
                     strDataCOM1 = serialCOMDiscover.ReadExisting
-                    If strDataCOM1.Contains("" + Chr(6) + "") Then
+                    If strDataCOM1.Contains(vbAck) Then
                         pnlEditBottom.BackColor = Color.LightGreen
                         PicOK.Image = My.Resources.icons8_ok_40
                         PicOK.Visible = True
@@ -611,7 +611,7 @@ Partial Public Class FrmEditGauges
                         serialCOMDiscover.Write("<gid," + GaugeIDONOFF + ">")
                         System.Threading.Thread.Sleep(4000)
                         strDataCOM1 = serialCOMDiscover.ReadExisting
-                        If strDataCOM1.Contains("" + Chr(6) + "") Then
+                        If strDataCOM1.Contains(vbAck) Then
                             pnlEditBottom.BackColor = Color.LightGreen
                             PicOK.Image = My.Resources.icons8_ok_40
                             PicOK.Visible = True
@@ -647,7 +647,7 @@ Partial Public Class FrmEditGauges
                 serialCOMDiscover.Write("<vel_only," + Velocity_Only + ">")
                 System.Threading.Thread.Sleep(4000)
                 strDataCOM1 = serialCOMDiscover.ReadExisting
-                If strDataCOM1.Contains("" + Chr(6) + "") Then
+                If strDataCOM1.Contains(vbAck) Then
                     lblGaugeEditScreenPageStatusText.Text = "G-Force Velocity Only was uploaded correctly.............."
                     pnlEditBottom.BackColor = Color.LightGreen
                     PicOK.Image = My.Resources.icons8_ok_40
@@ -684,7 +684,7 @@ Partial Public Class FrmEditGauges
                     serialCOMDiscover.Write("<range," + GaugeRange.ToString(System.Globalization.CultureInfo.InvariantCulture) + ">")
                     System.Threading.Thread.Sleep(4000)
                     strDataCOM1 = serialCOMDiscover.ReadExisting
-                    If strDataCOM1.Contains("" + Chr(6) + "") Then
+                    If strDataCOM1.Contains(vbAck) Then
                         lblGaugeEditScreenPageStatusText.Text = "G-Force Range was uploaded correctly.............."
                         pnlEditBottom.BackColor = Color.LightGreen
                         PicOK.Image = My.Resources.icons8_ok_40
@@ -696,7 +696,7 @@ Partial Public Class FrmEditGauges
                         serialCOMDiscover.Write("<range," + GaugeRange.ToString(System.Globalization.CultureInfo.InvariantCulture) + ">")
                         System.Threading.Thread.Sleep(4000)
                         strDataCOM1 = serialCOMDiscover.ReadExisting
-                        If strDataCOM1.Contains("" + Chr(6) + "") Then
+                        If strDataCOM1.Contains(vbAck) Then
                             lblGaugeEditScreenPageStatusText.Text = "G-Force Range was uploaded correctly.............."
                             pnlEditBottom.BackColor = Color.LightGreen
                             PicOK.Image = My.Resources.icons8_ok_40
@@ -744,7 +744,7 @@ Partial Public Class FrmEditGauges
                 serialCOMDiscover.Write("<display," + Commarray3 + ">")
                 System.Threading.Thread.Sleep(4000)
                 strDataCOM1 = serialCOMDiscover.ReadExisting
-                If strDataCOM1.Contains("" + Chr(6) + "") Then
+                If strDataCOM1.Contains(vbAck) Then
 
                     lblGaugeEditScreenPageStatusText.Text = "G-Force Velocity Display parameters were uploaded correctly."
                     pnlEditBottom.BackColor = Color.LightGreen
@@ -756,7 +756,7 @@ Partial Public Class FrmEditGauges
                     serialCOMDiscover.Write("<display," + Commarray3 + ">")
                     System.Threading.Thread.Sleep(4000)
                     strDataCOM1 = serialCOMDiscover.ReadExisting
-                    If strDataCOM1.Contains("" + Chr(6) + "") Then
+                    If strDataCOM1.Contains(vbAck) Then
                         lblGaugeEditScreenPageStatusText.Text = "G-Force Velocity Display parameters were uploaded correctly."
                         pnlEditBottom.BackColor = Color.LightGreen
                         PicOK.Image = My.Resources.icons8_ok_40
@@ -786,7 +786,7 @@ Partial Public Class FrmEditGauges
 
                 System.Threading.Thread.Sleep(4000)
                 strDataCOM1 = serialCOMDiscover.ReadExisting
-                If strDataCOM1.Contains("" + Chr(6) + "") Then
+                If strDataCOM1.Contains(vbAck) Then
                     lblGaugeEditScreenPageStatusText.Text = "G-Force Velocity Send parameters were uploaded correctly."
                     pnlEditBottom.BackColor = Color.LightGreen
                     PicOK.Image = My.Resources.icons8_ok_40
@@ -797,7 +797,7 @@ Partial Public Class FrmEditGauges
                     serialCOMDiscover.Write("<send," + Commarray4 + ">")
                     System.Threading.Thread.Sleep(4000)
                     strDataCOM1 = serialCOMDiscover.ReadExisting
-                    If strDataCOM1.Contains("" + Chr(6) + "") Then
+                    If strDataCOM1.Contains(vbAck) Then
                         lblGaugeEditScreenPageStatusText.Text = "G-Force Velocity Send parameters were uploaded correctly."
                         pnlEditBottom.BackColor = Color.LightGreen
                         PicOK.Image = My.Resources.icons8_ok_40
@@ -825,7 +825,7 @@ Partial Public Class FrmEditGauges
                 serialCOMDiscover.Write("<display," + Commarray1 + ">")
                 System.Threading.Thread.Sleep(4000)
                 strDataCOM1 = serialCOMDiscover.ReadExisting
-                If strDataCOM1.Contains("" + Chr(6) + "") Then
+                If strDataCOM1.Contains(vbAck) Then
                     lblGaugeEditScreenPageStatusText.Text = "G-Force Force Display parameters were uploaded correctly."
                     pnlEditBottom.BackColor = Color.LightGreen
                     PicOK.Image = My.Resources.icons8_ok_40
@@ -836,7 +836,7 @@ Partial Public Class FrmEditGauges
                     serialCOMDiscover.Write("<display," + Commarray1 + ">")
                     System.Threading.Thread.Sleep(4000)
                     strDataCOM1 = serialCOMDiscover.ReadExisting
-                    If strDataCOM1.Contains("" + Chr(6) + "") Then
+                    If strDataCOM1.Contains(vbAck) Then
                         lblGaugeEditScreenPageStatusText.Text = "G-Force Force Display parameters were uploaded correctly."
                         pnlEditBottom.BackColor = Color.LightGreen
                         PicOK.Image = My.Resources.icons8_ok_40
@@ -862,7 +862,7 @@ Partial Public Class FrmEditGauges
                 serialCOMDiscover.Write("<send," + Commarray5 + ">")
                 System.Threading.Thread.Sleep(4000)
                 strDataCOM1 = serialCOMDiscover.ReadExisting
-                If strDataCOM1.Contains("" + Chr(6) + "") Then
+                If strDataCOM1.Contains(vbAck) Then
                     lblGaugeEditScreenPageStatusText.Text = "G-Force Force Send parameters were uploaded correctly."
                     pnlEditBottom.BackColor = Color.LightGreen
                     PicOK.Image = My.Resources.icons8_ok_40
@@ -873,7 +873,7 @@ Partial Public Class FrmEditGauges
                     serialCOMDiscover.Write("<send," + Commarray5 + ">")
                     System.Threading.Thread.Sleep(4000)
                     strDataCOM1 = serialCOMDiscover.ReadExisting
-                    If strDataCOM1.Contains("" + Chr(6) + "") Then
+                    If strDataCOM1.Contains(vbAck) Then
                         lblGaugeEditScreenPageStatusText.Text = "G-Force Force Send parameters were uploaded correctly."
                         pnlEditBottom.BackColor = Color.LightGreen
                         PicOK.Image = My.Resources.icons8_ok_40
@@ -913,7 +913,7 @@ Partial Public Class FrmEditGauges
                     serialCOMDiscover.Write("<angle_enable,x>")
                     System.Threading.Thread.Sleep(4000)
                     strDataCOM1 = serialCOMDiscover.ReadExisting
-                    If strDataCOM1.Contains("" + Chr(6) + "") Then
+                    If strDataCOM1.Contains(vbAck) Then
                         lblGaugeEditScreenPageStatusText.Text = "G-Force Force Angle Parameter were uploaded correctly.............."
                         pnlEditBottom.BackColor = Color.LightGreen
                         PicOK.Image = My.Resources.icons8_ok_40
@@ -938,7 +938,7 @@ Partial Public Class FrmEditGauges
                     serialCOMDiscover.Write("<angle_enable,y>")
                     System.Threading.Thread.Sleep(4000)
                     strDataCOM1 = serialCOMDiscover.ReadExisting
-                    If strDataCOM1.Contains("" + Chr(6) + "") Then
+                    If strDataCOM1.Contains(vbAck) Then
                         lblGaugeEditScreenPageStatusText.Text = "G-Force Force Angle Parameter and Auto Retest were uploaded correctly.............."
                         pnlEditBottom.BackColor = Color.LightGreen
                         PicOK.Image = My.Resources.icons8_ok_40
@@ -963,7 +963,7 @@ Partial Public Class FrmEditGauges
                     serialCOMDiscover.Write("<angle_enable,n>")
                     System.Threading.Thread.Sleep(4000)
                     strDataCOM1 = serialCOMDiscover.ReadExisting
-                    If strDataCOM1.Contains("" + Chr(6) + "") Then
+                    If strDataCOM1.Contains(vbAck) Then
                         lblGaugeEditScreenPageStatusText.Text = "G-Force Force Angle Parameter were uploaded correctly.............."
                         pnlEditBottom.BackColor = Color.LightGreen
                         PicOK.Image = My.Resources.icons8_ok_40
@@ -990,7 +990,7 @@ Partial Public Class FrmEditGauges
                 serialCOMDiscover.Write("<display," + Commarray0 + ">")
                 System.Threading.Thread.Sleep(4000)
                 strDataCOM1 = serialCOMDiscover.ReadExisting
-                If strDataCOM1.Contains("" + Chr(6) + "") Then
+                If strDataCOM1.Contains(vbAck) Then
                     lblGaugeEditScreenPageStatusText.Text = "G-Force Work Display parameters were uploaded correctly."
                     pnlEditBottom.BackColor = Color.LightGreen
                     PicOK.Image = My.Resources.icons8_ok_40
@@ -1001,7 +1001,7 @@ Partial Public Class FrmEditGauges
                     serialCOMDiscover.Write("<display," + Commarray0 + ">")
                     System.Threading.Thread.Sleep(4000)
                     strDataCOM1 = serialCOMDiscover.ReadExisting
-                    If strDataCOM1.Contains("" + Chr(6) + "") Then
+                    If strDataCOM1.Contains(vbAck) Then
                         lblGaugeEditScreenPageStatusText.Text = "G-Force Work Display parameters were uploaded correctly."
                         pnlEditBottom.BackColor = Color.LightGreen
                         PicOK.Image = My.Resources.icons8_ok_40
@@ -1029,7 +1029,7 @@ Partial Public Class FrmEditGauges
                 serialCOMDiscover.Write("<send," + Commarray2 + ">")
                 System.Threading.Thread.Sleep(4000)
                 strDataCOM1 = serialCOMDiscover.ReadExisting
-                If strDataCOM1.Contains("" + Chr(6) + "") Then
+                If strDataCOM1.Contains(vbAck) Then
                     lblGaugeEditScreenPageStatusText.Text = "G-Force Work Send parameters were uploaded correctly."
                     pnlEditBottom.BackColor = Color.LightGreen
                     PicOK.Image = My.Resources.icons8_ok_40
@@ -1040,7 +1040,7 @@ Partial Public Class FrmEditGauges
                     serialCOMDiscover.Write("<send," + Commarray2 + ">")
                     System.Threading.Thread.Sleep(4000)
                     strDataCOM1 = serialCOMDiscover.ReadExisting
-                    If strDataCOM1.Contains("" + Chr(6) + "") Then
+                    If strDataCOM1.Contains(vbAck) Then
                         lblGaugeEditScreenPageStatusText.Text = "G-Force Work Send parameters were uploaded correctly."
                         pnlEditBottom.BackColor = Color.LightGreen
                         PicOK.Image = My.Resources.icons8_ok_40
@@ -1083,7 +1083,7 @@ Partial Public Class FrmEditGauges
                 System.Threading.Thread.Sleep(2000)
                 strDataCOM1 = serialCOMDiscover.ReadExisting
 
-                If strDataCOM1.Contains("" + Chr(6) + "") Then
+                If strDataCOM1.Contains(vbAck) Then
                     LstStatusWindow.Items.Add("TimeOut Command..- OK")
                     lblGaugeEditScreenPageStatusText.Text = "G-Force Time Out Parameter were uploaded correctly.............."
                     pnlEditBottom.BackColor = Color.LightGreen
@@ -1124,7 +1124,7 @@ Partial Public Class FrmEditGauges
 
                 strDataCOM1 = serialCOMDiscover.ReadExisting
 
-                If strDataCOM1.Contains("" + Chr(6) + "") Then
+                If strDataCOM1.Contains(vbAck) Then
                     LstStatusWindow.Items.Add("Force Units Command..- OK")
                     lblGaugeEditScreenPageStatusText.Text = "G-Force Force Parameters were uploaded correctly.............."
                     pnlEditBottom.BackColor = Color.LightGreen
@@ -1168,7 +1168,7 @@ Partial Public Class FrmEditGauges
 
                 strDataCOM1 = serialCOMDiscover.ReadExisting
 
-                If strDataCOM1.Contains("" + Chr(6) + "") Then
+                If strDataCOM1.Contains(vbAck) Then
                     LstStatusWindow.Items.Add("Velocity Units Command..- OK")
                     lblGaugeEditScreenPageStatusText.Text = "G-Force Velocity Parameters were uploaded correctly.............."
                     pnlEditBottom.BackColor = Color.LightGreen
@@ -1207,7 +1207,7 @@ Partial Public Class FrmEditGauges
 
                 strDataCOM1 = serialCOMDiscover.ReadExisting
 
-                If strDataCOM1.Contains("" + Chr(6) + "") Then
+                If strDataCOM1.Contains(vbAck) Then
                     LstStatusWindow.Items.Add("Parameters Command..- OK")
                     lblGaugeEditScreenPageStatusText.Text = "G-Force parameters were uploaded correctly.............."
                     pnlEditBottom.BackColor = Color.LightGreen
@@ -1261,7 +1261,7 @@ Partial Public Class FrmEditGauges
 
                     strDataCOM1 = serialCOMDiscover.ReadExisting
 
-                    If strDataCOM1.Contains("" + Chr(6) + "") Then
+                    If strDataCOM1.Contains(vbAck) Then
                         LstStatusWindow.Items.Add("Mode Command..- OK")
                         lblGaugeEditScreenPageStatusText.Text = "G-Force Gauge Mode were uploaded correctly.............."
                         pnlEditBottom.BackColor = Color.LightGreen
@@ -1300,7 +1300,7 @@ Partial Public Class FrmEditGauges
 
                     strDataCOM1 = serialCOMDiscover.ReadExisting
 
-                    If strDataCOM1.Contains("" + Chr(6) + "") Then
+                    If strDataCOM1.Contains(vbAck) Then
                         LstStatusWindow.Items.Add("Work Label Command..- OK")
                         lblGaugeEditScreenPageStatusText.Text = "G-Force Work Label were uploaded correctly.............."
                         pnlEditBottom.BackColor = Color.LightGreen
@@ -1336,7 +1336,7 @@ Partial Public Class FrmEditGauges
                     System.Threading.Thread.Sleep(1000)
                     strDataCOM1 = serialCOMDiscover.ReadExisting
 
-                    If strDataCOM1.Contains("" + Chr(6) + "") Then
+                    If strDataCOM1.Contains(vbAck) Then
                         LstStatusWindow.Items.Add("Gauge Response Command..- OK")
                         lblGaugeEditScreenPageStatusText.Text = "G-Force Gauge COMs were uploaded correctly.............."
                         pnlEditBottom.BackColor = Color.LightGreen
@@ -1378,7 +1378,7 @@ Partial Public Class FrmEditGauges
 
                     strDataCOM1 = serialCOMDiscover.ReadExisting
 
-                    If strDataCOM1.Contains("" + Chr(6) + "") Then
+                    If strDataCOM1.Contains(vbAck) Then
                         LstStatusWindow.Items.Add("Gauge ID Command..- OK")
                         lblGaugeEditScreenPageStatusText.Text = If(chkGaugeID.Checked, "G-Force Gauge ID is now active..............", "G-Force Gauge ID is not active..............")
                         pnlEditBottom.BackColor = Color.LightGreen
@@ -1408,7 +1408,7 @@ Partial Public Class FrmEditGauges
 
                     strDataCOM1 = serialCOMDiscover.ReadExisting
 
-                    If strDataCOM1.Contains("" + Chr(6) + "") Then
+                    If strDataCOM1.Contains(vbAck) Then
                         LstStatusWindow.Items.Add("Gauge Velocity Command..- OK")
                         lblGaugeEditScreenPageStatusText.Text = "G-Force Velocity Only was uploaded correctly.............."
                         pnlEditBottom.BackColor = Color.LightGreen
@@ -1453,7 +1453,7 @@ Partial Public Class FrmEditGauges
 
                         strDataCOM1 = serialCOMDiscover.ReadExisting
 
-                        If strDataCOM1.Contains("" + Chr(6) + "") Then
+                        If strDataCOM1.Contains(vbAck) Then
                             LstStatusWindow.Items.Add("Gauge Range Command..- OK")
                             lblGaugeEditScreenPageStatusText.Text = "G-Force Range Parameters were uploaded correctly.............."
                             pnlEditBottom.BackColor = Color.LightGreen
@@ -1492,7 +1492,7 @@ Partial Public Class FrmEditGauges
 
                 strDataCOM1 = serialCOMDiscover.ReadExisting
 
-                If strDataCOM1.Contains("" + Chr(6) + "") Then
+                If strDataCOM1.Contains(vbAck) Then
                     lblGaugeEditScreenPageStatusText.Text = "G-Force Velocity Display parameters were uploaded correctly."
                     pnlEditBottom.BackColor = Color.LightGreen
                     LstStatusWindow.Items.Add("Velocity Display Parameters Command..- OK")
@@ -1524,7 +1524,7 @@ Partial Public Class FrmEditGauges
 
                 strDataCOM1 = serialCOMDiscover.ReadExisting
 
-                If strDataCOM1.Contains("" + Chr(6) + "") Then
+                If strDataCOM1.Contains(vbAck) Then
                     lblGaugeEditScreenPageStatusText.Text = "G-Force Velocity Send parameters were uploaded correctly."
                     pnlEditBottom.BackColor = Color.LightGreen
                     LstStatusWindow.Items.Add("Velocity Send Parameters Command..- OK")
@@ -1557,7 +1557,7 @@ Partial Public Class FrmEditGauges
                 serialCOMDiscover.Write("<display," + Commarray1 + ">")
                 System.Threading.Thread.Sleep(1000)
                 strDataCOM1 = serialCOMDiscover.ReadExisting
-                If strDataCOM1.Contains("" + Chr(6) + "") Then
+                If strDataCOM1.Contains(vbAck) Then
                     lblGaugeEditScreenPageStatusText.Text = "G-Force Force Display parameters were uploaded correctly."
                     LstStatusWindow.Items.Add("Force Display Parameters Command..- OK")
                     pnlEditBottom.BackColor = Color.LightGreen
@@ -1588,7 +1588,7 @@ Partial Public Class FrmEditGauges
                 serialCOMDiscover.Write("<send," + Commarray5 + ">")
                 System.Threading.Thread.Sleep(1000)
                 strDataCOM1 = serialCOMDiscover.ReadExisting
-                If strDataCOM1.Contains("" + Chr(6) + "") Then
+                If strDataCOM1.Contains(vbAck) Then
                     lblGaugeEditScreenPageStatusText.Text = "G-Force Force Send parameters were uploaded correctly."
                     pnlEditBottom.BackColor = Color.LightGreen
                     LstStatusWindow.Items.Add("Force Send Parameters Command..- OK")
@@ -1613,7 +1613,7 @@ Partial Public Class FrmEditGauges
                     serialCOMDiscover.Write("<angle_enable,x>")
                     System.Threading.Thread.Sleep(4000)
                     strDataCOM1 = serialCOMDiscover.ReadExisting
-                    If strDataCOM1.Contains("" + Chr(6) + "") Then
+                    If strDataCOM1.Contains(vbAck) Then
                         lblGaugeEditScreenPageStatusText.Text = "G-Force Force Angle Parameter were uploaded correctly.............."
                         pnlEditBottom.BackColor = Color.LightGreen
                         PicOK.Image = My.Resources.icons8_ok_40
@@ -1638,7 +1638,7 @@ Partial Public Class FrmEditGauges
                     serialCOMDiscover.Write("<angle_enable,y>")
                     System.Threading.Thread.Sleep(4000)
                     strDataCOM1 = serialCOMDiscover.ReadExisting
-                    If strDataCOM1.Contains("" + Chr(6) + "") Then
+                    If strDataCOM1.Contains(vbAck) Then
                         lblGaugeEditScreenPageStatusText.Text = "G-Force Force Angle Parameter and Auto Retest were uploaded correctly.............."
                         pnlEditBottom.BackColor = Color.LightGreen
                         PicOK.Image = My.Resources.icons8_ok_40
@@ -1663,7 +1663,7 @@ Partial Public Class FrmEditGauges
                     serialCOMDiscover.Write("<angle_enable,n>")
                     System.Threading.Thread.Sleep(4000)
                     strDataCOM1 = serialCOMDiscover.ReadExisting
-                    If strDataCOM1.Contains("" + Chr(6) + "") Then
+                    If strDataCOM1.Contains(vbAck) Then
                         lblGaugeEditScreenPageStatusText.Text = "G-Force Force Angle Parameter were uploaded correctly.............."
                         pnlEditBottom.BackColor = Color.LightGreen
                         PicOK.Image = My.Resources.icons8_ok_40
@@ -1702,7 +1702,7 @@ Partial Public Class FrmEditGauges
                 serialCOMDiscover.Write("<display," + Commarray0 + ">")
                 System.Threading.Thread.Sleep(1000)
                 strDataCOM1 = serialCOMDiscover.ReadExisting
-                If strDataCOM1.Contains("" + Chr(6) + "") Then
+                If strDataCOM1.Contains(vbAck) Then
                     lblGaugeEditScreenPageStatusText.Text = "G-Force Work Display parameters were uploaded correctly."
                     LstStatusWindow.Items.Add("Work Display Parameters Command..- OK")
                     pnlEditBottom.BackColor = Color.LightGreen
@@ -1737,7 +1737,7 @@ Partial Public Class FrmEditGauges
                 serialCOMDiscover.Write("<send," + Commarray2 + ">")
                 System.Threading.Thread.Sleep(1000)
                 strDataCOM1 = serialCOMDiscover.ReadExisting
-                If strDataCOM1.Contains("" + Chr(6) + "") Then
+                If strDataCOM1.Contains(vbAck) Then
                     lblGaugeEditScreenPageStatusText.Text = "G-Force Work Send parameters were uploaded correctly."
                     LstStatusWindow.Items.Add("Work Send Parameters Command..- OK")
                     pnlEditBottom.BackColor = Color.LightGreen
@@ -1779,7 +1779,7 @@ Partial Public Class FrmEditGauges
 
                 strDataCOM1 = serialCOMDiscover.ReadExisting
 
-                If strDataCOM1.Contains("" + Chr(6) + "") Then
+                If strDataCOM1.Contains(vbAck) Then
                     LstStatusWindow.Items.Add("Gauge Description Command..- OK")
                     lblGaugeEditScreenPageStatusText.Text = "G-Force Description parameter were uploaded correctly.............."
                     pnlEditBottom.BackColor = Color.LightGreen

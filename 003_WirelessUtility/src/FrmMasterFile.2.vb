@@ -600,7 +600,7 @@ Partial Public Class FrmMasterFile
     End Sub
 
     ''' <summary>
-    ''' Sends "&lt;break&gt;", then "erase" over serialCOMDiscover and treats an ASCII ACK (ChrW(6))
+    ''' Sends "&lt;break&gt;", then "erase" over serialCOMDiscover and treats an ASCII ACK (vbAck)
     ''' in the reply as success. Both Sleep calls block the UI thread, 12 seconds in total, so the
     ''' wait cursor is set first.
     ''' </summary>
@@ -623,7 +623,7 @@ Partial Public Class FrmMasterFile
 
         ' No ACK anywhere in the buffered text, including an empty read, restores the cursor and
         ' leaves without any message.
-        If strDataCOM1.Contains(ChrW(6)) = True Then
+        If strDataCOM1.Contains(vbAck) = True Then
             Application.DoEvents()
             Me.Cursor = Cursors.Default
             MessageBox.Show("All gauges paired with the BLE Device have been deleted.")

@@ -236,7 +236,7 @@ Partial Public Class FrmWSetup
                                     GageID = tHolder.Substring(tHolder.IndexOf("L0"), tHolder.Substring(tHolder.IndexOf("L0")).IndexOf(" "))
                                     ' CR LF pairs become tabs before lone CRs are removed, so a
                                     ' pair leaves a tab rather than a bare LF. A lone LF is kept.
-                                    GageID = GageID.Replace(vbCrLf, vbTab).Replace(Chr(26), "").Replace(Chr(12), "").Replace(Chr(13), "")
+                                    GageID = GageID.Replace(vbCrLf, vbTab).Replace(vbCtrlZ, "").Replace(Chr(12), "").Replace(Chr(13), "")
 
                                     GageID_Discovery = True
                                     Rec_Correct_Lenght_Data = True

@@ -22,10 +22,10 @@ Partial Public Class FrmXGaugeEdit
                 Dim DTString As String = "<set_time," & $"{dateTimeX.ToString("mm,hh,dd,@w@,MM,yyyy")}".Replace("@w@", Convert.ToInt32(dateTimeX.DayOfWeek)) & ">"
                 serialCOMDiscover.Write(DTString)
                 ' The reply is read only once, after a fixed wait. This is 4 seconds when not on
-                ' USB and 1 second on USB. Chr(6) is the ASCII ACK byte.
+                ' USB and 1 second on USB. vbAck is the ASCII ACK byte.
                 Thread.Sleep(4000)
                 strDataCOM1 = serialCOMDiscover.ReadExisting()
-                If strDataCOM1.Contains(Chr(6)) Then
+                If strDataCOM1.Contains(vbAck) Then
                     PictureBox2.Image = My.Resources.icons8_ok_40
                     PictureBox2.Visible = True
                 Else
@@ -38,7 +38,7 @@ Partial Public Class FrmXGaugeEdit
                 serialCOMDiscover.Write(DTString)
                 Thread.Sleep(1000)
                 strDataCOM1 = serialCOMDiscover.ReadExisting()
-                If strDataCOM1.Contains(Chr(6)) Then
+                If strDataCOM1.Contains(vbAck) Then
                     Application.DoEvents()
                     PictureBox2.Image = My.Resources.icons8_ok_40
                     PictureBox2.Visible = True
@@ -763,7 +763,7 @@ Partial Public Class FrmXGaugeEdit
         If TmrReadingsBusy OrElse Monitor.IsEntered(serialCOMDiscover) Then Exit Sub
         TmrReadingsBusy = True
         Try
-            Dim SerialPortData As String = If(serialCOMDiscover.BytesToRead > 0, serialCOMDiscover.ReadExisting(), "").Replace(Chr(6), "")
+            Dim SerialPortData As String = If(serialCOMDiscover.BytesToRead > 0, serialCOMDiscover.ReadExisting(), "").Replace(vbAck, "")
             For Each Line As String In SerialPortData.Split(New Char() {ControlChars.Cr, ControlChars.Lf}, StringSplitOptions.RemoveEmptyEntries)
                 Line = Line.Trim()
                 Dim Percent As Integer
