@@ -764,7 +764,7 @@ Partial Public Class FrmWGaugeEdit
             ' expects a whole number. Empty text is skipped above. Example: 3 in * 25.4 = 76.2 mm.
             Dim OffSetNumber As Integer = CType(txtProbeOffset.Text, Integer)
 
-            txtProbeOffset.Text = CType(OffSetNumber * CDbl(25.4), String)
+            txtProbeOffset.Text = CType(OffSetNumber * 25.4, String)
             Unit_State_Switch = False
             If txtProbeOffset.Text = "0" Then
                 txtProbeOffset.Text = txtProbeOffset.Text
@@ -785,7 +785,7 @@ Partial Public Class FrmWGaugeEdit
             If txtProbeOffset.TextLength = 0 Then Exit Sub
             Dim OffSetNumber As Double = CType(txtProbeOffset.Text, Double)
             ' Rounded to 2 decimals: 1.237 in * 25.4 = 31.4198, shown as 31.42.
-            Dim OffsetMMConvert As Decimal = CType(Math.Round(OffSetNumber * CDbl(25.4), 2), Decimal)
+            Dim OffsetMMConvert As Decimal = CType(Math.Round(OffSetNumber * 25.4, 2), Decimal)
             Unit_State_Switch = False
             txtProbeOffset.Text = CType(OffsetMMConvert, String)
             If txtProbeOffset.Text = "0" Then
@@ -802,7 +802,7 @@ Partial Public Class FrmWGaugeEdit
 
             If txtProbeOffset.TextLength = 0 Then Exit Sub
             Dim OffsetInt As Integer = CType(txtProbeOffset.Text, Integer)
-            txtProbeOffset.Text = CType(OffsetInt / CDbl(25.4), String)
+            txtProbeOffset.Text = CType(OffsetInt / 25.4, String)
 
             If txtProbeOffset.Text = "0" Then
                 txtProbeOffset.Text = txtProbeOffset.Text
@@ -820,7 +820,7 @@ Partial Public Class FrmWGaugeEdit
             If txtProbeOffset.TextLength = 0 Then Exit Sub
             Dim OffSetNumber As Double = CType(txtProbeOffset.Text, Double)
             ' Divides by 25.4 mm per inch: 50.8 mm gives 2.
-            Dim OffsetMMConvert As Double = CType(OffSetNumber / CDbl(25.4), Double)
+            Dim OffsetMMConvert As Double = OffSetNumber / 25.4
             txtProbeOffset.Text = CType(OffsetMMConvert, String)
 
             If txtProbeOffset.Text = "0" Then
@@ -841,7 +841,7 @@ Partial Public Class FrmWGaugeEdit
 
             If txtProbeSpan.TextLength = 0 Then Exit Sub
             Dim OffSetNumber As Double = CType(txtProbeSpan.Text, Double)
-            Dim OffsetMMConvert As Decimal = CType(Math.Round(OffSetNumber * CDbl(25.4), 2), Decimal)
+            Dim OffsetMMConvert As Decimal = CType(Math.Round(OffSetNumber * 25.4, 2), Decimal)
             txtProbeSpan.Text = CType(OffsetMMConvert, String)
             If txtProbeSpan.Text = "0" Then
                 txtProbeSpan.Text = txtProbeSpan.Text
@@ -857,7 +857,7 @@ Partial Public Class FrmWGaugeEdit
                 If txtProbeSpan.TextLength = 0 Then Exit Sub
                 Dim SpanNumber As Integer = CType(txtProbeSpan.Text, Integer)
 
-                txtProbeSpan.Text = CType(SpanNumber * CDbl(25.4), String)
+                txtProbeSpan.Text = CType(SpanNumber * 25.4, String)
 
                 If txtProbeSpan.Text = "0" Then
                     txtProbeSpan.Text = txtProbeSpan.Text
@@ -880,7 +880,7 @@ Partial Public Class FrmWGaugeEdit
 
             If txtProbeSpan.TextLength = 0 Then Exit Sub
             Dim ProbeSpanNumber As Double = CType(txtProbeSpan.Text, Double)
-            Dim ProbeSpanMMConvert1 As Double = CType(ProbeSpanNumber / CDbl(25.4), Double)
+            Dim ProbeSpanMMConvert1 As Double = ProbeSpanNumber / 25.4
             txtProbeSpan.Text = CType(ProbeSpanMMConvert1, String)
 
             If txtProbeSpan.Text = "0" Then
