@@ -50,10 +50,10 @@ if [ ! -f "$DEV_EXE" ] || [ "$STUBS/device/Program.vb" -nt "$DEV_EXE" ]; then
 fi
 
 # The program.
-APP_EXE="$ROOT/003_WirelessUtility/src/bin/Debug/net48/WirelessUtility.exe"
+APP_EXE="$ROOT/WirelessUtility/src/bin/Debug/net48/WirelessUtility.exe"
 if [ $DEVICE_ONLY = 0 ] && [ ! -f "$APP_EXE" ]; then
     log "building the program"
-    dotnet build "$ROOT/003_WirelessUtility/src/WirelessUtility.vbproj" -nologo -v q >&2
+    dotnet build "$ROOT/WirelessUtility/src/WirelessUtility.vbproj" -nologo -v q >&2
 fi
 
 RUN="$(mktemp -d /tmp/wu-device.XXXXXX)"
