@@ -376,9 +376,6 @@ Partial Public Class FrmWSetup
                                 'Just exit after a few attempts
                             Loop Until cntr > 10
                             If wirelessArray.Length <= 15 Then
-                                Edit_Mode_Active = False
-                                Grid_Selected = False
-                                Select_GageInGrid = False
                                 MessageBox.Show("Please place the EVDARIA Wireless Gauge in Setup Mode: Hold Button untill LED light flashes",
                                 "EVDARIA Wireless -Setup Mode Notice")
                             End If

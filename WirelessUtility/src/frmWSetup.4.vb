@@ -139,9 +139,6 @@ Partial Public Class FrmWSetup
                                     MessageBox.Show("Wireless signal was not received.... " & vbNewLine & vbNewLine &
                            "Check to make sure the G-200 is still in setup mode or the Gauge has not timed out. Check the LCD screen of the device.", "Wireless G-WHIZ Wireless Signal", MessageBoxButtons.OK)
                                     Me.Cursor = Cursors.Arrow
-                                    Edit_Mode_Active = False
-                                    Grid_Selected = False
-                                    Select_GageInGrid = False
                                     Exit Sub
                                 End If
                             End If
@@ -173,9 +170,6 @@ Partial Public Class FrmWSetup
                                 If fcntr = 5 Then
                                     _GWHIZMessageSent = True
                                     value = 0
-                                    Edit_Mode_Active = False
-                                    Grid_Selected = False
-                                    Select_GageInGrid = False
                                     Exit Sub
                                 End If
                             End While
@@ -206,8 +200,6 @@ Partial Public Class FrmWSetup
                             ' Grid_Selected is cleared at the same time.
                             serialCOMDiscover.Write(Send_UpdateDetection_channel) 'Put the Base back in detection Mode
                             Grid_Selected = False
-                            Edit_Mode_Active = False
-                            Select_GageInGrid = False
                             Exit Sub
                         End If
 
@@ -271,9 +263,6 @@ Partial Public Class FrmWSetup
                     ' if no command was received then
                     ' Inform the Operator to place Wireless Gage in Setup of Push the Setup Button on Wireless Gauge
                     If (strDataCOM1 = String.Empty) Or (strDataCOM1.Length < 5) Then 'No Response, display Dialog Box and Return to Screen
-                        Edit_Mode_Active = False
-                        Grid_Selected = False
-                        Select_GageInGrid = False
                         MessageBox.Show("Please place the EVDARIA Wireless Gauge in Setup Mode: Hold Button untill LED light flashes",
                                 "EVDARIA Wireless -Setup Mode Notice")
                     Else
@@ -377,9 +366,6 @@ Partial Public Class FrmWSetup
                                 End If
                             Next
                             If wirelessArray.Length <= 15 Then
-                                Edit_Mode_Active = False
-                                Grid_Selected = False
-                                Select_GageInGrid = False
                                 MessageBox.Show("Please place the EVDARIA Wireless Gauge in Setup Mode: Hold Button untill LED light flashes",
                                 "EVDARIA Wireless -Setup Mode Notice")
                             End If
@@ -478,9 +464,6 @@ Partial Public Class FrmWSetup
                                         MessageBox.Show("Wireless signal was not received.... " & vbNewLine & vbNewLine &
                                "Check to make sure the G-WHIZ is still in setup mode or the Gauge has not timed out. Check the LCD screen of the device.", "Wireless G-WHIZ Wireless Signal", MessageBoxButtons.OK)
                                         Me.Cursor = Cursors.Arrow
-                                        Edit_Mode_Active = False
-                                        Grid_Selected = False
-                                        Select_GageInGrid = False
                                         Exit Sub
                                     End If
                                 End If
@@ -494,9 +477,6 @@ Partial Public Class FrmWSetup
                                 If WirelessArrayGWHIZ.Length <> 26 Then
                                     ' If string length is wrong then send messeage and wait for next loop
                                     _GWHIZMessageSent = True
-                                    Edit_Mode_Active = False
-                                    Grid_Selected = False
-                                    Select_GageInGrid = False
                                     Exit Sub
                                 End If
 
@@ -520,8 +500,6 @@ Partial Public Class FrmWSetup
                                 Me.Cursor = Cursors.Arrow
                                 serialCOMDiscover.Write(Send_UpdateDetection_channel) 'Put the Base back in detection Mode
                                 Grid_Selected = False
-                                Edit_Mode_Active = False
-                                Select_GageInGrid = False
                                 Exit Sub
                             End If
 
