@@ -273,7 +273,7 @@ Partial Public Class FrmEditGauges
                     Application.DoEvents()
 
                     'Make sure we get all the data back correctly.
-                    If _BLEAppArrayMessageINFO.Length > 31 OrElse (_BLEAppArrayMessageINFO.Length > 24 AndAlso _BLEAppArrayMessageINFO(1) = "4.9") Then
+                    If InfoReplyIsComplete() Then
 
                         For Each s In _BLEAppArrayMessageINFO
                             ' The labels use fixed indexes, not s. Every matching line writes the
@@ -514,7 +514,7 @@ Partial Public Class FrmEditGauges
                     Application.DoEvents()
 
                     'Make sure we get all the data back correctly.
-                    If _BLEAppArrayMessageINFO.Length > 31 OrElse (_BLEAppArrayMessageINFO.Length > 24 AndAlso _BLEAppArrayMessageINFO(1) = "4.9") Then
+                    If InfoReplyIsComplete() Then
 
                         For Each s In _BLEAppArrayMessageINFO
                             If serialCOM1isAlive = s.Contains("G-FORCE") Then

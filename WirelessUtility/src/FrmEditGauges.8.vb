@@ -7,6 +7,14 @@ Imports Infragistics.Win.UltraWinTabControl
 Partial Public Class FrmEditGauges
 
     ''' <summary>
+    ''' True when the info reply holds every field the defaults parse reads: 32, or 25 for
+    ''' firmware "4.9".
+    ''' </summary>
+    Private Function InfoReplyIsComplete() As Boolean
+        Return _BLEAppArrayMessageINFO.Length > 31 OrElse (_BLEAppArrayMessageINFO.Length > 24 AndAlso _BLEAppArrayMessageINFO(1) = "4.9")
+    End Function
+
+    ''' <summary>
     ''' Restores the gauge's factory defaults with &lt;default&gt;, reads them back with
     ''' &lt;info&gt;, fills the edit screen, turns angle reporting off and checks the time sync; the
     ''' USB path then uploads the screen. Every wait runs on the UI thread, so the form responds
@@ -80,7 +88,7 @@ Partial Public Class FrmEditGauges
                     ' Index 24 is read whenever an entry contains "G-FORCE", and indexes 25 to 31
                     ' are read unless firmware is "4.9", so passing needs 32 entries, or 25 for
                     ' "4.9". A shorter reply takes the short-reply path below.
-                    If _BLEAppArrayMessageINFO.Length > 31 OrElse (_BLEAppArrayMessageINFO.Length > 24 AndAlso _BLEAppArrayMessageINFO(1) = "4.9") Then
+                    If InfoReplyIsComplete() Then
                         For Each v As String In _BLEAppArrayMessageINFO
 
                             ' The labels are filled from fixed positions, not from v. Each entry
@@ -518,7 +526,7 @@ Partial Public Class FrmEditGauges
                     UserControl11.Update()
                     UserControl11.Refresh()
 
-                    If _BLEAppArrayMessageINFO.Length > 31 OrElse (_BLEAppArrayMessageINFO.Length > 24 AndAlso _BLEAppArrayMessageINFO(1) = "4.9") Then
+                    If InfoReplyIsComplete() Then
                         For Each v As String In _BLEAppArrayMessageINFO
 
                             If v.Contains(SearchForTextCurrent_ID) = TryAgain_FoundFromID Then
