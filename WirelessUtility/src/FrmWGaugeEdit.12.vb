@@ -1207,7 +1207,7 @@ Partial Public Class FrmWGaugeEdit
 
                     ' Validate if the value is a valid numeric format
                     ' Validate if the value is a valid numeric format
-                    If Not Decimal.TryParse(txtSpan.Text, NumberStyles.Number And Not NumberStyles.AllowThousands, CultureInfo.InvariantCulture, spanDecimal) AndAlso Not Decimal.TryParse(txtSpan.Text, NumberStyles.Number, CultureInfo.CurrentCulture, spanDecimal) Then
+                    If Not TryParseEntry(txtSpan.Text, NumberStyles.Number, CultureInfo.CurrentCulture, spanDecimal) Then
                         ErrorProvider1.SetError(txtSpan, "Invalid number format.")
                         Exit Sub
                     End If
@@ -1247,7 +1247,7 @@ Partial Public Class FrmWGaugeEdit
 
                     ' Validate if the value is a valid numeric format
                     ' Validate if the value is a valid numeric format
-                    If Not Decimal.TryParse(txtSpan.Text, NumberStyles.Number And Not NumberStyles.AllowThousands, CultureInfo.InvariantCulture, spanDecimal) AndAlso Not Decimal.TryParse(txtSpan.Text, NumberStyles.Number, CultureInfo.CurrentCulture, spanDecimal) Then
+                    If Not TryParseEntry(txtSpan.Text, NumberStyles.Number, CultureInfo.CurrentCulture, spanDecimal) Then
                         ErrorProvider1.SetError(txtSpan, "Invalid number format.")
                         Exit Sub
                     End If

@@ -1,6 +1,14 @@
 Partial Public Class FrmWGaugeEdit
     Inherits System.Windows.Forms.Form
 
+    ''' <summary>
+    ''' Parses an entry with "." as the decimal mark first, else with Styles in Culture, so a dotted
+    ''' value is not read with the dot as a group separator.
+    ''' </summary>
+    Private Shared Function TryParseEntry(Text As String, Styles As Globalization.NumberStyles, Culture As Globalization.CultureInfo, ByRef Value As Decimal) As Boolean
+        Return Decimal.TryParse(Text, Globalization.NumberStyles.Number And Not Globalization.NumberStyles.AllowThousands, Globalization.CultureInfo.InvariantCulture, Value) OrElse Decimal.TryParse(Text, Styles, Culture, Value)
+    End Function
+
 
     ''' <summary>
     ''' Uploads label, offset, span, switches and timeout for single-probe gauges. wirelessArray(3)
@@ -353,7 +361,7 @@ Partial Public Class FrmWGaugeEdit
                         Dim culture As System.Globalization.CultureInfo = System.Globalization.CultureInfo.CurrentCulture  ' You can specify a specific culture if needed
                         Dim outputOffset As Decimal
 
-                        If Decimal.TryParse(inputStr, Globalization.NumberStyles.Number And Not Globalization.NumberStyles.AllowThousands, Globalization.CultureInfo.InvariantCulture, outputOffset) OrElse Decimal.TryParse(inputStr, Globalization.NumberStyles.Any, culture, outputOffset) Then
+                        If TryParseEntry(inputStr, Globalization.NumberStyles.Any, culture, outputOffset) Then
                             ' Scale an inch offset by 25.4
                             Dim scaledOffset As Decimal = If(MM200Settings, Math.Round(outputOffset, 2), Math.Round(outputOffset * 25.4D, 2))
 
@@ -398,7 +406,7 @@ Partial Public Class FrmWGaugeEdit
 
                     Dim culture As System.Globalization.CultureInfo = System.Globalization.CultureInfo.CurrentCulture
                     ' Parse the input value
-                    If Decimal.TryParse(inputStr, Globalization.NumberStyles.Number And Not Globalization.NumberStyles.AllowThousands, Globalization.CultureInfo.InvariantCulture, parsedValue) OrElse Decimal.TryParse(inputStr, Globalization.NumberStyles.Any, culture, parsedValue) Then
+                    If TryParseEntry(inputStr, Globalization.NumberStyles.Any, culture, parsedValue) Then
                         ' Perform the scaling
                         Dim minimumSpanValue As Decimal
                         ' Millimetre entries are used as typed; inch entries are scaled by 25.4
@@ -589,7 +597,7 @@ Partial Public Class FrmWGaugeEdit
 
                     ' NumberStyles.Number accepts a sign, so a negative entry parses but then
                     ' falls to Case Else and exits.
-                    If Not Decimal.TryParse(input, Globalization.NumberStyles.Number And Not Globalization.NumberStyles.AllowThousands, Globalization.CultureInfo.InvariantCulture, output) AndAlso Not Decimal.TryParse(input, numberFormat, cultureInfo, output) Then
+                    If Not TryParseEntry(input, numberFormat, cultureInfo, output) Then
                         Exit Sub
                     End If
 
@@ -630,7 +638,7 @@ Partial Public Class FrmWGaugeEdit
                     Dim input As String = Me.txtTPOffsetA.Text
                     Dim output As Decimal
 
-                    If Not Decimal.TryParse(input, Globalization.NumberStyles.Number And Not Globalization.NumberStyles.AllowThousands, Globalization.CultureInfo.InvariantCulture, output) AndAlso Not Decimal.TryParse(input, numberFormat, cultureInfo, output) Then
+                    If Not TryParseEntry(input, numberFormat, cultureInfo, output) Then
                         Exit Sub
                     End If
 
@@ -676,7 +684,7 @@ Partial Public Class FrmWGaugeEdit
                     Dim output As Decimal
 
                     ' Try to parse as a Decimal to handle negative numbers as well
-                    If Not Decimal.TryParse(input, Globalization.NumberStyles.Number And Not Globalization.NumberStyles.AllowThousands, Globalization.CultureInfo.InvariantCulture, output) AndAlso Not Decimal.TryParse(input, numberFormat, cultureInfo, output) Then
+                    If Not TryParseEntry(input, numberFormat, cultureInfo, output) Then
                         Exit Sub
                     End If
 
@@ -752,7 +760,7 @@ Partial Public Class FrmWGaugeEdit
                     Dim output As Decimal
 
                     ' Try to parse as a Decimal to handle negative numbers as well
-                    If Not Decimal.TryParse(input, Globalization.NumberStyles.Number And Not Globalization.NumberStyles.AllowThousands, Globalization.CultureInfo.InvariantCulture, output) AndAlso Not Decimal.TryParse(input, numberFormat, cultureInfo, output) Then
+                    If Not TryParseEntry(input, numberFormat, cultureInfo, output) Then
                         Exit Sub
                     End If
 
@@ -894,7 +902,7 @@ Partial Public Class FrmWGaugeEdit
                     Dim output As Decimal
 
                     ' Try to parse as a Decimal to handle negative numbers as well
-                    If Not Decimal.TryParse(input, Globalization.NumberStyles.Number And Not Globalization.NumberStyles.AllowThousands, Globalization.CultureInfo.InvariantCulture, output) AndAlso Not Decimal.TryParse(input, numberFormat, cultureInfo, output) Then
+                    If Not TryParseEntry(input, numberFormat, cultureInfo, output) Then
                         Exit Sub
                     End If
 
