@@ -322,13 +322,13 @@ Partial Public Class FrmCharts
     Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
         Chart2.ChartAreas(0).AxisX.Interval = 10
     End Sub
-    Private Sub PopulateVelChart()
+    Private Async Sub PopulateVelChart()
         Try
             ' Progress restarts at 0 on every call. The wait loop runs 9 times, stepping 10 to 90.
             UPT = 0
             UserControl11.Visible = True
             lblChartPageLabel.Text = "Velocity Chart"
-            ' This paints the label and the progress control before the blocking wait begins.
+            ' This paints the label and the progress control before the wait begins.
             Application.DoEvents()
 
             ' The serial and USB branches send the same command and parse the same way. They
@@ -341,12 +341,12 @@ Partial Public Class FrmCharts
                     Cursor = Cursors.WaitCursor
                     UPT = UPT + 10
                     UserControl11.rr = UPT
-                    ' The wait below sleeps on the UI thread, so the control is repainted
-                    ' explicitly on each step instead of through the message loop.
+                    ' The control is repainted explicitly on each step. The wait below leaves
+                    ' the UI thread free, so the form keeps repainting and responding.
                     UserControl11.Invalidate()
                     UserControl11.Update()
                     UserControl11.Refresh()
-                    System.Threading.Thread.Sleep(5000)
+                    Await Tasks.Task.Delay(5000)
                 Loop Until UPT >= 90
 
                 UserControl11.Visible = False
@@ -413,9 +413,6 @@ Partial Public Class FrmCharts
                     lblVelRate.Text = tempArray(351).ToString
                     VelDATAPopulated = True
                     btnPrint.Enabled = True
-                    ' This also marks distance as populated, so selecting the distance tab
-                    ' afterwards does not call PopulateDistanceChart.
-                    DisDATAPopulated = True
                 Else
                     UserControl11.Visible = False
                     btnDownloadVChart.Visible = True
@@ -486,7 +483,6 @@ Partial Public Class FrmCharts
                     lblVelRate.Text = tempArray(351).ToString
                     VelDATAPopulated = True
                     btnPrint.Enabled = True
-                    DisDATAPopulated = True
                 Else
                     UserControl11.Visible = False
                     btnDownloadVChart.Visible = True

@@ -11,7 +11,7 @@ Partial Public Class FrmCharts
     ''' and parse the reply the same way; they differ only in how long the method waits before
     ''' reading.
     ''' </summary>
-    Private Sub PopulateDistanceChart()
+    Private Async Sub PopulateDistanceChart()
         Try
 
 
@@ -20,8 +20,7 @@ Partial Public Class FrmCharts
             UPT = 0
             UserControl12.Visible = True
             lblChartPageLabel.Text = "Distance Chart"
-            ' Lets the progress control and page label paint before the wait loop blocks the UI
-            ' thread.
+            ' Lets the progress control and page label paint before the wait loop.
             Application.DoEvents()
             If USBConnectionActive = False Then
                 serialCOMDiscover.Write("<dl_curves,d>" & vbCr)
@@ -31,15 +30,14 @@ Partial Public Class FrmCharts
 
                     UPT = UPT + 10
                     UserControl12.rr = UPT
-                    ' The UI thread sleeps right after this, so the control is made to repaint now
-                    ' instead of waiting for the message loop.
+                    ' The control is made to repaint now instead of waiting for the message loop.
                     UserControl12.Invalidate()
                     UserControl12.Update()
                     UserControl12.Refresh()
 
                     ' Nine passes of 5000 ms give the device about 45 s to send the curve over
-                    ' serial.
-                    Thread.Sleep(5000)
+                    ' serial. The wait leaves the UI thread free, so the form keeps responding.
+                    Await Tasks.Task.Delay(5000)
                 Loop While UPT < 90
 
                 ' ReadExisting returns only what is buffered at this moment. A reply still
@@ -220,7 +218,7 @@ Partial Public Class FrmCharts
     ''' The same sequence as PopulateDistanceChart for the force curve, requested with the "f"
     ''' selector and plotted on Chart3.
     ''' </summary>
-    Private Sub PopulateForceChart()
+    Private Async Sub PopulateForceChart()
         Try
 
 
@@ -240,8 +238,8 @@ Partial Public Class FrmCharts
                     UserControl13.Update()
                     UserControl13.Refresh()
 
-                    ' Nine passes of 5000 ms give about 45 s over serial.
-                    Thread.Sleep(5000)
+                    ' Nine passes of 5000 ms give about 45 s over serial, with the UI thread free.
+                    Await Tasks.Task.Delay(5000)
                 Loop While UPT < 90
                 UserControl13.Visible = False
                 Cursor = Cursors.Default

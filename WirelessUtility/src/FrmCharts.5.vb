@@ -7,7 +7,7 @@ Partial Public Class FrmCharts
     ''' Sends the dl_curves request, waits a fixed time, then plots the reply on Chart4. The serial
     ''' and USB paths differ only in how long each pass waits.
     ''' </summary>
-    Private Sub PopulateAccChart()
+    Private Async Sub PopulateAccChart()
         Try
             ' UPT restarts at 0 so the loop always runs nine times, passing 10 to 90 to the
             ' progress control.
@@ -25,9 +25,9 @@ Partial Public Class FrmCharts
                     UserControl14.Update()
                     UserControl14.Refresh()
                     ' Nine passes of 5 seconds give the device about 45 seconds to send its reply
-                    ' before anything is read. The UI thread is blocked the whole time, so the
-                    ' progress control is repainted by hand on each pass.
-                    System.Threading.Thread.Sleep(5000)
+                    ' before anything is read. The wait leaves the UI thread free, so the form
+                    ' keeps repainting and responding.
+                    Await Threading.Tasks.Task.Delay(5000)
                 Loop While UPT < 90
                 UserControl14.Visible = False
                 Me.Cursor = Cursors.Default

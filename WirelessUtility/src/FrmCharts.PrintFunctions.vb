@@ -277,10 +277,6 @@ Partial Public Class FrmCharts
     Private Sub LnkRequestChangeYES_LinkClicked(sender As Object, e As LinkLabelLinkClickedEventArgs) Handles LnkRequestChangeYES.LinkClicked
 
         Try
-            ' ChangeXAxisSettings never reads XAxisSlots or XAxisTime, so calling it before they
-            ' are set does not change what it draws.
-            ChangeXAxisSettings()
-
             If CboFormChoiceSetup.Text = "Slots" Then
                 XAxisSlots = True
                 XAxisTime = False
@@ -288,6 +284,8 @@ Partial Public Class FrmCharts
                 XAxisSlots = False
                 XAxisTime = True
             End If
+
+            ChangeXAxisSettings()
 
             lblChartStatusNotice.Visible = False
             LnkRequestChangeYES.Visible = False
@@ -334,8 +332,8 @@ Partial Public Class FrmCharts
     End Sub
 
     ''' <summary>
-    ''' Redraws the stored velocity, distance and force replies on a time scale of 0.005 s per
-    ''' sample. The steps are chained: without velocity data it returns before distance and force,
+    ''' Redraws the stored velocity, distance and force replies against slots, or on a time scale
+    ''' of 0.005 s per sample when XAxisTime is set. The steps are chained: without velocity data it returns before distance and force,
     ''' and without distance data it returns before force.
     ''' </summary>
     Private Sub ChangeXAxisSettings()
@@ -367,7 +365,7 @@ Partial Public Class FrmCharts
                     For i = 0 To tempArray.Length - 3
 
                         Veldata.Add(tempArray(i))
-                        X = i * 0.005 '***********************IMPORTANT X-AXIS SCALE***************************** *
+                        If XAxisTime = True Then X = i * 0.005 Else X = i '***********************IMPORTANT X-AXIS SCALE***************************** *
                         Y = tempArray(i)
                         GUVelocityChart.Series(0).Points.AddXY(X, Y)
                     Next
@@ -382,13 +380,13 @@ Partial Public Class FrmCharts
                     GUVelocityChart.ChartAreas(0).CursorY.AutoScroll = True
 
                     '=======SETTING X-AXIS INTERVAL =============
-                    GUVelocityChart.ChartAreas(0).AxisX.Interval = 0.25
+                    If XAxisTime = True Then GUVelocityChart.ChartAreas(0).AxisX.Interval = 0.25 Else GUVelocityChart.ChartAreas(0).AxisX.Interval = 50
                     GUVelocityChart.ChartAreas(0).AxisX.MajorGrid.LineDashStyle = DataVisualization.Charting.ChartDashStyle.NotSet
                     GUVelocityChart.ChartAreas(0).AxisY2.MajorGrid.LineDashStyle = DataVisualization.Charting.ChartDashStyle.NotSet
                     '=================================================================================================
                     GUVelocityChart.Series(0).Points.FindMaxByValue()
                     GUVelocityChart.ChartAreas(0).AxisY.Title = "Velocity (m/s)"
-                    GUVelocityChart.ChartAreas(0).AxisX.Title = "Time (sec)"
+                    If XAxisTime = True Then GUVelocityChart.ChartAreas(0).AxisX.Title = "Time (sec)" Else GUVelocityChart.ChartAreas(0).AxisX.Title = "Slots"
 
                     Dim callout As New DataVisualization.Charting.CalloutAnnotation
 
@@ -435,7 +433,7 @@ Partial Public Class FrmCharts
                     For i = 0 To tempArray.Length - 3
 
                         Veldata.Add(tempArray(i))
-                        X = i * 0.005 '***********************IMPORTANT X-AXIS SCALE***************************** *
+                        If XAxisTime = True Then X = i * 0.005 Else X = i '***********************IMPORTANT X-AXIS SCALE***************************** *
                         Y = tempArray(i)
                         GUDistanceChart.Series(0).Points.AddXY(X, Y)
                     Next
@@ -450,13 +448,13 @@ Partial Public Class FrmCharts
                     GUDistanceChart.ChartAreas(0).CursorY.AutoScroll = True
 
                     '=======SETTING X-AXIS INTERVAL =============
-                    GUDistanceChart.ChartAreas(0).AxisX.Interval = 0.25
+                    If XAxisTime = True Then GUDistanceChart.ChartAreas(0).AxisX.Interval = 0.25 Else GUDistanceChart.ChartAreas(0).AxisX.Interval = 50
                     GUDistanceChart.ChartAreas(0).AxisX.MajorGrid.LineDashStyle = DataVisualization.Charting.ChartDashStyle.NotSet
                     GUDistanceChart.ChartAreas(0).AxisY2.MajorGrid.LineDashStyle = DataVisualization.Charting.ChartDashStyle.NotSet
                     '=================================================================================================
                     GUDistanceChart.Series(0).Points.FindMaxByValue()
                     GUDistanceChart.ChartAreas(0).AxisY.Title = "Distance (m)"
-                    GUDistanceChart.ChartAreas(0).AxisX.Title = "Time (sec)"
+                    If XAxisTime = True Then GUDistanceChart.ChartAreas(0).AxisX.Title = "Time (sec)" Else GUDistanceChart.ChartAreas(0).AxisX.Title = "Slots"
 
                     Dim callout As New DataVisualization.Charting.CalloutAnnotation
 
@@ -494,7 +492,7 @@ Partial Public Class FrmCharts
                     For i = 0 To tempArray.Length - 3
 
                         Veldata.Add(tempArray(i))
-                        X = i * 0.005 '***********************IMPORTANT X-AXIS SCALE***************************** *
+                        If XAxisTime = True Then X = i * 0.005 Else X = i '***********************IMPORTANT X-AXIS SCALE***************************** *
                         Y = tempArray(i)
                         GUForceChart.Series(0).Points.AddXY(X, Y)
 
@@ -510,13 +508,13 @@ Partial Public Class FrmCharts
                     GUForceChart.ChartAreas(0).CursorY.AutoScroll = True
 
                     '=======SETTING X-AXIS INTERVAL =============
-                    GUForceChart.ChartAreas(0).AxisX.Interval = 0.25
+                    If XAxisTime = True Then GUForceChart.ChartAreas(0).AxisX.Interval = 0.25 Else GUForceChart.ChartAreas(0).AxisX.Interval = 50
                     GUForceChart.ChartAreas(0).AxisX.MajorGrid.LineDashStyle = DataVisualization.Charting.ChartDashStyle.NotSet
                     GUForceChart.ChartAreas(0).AxisY2.MajorGrid.LineDashStyle = DataVisualization.Charting.ChartDashStyle.NotSet
                     '=================================================================================================
                     GUForceChart.Series(0).Points.FindMaxByValue()
                     GUForceChart.ChartAreas(0).AxisY.Title = "Force (N)"
-                    GUForceChart.ChartAreas(0).AxisX.Title = "Time (sec)"
+                    If XAxisTime = True Then GUForceChart.ChartAreas(0).AxisX.Title = "Time (sec)" Else GUForceChart.ChartAreas(0).AxisX.Title = "Slots"
 
                     Dim callout As New DataVisualization.Charting.CalloutAnnotation
 
