@@ -169,7 +169,7 @@ Partial Public Class FrmEditGauges
         If USBConnectionActive = True Then
             ' Notepad is started here and killed again below once the file is closed. It is not
             ' passed the file path.
-            Process.Start("notepad.exe")
+            Dim Notepad As Process = Process.Start("notepad.exe")
 
             ' The name carries month, day, four-digit year, then 24-hour hours, minutes and
             ' seconds. Two exports within the same second therefore get the same name.
@@ -180,16 +180,14 @@ Partial Public Class FrmEditGauges
             ' than appending.
             If File.Exists(FilePath) Then
                 LogFile = New StreamWriter(FilePath)
-                ' The upper bound is evaluated once, while i is still 0. The number of lines
-                ' written is therefore the length of the first entry's array.
-                For i = 0 To CType(_GForceArrayList(i), String()).Length - 1
-                    LogFile.Write(_GForceArrayList(i) & vbCrLf)
+                ' Every field of every entry goes on its own CR LF line.
+                For i = 0 To _GForceArrayList.Count - 1
+                    LogFile.Write(String.Join(vbCrLf, CType(_GForceArrayList(i), String())) & vbCrLf)
                 Next i
                 LogFile.Close()
 
-                ' Kills the first process named notepad in the list returned by the system, which
-                ' may not be the one started above. This throws if no Notepad process is running.
-                Process.GetProcessesByName("notepad")(0).Kill()
+                ' Kills the Notepad started above, not one the user has open.
+                Notepad.Kill()
             Else
                 LogFileAppend = New StreamWriter(FilePath)
 
@@ -207,7 +205,7 @@ Partial Public Class FrmEditGauges
                 i = 0
 
                 LogFileAppend.Close()
-                Process.GetProcessesByName("notepad")(0).Kill()
+                Notepad.Kill()
             End If
         End If
 
@@ -571,52 +569,52 @@ Partial Public Class FrmEditGauges
 
                         Dim SendDisplaySettingsArr() As String = SendDisplaySettings.Split(New Char() {CChar(",")})
 
-                        ' In this branch the pairs are read the other way round. Even positions
-                        ' set the Display boxes and odd positions set the Send boxes.
+                        ' As in the Bluetooth branch, even positions set the Send boxes and odd
+                        ' positions set the Display boxes.
                         If SendDisplaySettingsArr(0) = "1" Then
 
-                            chkVelocityDisplay.Checked = True
+                            chkVelocitySend.Checked = True
 
                         ElseIf SendDisplaySettingsArr(0) = "0" Then
 
-                            chkVelocityDisplay.Checked = False
+                            chkVelocitySend.Checked = False
 
                         End If
 
 
                         If SendDisplaySettingsArr(1) = "1" Then
-                            chkVelocitySend.Checked = True
+                            chkVelocityDisplay.Checked = True
                         ElseIf SendDisplaySettingsArr(1) = "0" Then
-                            chkVelocitySend.Checked = False
+                            chkVelocityDisplay.Checked = False
 
                         End If
 
                         If SendDisplaySettingsArr(2) = "1" Then
-                            chkForceDisplay.Checked = True
+                            chkForceSend.Checked = True
                         ElseIf SendDisplaySettingsArr(2) = "0" Then
-                            chkForceDisplay.Checked = False
+                            chkForceSend.Checked = False
 
                         End If
 
                         If SendDisplaySettingsArr(3) = "1" Then
-                            chkForceSend.Checked = True
+                            chkForceDisplay.Checked = True
                         ElseIf SendDisplaySettingsArr(3) = "0" Then
-                            chkForceSend.Checked = False
+                            chkForceDisplay.Checked = False
 
 
                         End If
 
 
                         If SendDisplaySettingsArr(4) = "1" Then
-                            chkWorkDisplay.Checked = True
+                            chkWorkSend.Checked = True
                         ElseIf SendDisplaySettingsArr(4) = "0" Then
-                            chkWorkDisplay.Checked = False
+                            chkWorkSend.Checked = False
                         End If
 
                         If SendDisplaySettingsArr(5) = "1" Then
-                            chkWorkSend.Checked = True
+                            chkWorkDisplay.Checked = True
                         ElseIf SendDisplaySettingsArr(5) = "0" Then
-                            chkWorkSend.Checked = False
+                            chkWorkDisplay.Checked = False
                         End If
 
                         If _BLEAppArrayMessageINFO(25) = "AUDIT" Then
