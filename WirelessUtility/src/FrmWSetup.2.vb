@@ -965,8 +965,8 @@ SkipallFine:
                             If ReAlignWirelessRF = False Then
 
 
-                                ' The form is minimized before the dialog and is restored only on
-                                ' the Yes check that follows.
+                                ' The form is minimized before the dialog and is restored once
+                                ' the dialog is closed with OK.
                                 Me.WindowState = FormWindowState.Minimized
 
                                 Dim dr As DialogResult = MessageBox.Show("The Wireless Gauge is not associated with the current base station. Please follow the steps below to associate the EVDARIA Wireless Gauge:" & vbCrLf & vbCrLf & _
@@ -978,7 +978,7 @@ SkipallFine:
                                 GageID_Discovery = False
                                 _GaugeAssociated = False
                                 btnAddWireless.Enabled = True
-                                If dr = DialogResult.Yes Then
+                                If dr = DialogResult.OK Then
                                     Me.Show()
                                     Me.WindowState = FormWindowState.Normal
                                 ElseIf result = DialogResult.No Then
@@ -994,7 +994,7 @@ SkipallFine:
                             If ReAlignWirelessRF = False Then
                                 Me.WindowState = FormWindowState.Minimized
 
-                                MessageBox.Show("The Wireless Gauge is not associated with the current base station. Please follow the steps below to associate the EVDARIA Wireless Gauge:" & vbCrLf & vbCrLf & _
+                                Dim dr As DialogResult = MessageBox.Show("The Wireless Gauge is not associated with the current base station. Please follow the steps below to associate the EVDARIA Wireless Gauge:" & vbCrLf & vbCrLf & _
                                     "1. Make sure The Wireless Gauge is turned on." & vbCrLf & _
                                     "2. Select the Association Gauge (+) button in the upper toolbar." & vbCrLf & _
                                     "3. Wait for a confirmation response from the Gauge." & vbCrLf & _
@@ -1002,7 +1002,7 @@ SkipallFine:
                                 INFOCommandSent = False
                                 _GaugeAssociated = False
                                 Wireless_Gage_Associated = False
-                                If result = DialogResult.Yes Then
+                                If dr = DialogResult.OK Then
                                     Me.Show()
                                     Me.WindowState = FormWindowState.Normal
 
@@ -1018,8 +1018,10 @@ SkipallFine:
                             End If                      ' ReAlignWirelessRF = False Then
                         ElseIf EVDARIA_Wireless_Label.StartsWith("L0") = False And EVDARIA_Wireless_Label.Length = 6 Then
                             ' Same row build as the "3249" branch, for a six-character ID without
-                            ' "L0". This duplicate test compares column 1 of intcurrentrow with
-                            ' column 1 of each row, not with column 0.
+                            ' "L0", in a new row. This duplicate test compares column 1 of that row
+                            ' with column 1 of each other row, not with column 0; a duplicate
+                            ' removes the new row again.
+                            intcurrentrow = DGWirelessInfo.Rows.Add()
                             intRowCount = DGWirelessInfo.RowCount - 1
                             rowcnt = 0
                             Do Until rowcnt > intRowCount
@@ -1034,7 +1036,8 @@ SkipallFine:
                                             colnmbr = 1
                                             EVDARIA_Wireless_Label = EVDARIA_Wireless_Label.Substring(EVDARIA_Wireless_Label.LastIndexOf("..") + 2).Trim
                                             DGWirelessInfo.Item(colnmbr, intcurrentrow).Value = EVDARIA_Wireless_Label
-                                            If DGWirelessInfo.Item(colnmbr, intcurrentrow).Value = DGWirelessInfo.Item(colnmbr, rowcnt).Value Then
+                                            If rowcnt <> intcurrentrow AndAlso DGWirelessInfo.Item(colnmbr, intcurrentrow).Value = DGWirelessInfo.Item(colnmbr, rowcnt).Value Then
+                                                DGWirelessInfo.Rows.RemoveAt(intcurrentrow)
                                                 Array.Clear(tempArray, 0, tempArray.Length)
                                                 Exit Sub
                                             End If

@@ -599,6 +599,9 @@ Partial Public Class FrmWSetup
 
             HexValues.Clear()
             HexValues_900mHz.Clear()
+            ' With _GaugeRemoved set, the frame carries the default base ID and PAN.
+            SetupParameters.Build_900Mhz_Radio_struture()
+            SetupParameters.convert_To_Byte_900mhz()
             System.Threading.Thread.Sleep(400)
             ' The order matters: pass-through on, then the two payloads, then pass-through off,
             ' then setup mode.

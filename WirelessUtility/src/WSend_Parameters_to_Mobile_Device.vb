@@ -428,13 +428,13 @@ Public Class WSend_Parameters_to_Mobile_Device
 
 
 
-                ' 17 and 19 are both replaced by the same pair, MM_UC_Escape_Byte then
-                ' MM_UC_Extra_Byte. The checksum was computed on unescaped values, so this must
-                ' run after Convert_CheckSUM_Values. The checksum entry is escaped too if it
+                ' 17 and 19 are each replaced by MM_UC_Escape_Byte then the value Xor &H20
+                ' (MM_UC_Extra_Byte for 17). The checksum was computed on unescaped values, so this
+                ' must run after Convert_CheckSUM_Values. The checksum entry is escaped too if it
                 ' equals 17 or 19.
                 Case "19"
                     HexValues.Add(MM_UC_Escape_Byte)
-                    HexValues.Add(MM_UC_Extra_Byte)
+                    HexValues.Add(19 Xor &H20)
 
 
                 Case "17"
@@ -668,7 +668,7 @@ Public Class WSend_Parameters_to_Mobile_Device
 
                 Case "19"
                     HexValues_900mHz.Add(MM_UC_Escape_Byte)
-                    HexValues_900mHz.Add(MM_UC_Extra_Byte)
+                    HexValues_900mHz.Add(19 Xor &H20)
 
 
                 Case "17"
@@ -698,7 +698,7 @@ Public Class WSend_Parameters_to_Mobile_Device
 
                 Case "19"
                     HexValues.Add(MM_UC_Escape_Byte)
-                    HexValues.Add(MM_UC_Extra_Byte)
+                    HexValues.Add(19 Xor &H20)
 
                 Case "17"
 
