@@ -823,8 +823,8 @@ Partial Public Class FrmWGaugeEdit
 
 
                     ' Examples: "5" gives "0500", "2.5" gives "0250", and "2.55" gives "02550",
-                    ' which loses its last character to become "0255". "12.5" gives "1250" and
-                    ' "12" gives "1200".
+                    ' which loses its last character to become "0255". "12.5" gives "1250",
+                    ' "12.34" gives "1234" and "12" gives "1200".
                     converttoint_G = CDbl(Me.txtSpan.Text)
 
                     Select Case converttoint_G
@@ -858,7 +858,7 @@ Partial Public Class FrmWGaugeEdit
                             If Me.txtSpan.Text.Contains(".") Then
 
                                 Spantxtvalue = Me.txtSpan.Text.Replace(".", "")
-                                Spanfinalvalue = Spantxtvalue + "0"
+                                Spanfinalvalue = Spantxtvalue.PadRight(4, "0"c)
 
                             Else
 

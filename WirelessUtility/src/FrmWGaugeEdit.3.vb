@@ -585,9 +585,9 @@ Partial Public Class FrmWGaugeEdit
                     rdoFGAudioOFF.Checked = CBool(1 And Not rdoFGAudioON.Checked)
                 End If
                 If ConfigurationByteArray(2) = 1 Then
-                    rdoGapPositiveSign.Checked = CBool(1 And Not rdoFlushNegativeSign.Checked)
+                    rdoFlushPositiveSign.Checked = CBool(1 And Not rdoFlushNegativeSign.Checked)
                 Else
-                    rdoFlushNegativeSign.Checked = CBool(1 And Not rdoGapPositiveSign.Checked)
+                    rdoFlushNegativeSign.Checked = CBool(1 And Not rdoFlushPositiveSign.Checked)
                 End If
                 If ConfigurationByteArray(3) = 1 Then
                     rdoGapPositiveSign.Checked = CBool(1 And Not rdoGapNegativeSign.Checked)

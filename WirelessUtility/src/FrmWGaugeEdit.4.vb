@@ -17,9 +17,8 @@ Partial Public Class FrmWGaugeEdit
             Dim cmdString As String
             Dim spanStr As String
 
-            ' A dual-gauge type also passes the "SG" test further down. Only the Return that
-            ' follows a sent timeout keeps the single-gauge commands from running after this
-            ' block.
+            ' A dual-gauge type also passes the "SG" test further down. The Return at the end of
+            ' this block keeps the single-gauge commands from running after it.
             If wirelessArray(3).Contains("DualSG") Then
 
                 If txtWGID.Text <> String.Empty Then
@@ -265,9 +264,9 @@ Partial Public Class FrmWGaugeEdit
 
 
                     ' CInt rounds the millimetre figure to a whole number, with halves going to
-                    ' the even neighbour. That figure only chooses the case; the digits written
-                    ' still come from the text as typed. For example, 0.25 in gives 6.35 mm, then
-                    ' 6, so case 0 To 9 applies.
+                    ' the even neighbour. That figure only chooses the case; the millimetre value
+                    ' is then sent in hundredths. For example, 0.25 in gives 6.35 mm, so case 0 To
+                    ' 9 applies and "0635" is sent.
                     Dim value As Integer = CInt(CDbl(txtOffset.Text) * 25.4)
 
                     Select Case value
@@ -299,6 +298,7 @@ Partial Public Class FrmWGaugeEdit
                         Case Else
                             Exit Sub
                     End Select
+                    str = CInt(CDbl(txtOffset.Text) * 2540).ToString("0000")
 
 
                 ElseIf txtOffset.Text.Length = 5 Then
@@ -329,10 +329,13 @@ Partial Public Class FrmWGaugeEdit
                 ' Header "15" counts "<OFFSET,F,"(10) + four digits + ">"(1), so str must be
                 ' exactly four characters. It holds the offset times 100, zero-padded: 1.5 becomes
                 ' "0150" and 12.34 becomes "1234".
-                cmdString = String.Concat("<@:" + "L" & GageID & "15" & "<OFFSET,F," & str & ">")
-                ' The slot stores the encoded four-digit string, not the text as typed.
-                wirelessArray(9) = str
-                serialCOMDiscover.WriteLine(cmdString)
+                ' Sent only when txtOffset holds text.
+                If txtOffset.Text <> String.Empty Then
+                    cmdString = String.Concat("<@:" + "L" & GageID & "15" & "<OFFSET,F," & str & ">")
+                    ' The slot stores the encoded four-digit string, not the text as typed.
+                    wirelessArray(9) = str
+                    serialCOMDiscover.WriteLine(cmdString)
+                End If
 
                 'Offset Rear Y
                 If txtOffsetSGB.Text.Length > 0 And txtOffsetSGB.Text.Length = 2 And MMDualSealGapSettings = True Then
@@ -558,6 +561,7 @@ Partial Public Class FrmWGaugeEdit
                         Case Else
                             Exit Sub
                     End Select
+                    str = CInt(CDbl(txtOffsetSGB.Text) * 2540).ToString("0000")
 
 
                 ElseIf txtOffsetSGB.Text.Length = 5 Then
@@ -582,9 +586,13 @@ Partial Public Class FrmWGaugeEdit
 
                 End If
 
-                cmdString = String.Concat("<@:" + "L" & GageID & "15" & "<OFFSET,G," & str & ">")
-                wirelessArray(14) = str
-                serialCOMDiscover.WriteLine(cmdString)
+                ' str is shared with the F axis, so the G command is sent only when txtOffsetSGB
+                ' holds text.
+                If txtOffsetSGB.Text <> String.Empty Then
+                    cmdString = String.Concat("<@:" + "L" & GageID & "15" & "<OFFSET,G," & str & ">")
+                    wirelessArray(14) = str
+                    serialCOMDiscover.WriteLine(cmdString)
+                End If
 
 
                 If txtSpan.Text.Length > 0 And txtSpan.Text.Length <= 5 And MMSealGapSettings = True Then
@@ -618,7 +626,7 @@ Partial Public Class FrmWGaugeEdit
 
                             If txtSpan.Text.Contains(".") Then
                                 spanStr = txtSpan.Text.Replace(".", "")
-                                spanStr = spanStr + "0"
+                                spanStr = spanStr.PadRight(4, "0"c)
                             Else
                                 spanStr = (txtSpan.Text) & "00"
                             End If
@@ -630,9 +638,9 @@ Partial Public Class FrmWGaugeEdit
 
                 ElseIf txtSpan.Text.Length > 0 And txtSpan.Text.Length <= 6 And InchesSealGapSettings = True Then
 
-                    ' Here the rounded whole-millimetre value, not the typed text, supplies the
-                    ' digits, except for decimal entries that round below 10. For example, 0.5 in
-                    ' gives 12.7 mm, rounded to 13.
+                    ' The rounded whole-millimetre value only chooses the case; the millimetre
+                    ' value is then sent in hundredths. For example, 0.5 in gives 12.7 mm and
+                    ' "1270".
                     Dim value As Integer = CInt(CDbl(txtSpan.Text) * 25.4)
 
                     Select Case value
@@ -665,6 +673,7 @@ Partial Public Class FrmWGaugeEdit
 
                             Exit Sub
                     End Select
+                    spanStr = CInt(CDbl(txtSpan.Text) * 2540).ToString("0000")
 
                 Else
                     ' An empty span, or neither span unit flag being set, ends the update here,
@@ -739,19 +748,18 @@ Partial Public Class FrmWGaugeEdit
                     Else
                         Exit Sub
                     End If
-
-                    ' Completion is reported, and the method returns, only when a timeout was
-                    ' entered. With an empty timeout field, execution continues to the "SG" test
-                    ' below.
-                    UpdatedGaugeComplete = True
-                    MessageBox.Show("Parameter Upload Complete. Please Exit Screen to Commit Changes.", "Upload to Mobile Device Successful")
-
-                    _GaugeUpdated = True
-
-                    rdoZeroPosition.Checked = False
-                    _Updated_Gauge = True
-                    Return
                 End If
+
+                ' Completion is reported and the method returns, with or without a timeout, so
+                ' the "SG" test below does not run for a dual gauge.
+                UpdatedGaugeComplete = True
+                MessageBox.Show("Parameter Upload Complete. Please Exit Screen to Commit Changes.", "Upload to Mobile Device Successful")
+
+                _GaugeUpdated = True
+
+                rdoZeroPosition.Checked = False
+                _Updated_Gauge = True
+                Return
 
             End If
 
@@ -1047,12 +1055,12 @@ Partial Public Class FrmWGaugeEdit
                                 End If
                             End If
 
-                        ' Five-character text such as "12.25" needs only the point removed, giving
-                        ' "1225".
+                        ' Text such as "12.25" needs only the point removed, giving "1225"; "12.5"
+                        ' is padded to "1250".
                         Case 10 To 99.99D
 
                             If txtSpan.Text.Contains(".") Then
-                                spanStr = txtSpan.Text.Replace(".", "")
+                                spanStr = txtSpan.Text.Replace(".", "").PadRight(4, "0"c)
                             Else
                                 spanStr = (txtSpan.Text) & "00"
                             End If
@@ -1107,11 +1115,13 @@ Partial Public Class FrmWGaugeEdit
                 End If
 
                 ' The offset is written only after the span has also been encoded, so a span that
-                ' fails its checks stops both commands. The dual-gauge block sends its offsets
-                ' before it checks the span.
-                cmdString = String.Concat("<@:" + "L" & GageID & "15" & "<OFFSET,F," & str & ">")
-                wirelessArray(9) = str
-                serialCOMDiscover.WriteLine(cmdString)
+                ' fails its checks stops both commands, and only when txtOffset holds text. The
+                ' dual-gauge block sends its offsets before it checks the span.
+                If txtOffset.Text <> String.Empty Then
+                    cmdString = String.Concat("<@:" + "L" & GageID & "15" & "<OFFSET,F," & str & ">")
+                    wirelessArray(9) = str
+                    serialCOMDiscover.WriteLine(cmdString)
+                End If
 
                 cmdString = String.Concat("<@:" + "L" & GageID & "13" & "<SPAN,F," & spanStr & ">")
                 wirelessArray(8) = spanStr
