@@ -89,10 +89,14 @@ Namespace Wireless_Utility.Tests
             Dim folder = "C:/ProgramData/EVDARIA Corporation/GForce Settings"
             Directory.CreateDirectory(folder)
             Dim before = Directory.GetFiles(folder).Length
+            ' A Notepad the user already has open stays open.
+            Dim UsersNotepad = Process.Start("notepad.exe")
             f.btnExportNotepad.PerformClick()
             Dim written = Directory.GetFiles(folder).OrderBy(Function(n) File.GetLastWriteTime(n)).Last()
             Assert.Equal(before + 1, Directory.GetFiles(folder).Length)
             Assert.StartsWith("MODEL-0" & vbCr & "DOOR 0-1" & vbCr, File.ReadAllText(written))
+            Assert.False(UsersNotepad.HasExited)
+            UsersNotepad.Kill()
             f.Close()
         End Sub
 
@@ -208,14 +212,16 @@ Namespace Wireless_Utility.Tests
         End Sub
 
         <Fact>
-        Public Sub C3_XAxisSwitchesToSeconds()
+        Public Sub C3_XAxisSwitchesToSecondsAndBackToSlots()
             Dim c = OpenedCharts()
             c.CboFormChoiceSetup.Text = "Time"
             Handler(c, "LnkRequestChangeYES_LinkClicked", New LinkLabelLinkClickedEventArgs(New LinkLabel.Link()))
             Assert.True(XAxisTime)
             Assert.Equal(349 * 0.005, c.GUVelocityChart.Series(0).Points(349).XValue, 6)
-            XAxisTime = False
-            XAxisSlots = True
+            c.CboFormChoiceSetup.Text = "Slots"
+            Handler(c, "LnkRequestChangeYES_LinkClicked", New LinkLabelLinkClickedEventArgs(New LinkLabel.Link()))
+            Assert.True(XAxisSlots)
+            Assert.Equal(349, c.GUVelocityChart.Series(0).Points(349).XValue)
             c.Close()
         End Sub
 

@@ -23,6 +23,14 @@ Namespace Wireless_Utility.Tests
         End Sub
 
         <Fact>
+        Public Sub FrameEscapesEachFlowControlByteByItsOwnPair()
+            MM_Configuration_Data_Array.Clear()
+            MM_Configuration_Data_Array.AddRange({"126", "17", "19", "5"})
+            Call New WSend_Parameters_to_Mobile_Device().convert_To_Byte()
+            Assert.Equal(New Byte() {126, &H7D, &H31, &H7D, &H33, 5}, HexValues.ToArray())
+        End Sub
+
+        <Fact>
         Public Sub ShortReplyIsNoGaugeInformation()
             strDataCOM1 = "CONN" & vbCr & vbLf & "GFORCE01GF12345" & vbCr & vbLf
             Assert.False(GWHIZInfoCommand())

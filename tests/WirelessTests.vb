@@ -120,6 +120,10 @@ Namespace Wireless_Utility.Tests
             Assert.Equal("1.25", Row.Cells(5).Value)
             Assert.Equal("MM", Row.Cells(9).Value)
             Assert.Equal("L00011", Setup.lblMobileModuleID.Text)
+            ' A gauge whose six-character ID has no L0 goes into the next row.
+            Push("G-WHIZ", 2)
+            Assert.StartsWith("SG", CStr(Row.Cells(1).Value))
+            Assert.Equal("GW0042", Setup.DGWirelessInfo.Rows(1).Cells(1).Value)
         End Sub
 
         <Fact>
@@ -130,11 +134,15 @@ Namespace Wireless_Utility.Tests
                            WaitFor(Function() Setup.lblFormStatus.Text.Contains("not Associated"))
                        End Sub)
             Assert.Equal(0, Setup.DGWirelessInfo.RowCount)
-            Setup.WindowState = FormWindowState.Normal
+            Assert.Equal(FormWindowState.Normal, Setup.WindowState)
             Dismissing(Sub() Run(Setup, "btnAddWireless_Click"))
             Push("241")
             Assert.Equal("241 PROBE", Setup.DGWirelessInfo.Rows(0).Cells(0).Value)
             Assert.Equal("YES", Setup.DGWirelessInfo.Rows(0).Cells(3).Value)
+            ' Its edit screen shows the probe's flush sign bit as the positive flush sign.
+            Run(Setup, "DGWirelessInfo_CellContentClick", New DataGridViewCellEventArgs(0, 0))
+            WaitFor(Function() Application.OpenForms.OfType(Of FrmWGaugeEdit).Any())
+            Assert.True(Application.OpenForms.OfType(Of FrmWGaugeEdit).Single().rdoFlushPositiveSign.Checked)
         End Sub
 
         <Fact>
@@ -207,6 +215,29 @@ Namespace Wireless_Utility.Tests
             Assert.Equal("9", Info(13))
             Assert.Equal("1250", Info(9))
             Reply("<@:L" & GageID & "15<OFFSET,F,0000>")
+        End Sub
+
+        <Fact>
+        Public Sub E3_DualSpanOfTwoDecimalsGoesOutInFourDigits()
+            Dim Gauge = Edit("DualSG")
+            RemoveHandler serialCOMDiscover.DataReceived, AddressOf Setup.DataReceivedHandler
+            Dim Span = Reply("<@:L" & GageID & "06<INFO>").Split(ChrW(13))(8)
+            Gauge.txtSpan.Text = "12.34"
+            Dismissing(Sub() Run(Gauge, "btnUpdate_Click_1"))
+            Assert.Equal("1234", Reply("<@:L" & GageID & "06<INFO>").Split(ChrW(13))(8))
+            Reply("<@:L" & GageID & "13<SPAN,F," & Span & ">")
+        End Sub
+
+        <Fact>
+        Public Sub W8_RemovalSendsTheRadioFrame()
+            Push("SG")
+            Dismissing(Sub()
+                           Setup.GetType().GetMethod("Remove_900Mhz_Radio_Association", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(Setup, Nothing)
+                           Setup.GetType().GetMethod("Remove_900Mhz_Radio_Association", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(Setup, Nothing)
+                       End Sub)
+            Assert.True(_RemoveAssociation_Base)
+            _GaugeRemoved = False
+            _RemoveAssociation_Base = False
         End Sub
 
         <Fact>
