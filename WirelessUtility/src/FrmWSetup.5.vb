@@ -597,9 +597,8 @@ Partial Public Class FrmWSetup
             serialCOMDiscover.DiscardInBuffer()
             serialCOMDiscover.DiscardOutBuffer()
 
-            HexValues.Clear()
-            HexValues_900mHz.Clear()
-            ' With _GaugeRemoved set, the frame carries the default base ID and PAN.
+            ' Both lists are cleared and refilled. With _GaugeRemoved set, the frame carries the
+            ' default base ID and PAN.
             SetupParameters.Build_900Mhz_Radio_struture()
             SetupParameters.convert_To_Byte_900mhz()
             System.Threading.Thread.Sleep(400)
